@@ -1,0 +1,21 @@
+''' <summary>
+''' DATE型またはDATETIME型期間の属性値の定義クラス
+''' </summary>
+Friend Structure DateTimeValue
+
+	''' <summary>年度</summary>
+	Public year As Integer
+	''' <summary>月</summary>
+	Public month As Integer
+	''' <summary>日</summary>
+	Public day As Integer
+	''' <summary>時</summary>
+	Public hour As Integer
+	''' <summary>分</summary>
+	Public minute As Integer
+	''' <summary>秒</summary>
+	Public sec As Integer
+	''' <summary>1000分の1秒</summary>
+	Public millisec As Integer
+
+End Structure

@@ -1,0 +1,16 @@
+Option Explicit On
+Option Strict On
+
+Namespace Common
+    ''' <summary>
+    ''' [T012_nnjhkkmk]DLayer「DeleteT012nnjhkkmk02」向けinパラメータクラス
+    ''' </summary>
+    Public Class T012nnjhkkmkDLayer_DeleteT012nnjhkkmk02In
+        ''' <summary>
+        ''' Integer properties stay 0 when the caller leaves them unset.
+        ''' </summary>
+        Public Property Kaik_nend As Integer
+
+        Public Property Kaik_mm As Integer
+    End Class
+End Namespace

@@ -1,0 +1,26 @@
+Imports System.Data.Linq
+Imports System.Drawing
+
+Imports Cylelix.BRA.Common.Common
+
+
+Namespace Common
+
+#Region "T352_shohizei_ippan_shinkokusho_dai2hyoの1件以上存在確認"
+    ''' <summary>
+    ''' 別表第二 控除対象税額等の計算に関する明細書テーブルのデータを取得
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Class T352_shohizei_ippan_shinkokusho_dai2hyoDlayer_SelectT352_shohizei_ippan_shinkokusho_dai2hyo01ListOut
+
+        ''' <summary>
+        ''' This class sits in Cylelix.BRA.Common.Common, not in the .Bean namespace used by the
+        ''' T325 to T331 carriers.
+        ''' </summary>
+        Property T352_shohizei_ippan_shinkokusho_dai2hyolist As List(Of T352_shohizei_ippan_shinkokusho_dai2hyo)
+
+    End Class
+
+#End Region
+
+End Namespace

@@ -1,0 +1,9 @@
+Imports Cylelix.BRA.Common
+Namespace Global.Cylelix.BRA
+
+Partial Friend Class LoadingForm
+    Inherits Cylelix.BRA.Common.Player.BaseForm.BRABaseForm
+
+End Class
+
+End Namespace
