@@ -312,6 +312,22 @@ Public NotInheritable Class BRAStringUtil
             Return False
         End If
 
+        ' Kanji and gaiji (whatever NOT_KANJI_GAIJI_REGEXP does not list) are stripped before the
+        ' regex runs, because createRegexp adds no range for them.
+        If (characterKind And F_KJGJ) = F_KJGJ Then
+            Dim kept As New StringBuilder(strTarget.Length)
+            For Each c As Char In strTarget
+                If NOT_KANJI_GAIJI_REGEXP_PATTERN.IsMatch(c.ToString()) Then
+                    kept.Append(c)
+                End If
+            Next
+
+            strTarget = kept.ToString()
+            If strTarget.Length = 0 Then
+                Return True
+            End If
+        End If
+
         ' Surrogate code units are stripped before the regex runs, because createRegexp adds
         ' no range for them. For example, one astral character followed by "a", checked with
         ' SURROGATE Or H_ALP, leaves "a" to match against the half-width alphabet.
@@ -397,6 +413,14 @@ Public NotInheritable Class BRAStringUtil
             If characterKind = SURROGATE Then
                 Return False
             End If
+        End If
+
+        If (characterKind And F_KJGJ) = F_KJGJ Then
+            For Each c As Char In strTarget
+                If Not NOT_KANJI_GAIJI_REGEXP_PATTERN.IsMatch(c.ToString()) Then
+                    Return True
+                End If
+            Next
         End If
 
 

@@ -834,7 +834,7 @@ Namespace [String]
 			' Only beforeType and currentChar decide the match. nextChar and afterType are not
 			' read here.
 			Select Case beforeType
-				Case BRAStringType.HIRAGANA
+				Case HIRAGANA
 					' U+3041 to U+308D. U+308E is excluded, as is U+3090 to U+3091, because わ and
 					' を–ん are tested separately.
 					If currentChar >= "ぁ"c AndAlso currentChar <= "ろ"c Then
@@ -846,7 +846,7 @@ Namespace [String]
 					' The standalone sound marks U+309B and U+309C are accepted as hiragana.
 					If currentChar >= "゛"c AndAlso currentChar <= "゜"c Then Return True
 
-				Case BRAStringType.HANKATAKANA
+				Case HALF_KATAKANA
 					' U+FF66 to U+FF6F, then U+FF71 to U+FF9F. U+FF70 is excluded, and getAfterStr
 					' has no branch for it.
 					If currentChar >= "ｦ"c AndAlso currentChar <= "ｯ"c Then
@@ -877,7 +877,7 @@ Namespace [String]
 
 			Try
 				Select Case beforeType
-					Case BRAStringType.HIRAGANA
+					Case HIRAGANA
 
 						If currentChar >= "ぁ"c AndAlso currentChar <= "ろ"c Then
 							' ぁ gives index 0 and ろ gives index 76.
@@ -900,7 +900,7 @@ Namespace [String]
 
 						End If
 
-					Case BRAStringType.HANKATAKANA
+					Case HALF_KATAKANA
 
 						' When isOutOfByte returns False, the character maps on its own. Otherwise
 						' the result depends on nextChar.

@@ -22,7 +22,7 @@ Public MustInherit Class BRAStringSymbol
     {
         New Char() {"　"c, " "c},
         New Char() {"！"c, "!"c},
-        New Char() {""""c, """"c},
+        New Char() {ChrW(&H201D), """"c},
         New Char() {"＃"c, "#"c},
         New Char() {"＄"c, "$"c},
         New Char() {"％"c, "%"c},

@@ -73,6 +73,10 @@ Namespace [String]
             If inputChar >= ChrW(&HFF5B) And inputChar <= ChrW(&HFF5E) Then '{|}~
                 Return True
             End If
+            Select Case inputChar
+                Case ChrW(&H2019), ChrW(&HFF3B), ChrW(&HFFE5), ChrW(&H2018), ChrW(&H3002), ChrW(&H300C), ChrW(&H300D), ChrW(&H3001) ' ’ ［ ￥ ‘ 。 「 」 、
+                    Return True
+            End Select
             Return False
         End Function
 
