@@ -297,7 +297,7 @@ Public Class ComplementData
             Dim dateObj As DateTime = New DateTime(year, month, day, hour, minute, second, millisec)
 
         Catch ex As System.Exception
-            Throw ExceptionManager.GetException(ErrorCode.CONFIG_INCORRECTDATE_FISCAL_YEAR_VALUE, configValue)
+            Throw ExceptionManager.GetException(ErrorCode.CONFIG_INCORRECTDATE_FIRST_DATE_OF_ERA_VALUE, configValue)
         End Try
     End Sub
 

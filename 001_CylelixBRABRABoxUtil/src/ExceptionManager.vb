@@ -22,7 +22,7 @@ Friend Class ExceptionManager
 	''' <param name="exceptionNo">エラーNo</param>
 	''' <param name="embeddedStringList">文字埋め込み配列(No無い場合null)</param>
 	''' <returns>例外オブジェクト</returns>
-	Public Overloads Shared Function GetException(exceptionNo As Integer, embeddedStringList() As String) As Exception
+	Public Overloads Shared Function GetException(exceptionNo As Integer, ParamArray embeddedStringList() As String) As Exception
 
 		' The first argument of each exception is a code that groups the cases. 520 means the
 		' format pattern itself is wrong. 521 means the input does not match the pattern. 522
