@@ -8,39 +8,39 @@ Namespace Util
     ''' </summary>
     Friend Class ConstValue
 
-        Friend Shared ReadOnly CONFIGURATION_LOG_LEVEL As String = "Log_Level"
-        Friend Shared ReadOnly CONFIGURATION_LOG_COMMON_WARN_ERROR_FATAL_FILE_NAME As String = "Log_Common_WarnErrorFatal_FileName"
-        Friend Shared ReadOnly CONFIGURATION_LOG_COMMON_DEBUG_INFO_FILE_NAME As String = "Log_Common_DebugInfo_FileName"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FILE_SIZE As String = "Log_FileSize"
-        Friend Shared ReadOnly CONFIGURATION_LOG_BACKUP_FILE_COUNT As String = "Log_BackupFileCount"
-        Friend Shared ReadOnly CONFIGURATION_LOG_SEPARATE_FILE_NAME_KEY As String = "Log_Separate_FileNameKey"
-        Friend Shared ReadOnly CONFIGURATION_LOG_SEPARATE_FILE_PATH As String = "Log_Separate_FilePath"
+        Friend Const CONFIGURATION_LOG_LEVEL As String = "Log_Level"
+        Friend Const CONFIGURATION_LOG_COMMON_WARN_ERROR_FATAL_FILE_NAME As String = "Log_Common_WarnErrorFatal_FileName"
+        Friend Const CONFIGURATION_LOG_COMMON_DEBUG_INFO_FILE_NAME As String = "Log_Common_DebugInfo_FileName"
+        Friend Const CONFIGURATION_LOG_FILE_SIZE As String = "Log_FileSize"
+        Friend Const CONFIGURATION_LOG_BACKUP_FILE_COUNT As String = "Log_BackupFileCount"
+        Friend Const CONFIGURATION_LOG_SEPARATE_FILE_NAME_KEY As String = "Log_Separate_FileNameKey"
+        Friend Const CONFIGURATION_LOG_SEPARATE_FILE_PATH As String = "Log_Separate_FilePath"
         Friend Shared ReadOnly CONFIGURATION_LOGGER_ASSEMBLY_PATH As String = "Log_LoggerAssemblyPath"
         Friend Shared ReadOnly CONFIGURATION_LOGGER_ASSEMBLY_NAME As String = "Log_LoggerAssemblyName"
         Friend Shared ReadOnly CONFIGURATION_LOGGER_LOGGER_CLASS_PATH As String = "Log_LoggerClassPath"
-        Friend Shared ReadOnly CONFIGURATION_LOG_THROW_EXCEPTION As String = "Log_ThrowException"
-        Friend Shared ReadOnly CONFIGURATION_LOG_LEAVE_OPEN As String = "Log_LeaveOpen"
-        Friend Shared ReadOnly CONFIGURATION_LOG_BACKUP_MODE As String = "Log_BackupMode"
+        Friend Const CONFIGURATION_LOG_THROW_EXCEPTION As String = "Log_ThrowException"
+        Friend Const CONFIGURATION_LOG_LEAVE_OPEN As String = "Log_LeaveOpen"
+        Friend Const CONFIGURATION_LOG_BACKUP_MODE As String = "Log_BackupMode"
         ''' <summary>
         ''' Unlike the neighbouring fields this one is not ReadOnly, so any assignment changes the
         ''' default encoding for every later reader. It holds the encoding that Encoding.GetEncoding
         ''' returns for code page 932.
         ''' </summary>
         Public Shared LOG_ENCODING_DEFAULT As Encoding = Encoding.GetEncoding(932)
-        Friend Shared ReadOnly CONFIGURATION_LOG_ENCODING As String = "Log_Encoding"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FORMAT_SERVER_NAME As String = "Log_Format_ServerName"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FORMAT_LOG_LEVEL As String = "Log_Format_LogLevel"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FORMAT_PROCESS_ID As String = "Log_Format_ProcessID"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FORMAT_THREAD_ID As String = "Log_Format_ThreadID"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FORMAT_USER_ID As String = "Log_Format_UserID"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FORMAT_SESSION_ID As String = "Log_Format_SessionID"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FORMAT_IP_ADDRESS As String = "Log_Format_IPAddress"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FORMAT_CLASS_NAME As String = "Log_Format_ClassName"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FORMAT_METHOD_NAME As String = "Log_Format_MethodName"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FORMAT_CODE As String = "Log_Format_Code"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FORMAT_MESSAGE As String = "Log_Format_Message"
+        Friend Const CONFIGURATION_LOG_ENCODING As String = "Log_Encoding"
+        Friend Const CONFIGURATION_LOG_FORMAT_SERVER_NAME As String = "Log_Format_ServerName"
+        Friend Const CONFIGURATION_LOG_FORMAT_LOG_LEVEL As String = "Log_Format_LogLevel"
+        Friend Const CONFIGURATION_LOG_FORMAT_PROCESS_ID As String = "Log_Format_ProcessID"
+        Friend Const CONFIGURATION_LOG_FORMAT_THREAD_ID As String = "Log_Format_ThreadID"
+        Friend Const CONFIGURATION_LOG_FORMAT_USER_ID As String = "Log_Format_UserID"
+        Friend Const CONFIGURATION_LOG_FORMAT_SESSION_ID As String = "Log_Format_SessionID"
+        Friend Const CONFIGURATION_LOG_FORMAT_IP_ADDRESS As String = "Log_Format_IPAddress"
+        Friend Const CONFIGURATION_LOG_FORMAT_CLASS_NAME As String = "Log_Format_ClassName"
+        Friend Const CONFIGURATION_LOG_FORMAT_METHOD_NAME As String = "Log_Format_MethodName"
+        Friend Const CONFIGURATION_LOG_FORMAT_CODE As String = "Log_Format_Code"
+        Friend Const CONFIGURATION_LOG_FORMAT_MESSAGE As String = "Log_Format_Message"
         Friend Shared ReadOnly CONFIGURATION_LOG_CONFIG_FILE_NAME As String = "Log_ConfigFileName"
-        Friend Shared ReadOnly CONFIGURATION_LOG_OUTPUT_FORMAT As String = "Log_OutputFormat"
+        Friend Const CONFIGURATION_LOG_OUTPUT_FORMAT As String = "Log_OutputFormat"
 
         ''' <summary>
         ''' Null and DBNull use the same text, so output built from these two values alone cannot
@@ -77,15 +77,15 @@ Namespace Util
         Friend Shared ReadOnly NPG_LOG_BASE_BACKUPFILECOUNT_DEFAULT_VALUE As Integer = &H0
         Friend Shared ReadOnly NPG_LOG_BASE_BACKUPFILECOUNT_MAX_VALUE As Integer = 1000
 
-        Friend Shared ReadOnly CONFIGURATION_COCKTAIL_BASE_PATH As String = "Cocktail_Base_Path"
+        Friend Const CONFIGURATION_COCKTAIL_BASE_PATH As String = "Cocktail_Base_Path"
         Friend Shared ReadOnly CONFIGURATION_LOG_CONFIG_FILE_PATH As String = "Log_ConfigFilePath"
-        Friend Shared ReadOnly CONFIGURATION_LOG_FLUSH_RATE As String = "Log_FlushRate"
+        Friend Const CONFIGURATION_LOG_FLUSH_RATE As String = "Log_FlushRate"
         Friend Shared ReadOnly NPG_LOG_BASE_FLUSH_RATE_DEFAULT_VALUE As Integer = 100
         Friend Shared ReadOnly APP_CONFIG_CONFIGURATION_NAME As String = "default"
 
-        Friend Shared ReadOnly CONFIGURATION_LOG_QUOT_CHARACTER As String = "Log_QuotCharacter"
+        Friend Const CONFIGURATION_LOG_QUOT_CHARACTER As String = "Log_QuotCharacter"
         Friend Shared ReadOnly CONFIGURATION_LOG_NULL_TO_STRING As String = "Log_NullToString"
-        Friend Shared ReadOnly CONFIGURATION_LOG_MESSAGE_CODE_DELIMITER As String = "Log_MessageCodeDelimiter"
+        Friend Const CONFIGURATION_LOG_MESSAGE_CODE_DELIMITER As String = "Log_MessageCodeDelimiter"
 
         ''' <summary>
         ''' This is a one-character string holding NUL, not an empty string, so a length check sees

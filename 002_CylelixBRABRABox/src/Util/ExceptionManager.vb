@@ -6,7 +6,7 @@ Namespace Util
     Friend Class ExceptionManager
 
         ''' <summary>
-        ''' This overload passes no embedded strings, so it fits only numbers 1 and 7, whose
+        ''' This overload passes no embedded strings, so it fits only numbers 1, 7 and 11, whose
         ''' messages have no placeholders.
         ''' </summary>
         Public Shared Function GetException(exceptionNo As Integer, innerException As Exception) As Common.BRAException
@@ -18,7 +18,7 @@ Namespace Util
         ''' hold at least as many items as the chosen message has placeholders. Numbers 9, 16 and 17
         ''' need two items, and fewer raises FormatException.
         ''' </summary>
-        Public Shared Function GetException(exceptionNo As Integer, embeddedStringList As String(), innerException As Exception) As Common.BRAException
+        Public Shared Function GetException(exceptionNo As Integer, embeddedStringList As String(), Optional innerException As Exception = Nothing) As Common.BRAException
             ' Both branches must list the same numbers with the same exception types and messages.
             ' They differ only in whether innerException is attached.
             If innerException Is Nothing Then
@@ -33,6 +33,8 @@ Namespace Util
                         Return New Common.BRAConfigurationException(0, String.Format("コンフィグレーションキー [ {0} ] が定義されていません。", embeddedStringList))
                     Case 9
                         Return New Common.BRAConfigurationException(0, String.Format("コンフィグレーションキー [ {0} ] に不適切な値 [ {1} ] が定義されています。", embeddedStringList))
+                    Case 11
+                        Return New Common.BRAConfigurationException(0, "コンフィグ名が指定されていません。")
                     Case 13
                         Return New Common.BRAConfigurationException(0, String.Format("コンフィグ [ {0} ] は定義されていません。", embeddedStringList))
                     Case 15
@@ -56,6 +58,8 @@ Namespace Util
                         Return New Common.BRAConfigurationException(0, String.Format("コンフィグレーションキー [ {0} ] が定義されていません。", embeddedStringList), innerException)
                     Case 9
                         Return New Common.BRAConfigurationException(0, String.Format("コンフィグレーションキー [ {0} ] に不適切な値 [ {1} ] が定義されています。", embeddedStringList), innerException)
+                    Case 11
+                        Return New Common.BRAConfigurationException(0, "コンフィグ名が指定されていません。", innerException)
                     Case 13
                         Return New Common.BRAConfigurationException(0, String.Format("コンフィグ [ {0} ] は定義されていません。", embeddedStringList), innerException)
                     Case 15

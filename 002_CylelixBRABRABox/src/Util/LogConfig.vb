@@ -48,7 +48,7 @@ Namespace Util
         Private Function GetLogConfigNameValue(ByVal logConfigNameString As String) As String
             ' Nothing is the only rejected input. Empty or blank names are returned as given. This
             ' check uses its own code, 0011, with no message arguments.
-            If logConfigNameString Is Nothing Then Throw ExceptionManager.GetException(MessageCode.LibraryConfigurationError_0011, Nothing)
+            If logConfigNameString Is Nothing Then Throw ExceptionManager.GetException(MessageCode.LibraryConfigurationError_0011, Nothing, Nothing)
 
             Return logConfigNameString
         End Function

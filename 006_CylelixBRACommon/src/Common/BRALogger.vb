@@ -19,6 +19,11 @@ Public Class BRALogger
     ''' </summary>
     Public Const METHOD_END As String = "METHOD_END"
 
+    ''' <summary>
+    ''' DB操作失敗通知(MessageID.ZZM499E)
+    ''' </summary>
+    Public Const ZZM499E As String = MessageID.ZZM499E
+
     ''' <summary>デフォルト設定ファイル名</summary>
     Private Const CONFIG_FILENAME_DEFAULT As String = "default"
 
