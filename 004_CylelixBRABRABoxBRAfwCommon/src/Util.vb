@@ -265,7 +265,7 @@ Public Class Util
         Return CreatePgSystemExceptionWithLog(systemInfoIn, _
                                          logMethodName, _
                                          errorCode, _
-                                         Nothing, _
+                                         CType(Nothing, String()), _
                                          Nothing)
 
     End Function
@@ -306,7 +306,7 @@ Public Class Util
     Friend Shared Function CreatePgSystemExceptionWithLog(ByVal systemInfoIn As SystemInfoIn, _
                                                  ByVal logMethodName As String, _
                                                  ByVal errorCode As String, _
-                                                 ByVal embeddingStrings As String()) As PgSystemException
+                                                 ByVal ParamArray embeddingStrings As String()) As PgSystemException
 
         Return CreatePgSystemExceptionWithLog(systemInfoIn, _
                                          logMethodName, _
@@ -365,7 +365,7 @@ Public Class Util
     Friend Shared Function CreatePgSystemException(ByVal errorCode As String) As PgSystemException
 
         Return CreatePgSystemException(errorCode, _
-                                       Nothing, _
+                                       CType(Nothing, String()), _
                                        Nothing)
 
     End Function
@@ -400,11 +400,29 @@ Public Class Util
     ''' 新規作成(2011.02.04)
     ''' </history>
     Friend Shared Function CreatePgSystemException(ByVal errorCode As String, _
-                                                   ByVal embeddingStrings As String()) As PgSystemException
+                                                   ByVal ParamArray embeddingStrings As String()) As PgSystemException
 
         Return CreatePgSystemException(errorCode, _
                                        embeddingStrings, _
                                        Nothing)
+
+    End Function
+
+    ''' <summary>
+    ''' ユーザーアプリケーション層用PgSystemExceptionを作成する。
+    ''' </summary>
+    ''' <param name="errorCode"></param>
+    ''' <param name="embeddingString1">メッセージ埋め込み文字列1</param>
+    ''' <param name="embeddingString2">メッセージ埋め込み文字列2</param>
+    ''' <param name="innerException">原因例外</param>
+    Friend Shared Function CreatePgSystemException(ByVal errorCode As String, _
+                                                   ByVal embeddingString1 As String, _
+                                                   ByVal embeddingString2 As String, _
+                                                   ByVal innerException As Exception) As PgSystemException
+
+        Return CreatePgSystemException(errorCode, _
+                                       New String() {embeddingString1, embeddingString2}, _
+                                       innerException)
 
     End Function
 
@@ -525,7 +543,7 @@ Public Class Util
             memoryStream = New MemoryStream()
             Dim formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter()
             formatter.Serialize(memoryStream, obj)
-            Dim byteArray As Byte() = memoryStream.GetBuffer()
+            Dim byteArray As Byte() = memoryStream.ToArray()
 
             Return Convert.ToBase64String(byteArray)
         Catch ex As Exception

@@ -61,6 +61,8 @@ Namespace Data
                 Return PgDbProviderType.Oracle_Odp
             ElseIf lower = "sqlserver" Then
                 Return PgDbProviderType.SQLServer
+            ElseIf lower = "custom" Then
+                Return PgDbProviderType.Custom
             End If
 
             ' Any other value raises EP0901. It is logged with the base key name, not the suffixed

@@ -88,8 +88,8 @@ Namespace Data
         <EditorBrowsable(EditorBrowsableState.Advanced)>
         Public Property PgDbProviderType As PgDbProviderType
             Get
-                ' When built by PgDbBase, this holds one of HiRDB, Oracle_Odp or SQLServer, as
-                ' parsed from the DB type variable.
+                ' When built by PgDbBase, this holds one of HiRDB, Oracle_Odp, SQLServer or Custom,
+                ' as parsed from the DB type variable.
                 Return m_pgDbProviderType
             End Get
             Set(value As PgDbProviderType)
@@ -131,6 +131,21 @@ Namespace Data
                 m_dbConnector = value
             End Set
         End Property
+
+        ''' <summary>
+        ''' プロバイダーファクトリー(パラメータ・アダプターの型を与える)
+        ''' </summary>
+        Friend Property ProviderFactory As IDbProviderFactory
+
+        ''' <summary>
+        ''' フレームワークが開始したトランザクション(なければNothing)
+        ''' </summary>
+        Friend Property Transaction As System.Data.IDbTransaction
+
+        ''' <summary>
+        ''' フレームワークが自分で開いたコネクションか(呼び出し元から渡されたものはFalse)
+        ''' </summary>
+        Friend Property OwnsConnection As Boolean
 
 #End Region
 
@@ -198,7 +213,7 @@ Namespace Data
         ''' <remarks></remarks>
         <EditorBrowsable(EditorBrowsableState.Always)>
         Public Sub AddParameter(ByVal parameterName As String, ByVal pgDbType As PgDbType, ByVal value As Object)
-
+            InsertParameter(pgDbTypeList.Count, parameterName, pgDbType, value)
         End Sub
 
         ''' <summary>
@@ -207,7 +222,8 @@ Namespace Data
         ''' <remarks></remarks>
         <EditorBrowsable(EditorBrowsableState.Always)>
         Public Sub ClearParameter()
-
+            Command.Parameters.Clear()
+            pgDbTypeList.Clear()
         End Sub
 
         ''' <summary>
@@ -220,7 +236,8 @@ Namespace Data
         ''' <remarks></remarks>
         <EditorBrowsable(EditorBrowsableState.Always)>
         Public Sub InsertParameter(ByVal index As Integer, ByVal parameterName As String, ByVal pgDbType As PgDbType, ByVal value As Object)
-
+            Command.Parameters.Insert(index, CreateParameter(parameterName, pgDbType, value))
+            pgDbTypeList.Insert(index, pgDbType)
         End Sub
 
         ''' <summary>
@@ -230,7 +247,8 @@ Namespace Data
         ''' <remarks></remarks>
         <EditorBrowsable(EditorBrowsableState.Advanced)>
         Public Sub RemoveParameter(ByVal index As Integer)
-
+            Command.Parameters.RemoveAt(index)
+            pgDbTypeList.RemoveAt(index)
         End Sub
 
         ''' <summary>
@@ -243,8 +261,25 @@ Namespace Data
         ''' <remarks></remarks>
         <EditorBrowsable(EditorBrowsableState.Always)>
         Public Sub UpdateParameter(ByVal index As Integer, ByVal parameterName As String, ByVal pgDbType As PgDbType, ByVal value As Object)
-
+            Command.Parameters(index) = CreateParameter(parameterName, pgDbType, value)
+            pgDbTypeList(index) = pgDbType
         End Sub
+
+        ''' <summary>
+        ''' Builds a provider parameter through the connector: the value is checked (EP0901 when the
+        ''' connector refuses it), converted, and typed and sized for the provider.
+        ''' </summary>
+        Private Function CreateParameter(ByVal parameterName As String, ByVal pgDbType As PgDbType, ByVal value As Object) As System.Data.IDbDataParameter
+            If Not DbConnector.CheckParameterValue(pgDbType, value) Then
+                Throw Util.CreatePgSystemExceptionWithLog(systemInfoIn, NameOf(CreateParameter), "EP0901", parameterName, Convert.ToString(value))
+            End If
+            Dim parameter As System.Data.IDbDataParameter = CType(Activator.CreateInstance(ProviderFactory.GetParameterType), System.Data.IDbDataParameter)
+            parameter.ParameterName = parameterName
+            parameter.DbType = DbConnector.ConvertPgDbTypeToDbType(pgDbType)
+            parameter.Value = DbConnector.GetParameterValue(pgDbType, value)
+            parameter.Size = DbConnector.GetParameterSize(pgDbType, value)
+            Return parameter
+        End Function
 
 #End Region
 
@@ -255,7 +290,9 @@ Namespace Data
         ''' <returns>データセット</returns>
         <EditorBrowsable(EditorBrowsableState.Never)>
         Public Function ExecuteFillDataSet() As System.Data.DataSet
-            Return New System.Data.DataSet
+            Dim dataSet As New System.Data.DataSet
+            ExecuteFill(dataSet, "Table")
+            Return dataSet
         End Function
 
         ''' <summary>
@@ -267,8 +304,9 @@ Namespace Data
         ''' <remarks></remarks>
         <EditorBrowsable(EditorBrowsableState.Never)>
         Public Function ExecuteFillDataSet(ByVal [from] As Integer, ByVal count As Integer) As System.Data.DataSet
-
-            Return New System.Data.DataSet
+            Dim dataSet As New System.Data.DataSet
+            ExecuteFill(dataSet, [from], count, "Table")
+            Return dataSet
         End Function
 
         ''' <summary>
@@ -279,7 +317,14 @@ Namespace Data
         ''' <remarks></remarks>
         <EditorBrowsable(EditorBrowsableState.Always)>
         Public Sub ExecuteFill(ByVal dataSet As System.Data.DataSet, ByVal srcTable As String)
-
+            Try
+                WriteSqlLog()
+                CreateDataAdapter().Fill(dataSet, srcTable)
+            Catch ex As PgException
+                Throw
+            Catch ex As Exception
+                Throw HandleException(ex)
+            End Try
         End Sub
 
         ''' <summary>
@@ -293,8 +338,21 @@ Namespace Data
         <EditorBrowsable(EditorBrowsableState.Always)>
         Public Sub ExecuteFill(ByVal [dataSet] As System.Data.DataSet,
         ByVal [from] As Integer, ByVal count As Integer, ByVal [srcTable] As String)
-
+            Try
+                WriteSqlLog()
+                CreateDataAdapter().Fill(dataSet, [from], count, srcTable)
+            Catch ex As PgException
+                Throw
+            Catch ex As Exception
+                Throw HandleException(ex)
+            End Try
         End Sub
+
+        Private Function CreateDataAdapter() As System.Data.Common.DbDataAdapter
+            Dim adapter As System.Data.Common.DbDataAdapter = CType(Activator.CreateInstance(ProviderFactory.GetDbDataAdapterType), System.Data.Common.DbDataAdapter)
+            adapter.SelectCommand = CType(Command, System.Data.Common.DbCommand)
+            Return adapter
+        End Function
 
         ''' <summary>
         ''' SQL文を実行する。
@@ -303,15 +361,26 @@ Namespace Data
         ''' <remarks></remarks>
         <EditorBrowsable(EditorBrowsableState.Always)>
         Public Function ExecuteDataReader() As System.Data.IDataReader
-
-            Return Nothing
-
+            Try
+                WriteSqlLog()
+                Return Command.ExecuteReader()
+            Catch ex As PgException
+                Throw
+            Catch ex As Exception
+                Throw HandleException(ex)
+            End Try
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Always)>
         Public Function ExecuteNonQuery() As Integer
-
-            Return 0
+            Try
+                WriteSqlLog()
+                Return Command.ExecuteNonQuery()
+            Catch ex As PgException
+                Throw
+            Catch ex As Exception
+                Throw HandleException(ex)
+            End Try
         End Function
 
         ''' <summary>
@@ -321,9 +390,26 @@ Namespace Data
         ''' <remarks></remarks>
         <EditorBrowsable(EditorBrowsableState.Advanced)>
         Public Function ExecuteScalar() As Object
-
-            Return Nothing
+            Try
+                WriteSqlLog()
+                Return Command.ExecuteScalar()
+            Catch ex As PgException
+                Throw
+            Catch ex As Exception
+                Throw HandleException(ex)
+            End Try
         End Function
+
+        ''' <summary>
+        ''' Writes the SQL text at the level set by the SQL log level setting; nothing when unset.
+        ''' </summary>
+        Private Sub WriteSqlLog()
+            If sqlLogLevel = Log.LogLevel.Info Then
+                WriteUserInfoLog("[SQL] " & Command.CommandText)
+            ElseIf sqlLogLevel = Log.LogLevel.Debug Then
+                WriteUserDebugLog("[SQL] " & Command.CommandText)
+            End If
+        End Sub
 
 #End Region
 

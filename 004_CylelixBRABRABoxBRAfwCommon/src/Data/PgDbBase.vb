@@ -230,6 +230,33 @@ Namespace Data
                     connString = Cylelix.BRA.BRABox.BRAfw.Common.Data.DbConfigurationReader.GetDbConnectionStringConfiguration(Me.systemInfoIn, dbConnectKey)
                 End If
 
+                ' DBコネクタのロード: the connector assembly, its provider factory class and its
+                ' connector class are all named in the configuration.
+                Dim connectorAssembly As Reflection.Assembly = Reflection.Assembly.LoadFrom(System.IO.Path.Combine(
+                    DbConfigurationReader.GetConnectorAssemblyPathConfiguration(Me.systemInfoIn, METHOD_NAME),
+                    DbConfigurationReader.GetConnectorAssemblyNameConfiguration(Me.systemInfoIn, dbConnectKey)))
+                Dim factory As IDbProviderFactory = CType(Activator.CreateInstance(connectorAssembly.GetType(
+                    DbConfigurationReader.GetConnectorProviderFactoryClassPathConfiguration(Me.systemInfoIn, dbConnectKey), True)), IDbProviderFactory)
+                myDbConnector = CType(Activator.CreateInstance(connectorAssembly.GetType(
+                    DbConfigurationReader.GetConnectorConnectorClassPathConfiguration(Me.systemInfoIn, dbConnectKey), True)), IDbConnector)
+
+                ' A connection handed in by the caller is used as it is; otherwise one is opened here,
+                ' with a transaction when this process controls it.
+                Dim ownsConnection As Boolean = connection Is Nothing
+                If ownsConnection Then
+                    connection = factory.GetConnection
+                    connection.ConnectionString = connString
+                    connection.Open()
+                    If Me.systemInfoIn.TransactCtrl Then
+                        transaction = connection.BeginTransaction()
+                    End If
+                End If
+                Dim command As System.Data.IDbCommand = factory.GetCommand
+                command.Connection = connection
+                If factory.GetIncludeCommandInTransaction Then
+                    command.Transaction = transaction
+                End If
+
                 ' コネクション情報の構築
                 connInfo = New Data.DbConnection(Me.systemInfoIn)
                 ' This stores the corrected key, the same value used as the key in
@@ -238,6 +265,10 @@ Namespace Data
                 connInfo.PgDbProviderType = providerType
                 connInfo.DbConnectionString = connString
                 connInfo.DbConnector = myDbConnector
+                connInfo.ProviderFactory = factory
+                connInfo.Command = command
+                connInfo.Transaction = transaction
+                connInfo.OwnsConnection = ownsConnection
 
                 ' コネクション管理リストにコネクション情報を保持
                 Me.systemInfoIn.DbConnectionList.Add(dbConnectKey, connInfo)
@@ -265,7 +296,7 @@ Namespace Data
         ''' <remarks></remarks>
         <EditorBrowsable(EditorBrowsableState.Advanced)>
         Protected Sub CloseTransactWithCommit()
-
+            CloseTransact(True)
         End Sub
 
         ''' <summary>
@@ -274,7 +305,39 @@ Namespace Data
         ''' <remarks></remarks>
         <EditorBrowsable(EditorBrowsableState.Advanced)>
         Protected Sub CloseTransactWithRollback()
+            CloseTransact(False)
+        End Sub
 
+        ''' <summary>
+        ''' Ends the transaction of every connection the framework opened itself in DbConnectionList
+        ''' and closes it; connections handed in by the caller stay as they are. The list is emptied
+        ''' so the keys can be connected again.
+        ''' </summary>
+        Private Sub CloseTransact(ByVal commit As Boolean)
+            Util.SystemInfoInNullCheck(Me.systemInfoIn)
+            SyncLock systemInfoIn
+                Try
+                    For Each connInfo As DbConnection In systemInfoIn.DbConnectionList.Values
+                        If connInfo.OwnsConnection Then
+                            If connInfo.Transaction IsNot Nothing Then
+                                If commit Then
+                                    connInfo.Transaction.Commit()
+                                Else
+                                    connInfo.Transaction.Rollback()
+                                End If
+                            End If
+                            connInfo.Command.Connection.Close()
+                        End If
+                    Next
+                    systemInfoIn.DbConnectionList.Clear()
+                    systemInfoIn.Connection = Nothing
+                    _backupConnection = Nothing
+                Catch ex As PgException
+                    Throw
+                Catch ex As Exception
+                    Throw HandleException(ex)
+                End Try
+            End SyncLock
         End Sub
 
     End Class

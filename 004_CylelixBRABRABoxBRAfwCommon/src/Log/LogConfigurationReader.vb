@@ -544,11 +544,30 @@ Namespace Log
     End Class
 
     Friend Class LoggerFactory
+        Private Shared logger As ILogger
+        Private Shared ReadOnly lockObject As New Object
+
         ' ロガーインスタンスの取得
+        ' The standard file logger is set up from the configuration on first use and shared by
+        ' every caller afterwards.
         Friend Shared Function GetILogger(systemInfoIn As SystemInfoIn,
                                            logMethodName As String) As ILogger
-
-            Return Nothing
+            SyncLock lockObject
+                If logger Is Nothing Then
+                    Dim newLogger As ILogger = New PgFileLogger
+                    newLogger.SetParameters(
+                        LogConfigurationReader.GetLogFileSizeConfiguration(logMethodName),
+                        LogConfigurationReader.GetLogBackupFileCountConfiguration(logMethodName),
+                        LogConfigurationReader.GetLogSeparateFilePathConfiguration(logMethodName),
+                        LogConfigurationReader.GetLogSeparateFileNameKeyConfiguration(logMethodName),
+                        LogConfigurationReader.GetLogCommonWarnErrorFatalFileNameConfiguration(logMethodName),
+                        LogConfigurationReader.GetLogCommonDebugInfoFileNameConfiguration(logMethodName),
+                        If(LogConfigurationReader.GetLogTraceConfiguration(),
+                           LogConfigurationReader.GetLogCommonTraceFileNameConfiguration(logMethodName), Nothing))
+                    logger = newLogger
+                End If
+                Return logger
+            End SyncLock
         End Function
     End Class
 

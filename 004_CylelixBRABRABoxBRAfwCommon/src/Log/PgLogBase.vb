@@ -1052,6 +1052,8 @@ Namespace Log
             '' 末尾”設定
             output.Append(logQuotCharacter)
 
+            LoggerFactory.GetILogger(systemInfoIn, logMethodName).LogCall(output.ToString(), systemInfoIn, logLevel)
+
         End Sub
 
 
@@ -1122,7 +1124,10 @@ Namespace Log
 
                 ' The last record is never followed by vbCrLf. Records that do not take this
                 ' branch are separated by vbCrLf.
-                If loopCount = messageList.Count - 1 OrElse (loopCount + 1 Mod ConstValue.NPG_LOG_BASE_APPEND_LOG_COUNT = 0) Then
+                If loopCount = messageList.Count - 1 OrElse ((loopCount + 1) Mod ConstValue.NPG_LOG_BASE_APPEND_LOG_COUNT = 0) Then
+
+                    ' Writes the records collected so far as one batch.
+                    LoggerFactory.GetILogger(systemInfoIn, logMethodName).LogCall(output.ToString(), systemInfoIn, logLevel)
 
                     '一行追加もしくは出力開始とほぼ同じタイミングで処理終了した
                     If loopCount <> messageList.Count - 1 Then

@@ -89,6 +89,9 @@ Public NotInheritable Class BRAMessage
             End SyncLock
         End Get
         Set(ByVal Value As Integer)
+            SyncLock lockObject
+                _successCount = Value
+            End SyncLock
         End Set
     End Property
 
@@ -143,7 +146,7 @@ Public NotInheritable Class BRAMessage
                 Dim keySet As SupportClass.SetSupport = New SupportClass.HashSetSupport(messageInfoMap.Keys)
                 keyEnumerator = keySet.GetEnumerator()
                 count = messageInfoMap.Count
-                idList = New String(count) {}
+                idList = New String(count - 1) {}
                 index = 0
                 While keyEnumerator.MoveNext()
                     idList(index) = CStr(keyEnumerator.Current)
@@ -783,6 +786,19 @@ Public NotInheritable Class BRAMessage
                 logger.WriteErrorLog2("DB接続中に例外が発生しました")
                 Throw New BRAInitializerException(510, response.SystemInfoOut.ErrorMessage)
             End If
+
+            ' Each row is laid out like a CSV row and goes through the same checks, so invalid
+            ' rows and IDs already loaded (from the CSV files with BOTH) are counted as errors.
+            Dim rows As MessageD_getListOut = CType(response.Data, MessageD_getListOut)
+            For i As Integer = 0 To rows.ID.Count - 1
+                Dim line As String() = makeLine(CStr(rows.ID(i)), CStr(rows.Category(i)), CStr(rows.Message(i)), CType(rows.AdditionalItems(i), String()))
+                If IsErrorLine(line) Is Nothing Then
+                    messageInfoMap(line(1)) = New BRAMessageInfo(line(1), line(2), line(3), GetAdditionalItems(line))
+                    SuccessCount += 1
+                Else
+                    _errorCount += 1
+                End If
+            Next
         Catch ex As BRAException
             Throw
         Catch be As BRABox.BRAfw.Common.PgSystemException

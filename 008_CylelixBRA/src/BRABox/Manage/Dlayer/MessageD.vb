@@ -44,9 +44,9 @@ Namespace BRABox.Manage.Dlayer
             Dim hitCount As Integer = 0
             systemInfoOut.HitCount = hitCount
             Try
-                ' With TransactCtrl set, ConnectDB opens a connection and Finally never restores
-                ' it. Otherwise the current connection is backed up here and restored in Finally,
-                ' so this check must stay paired with the one there.
+                ' With TransactCtrl set, ConnectDB opens a connection with a transaction and
+                ' Finally closes it. Otherwise the current connection is backed up here and
+                ' restored in Finally, so this check must stay paired with the one there.
                 If systemInfoIn.TransactCtrl Then
                     ' Open connection
                     ConnectDB(DBID)
@@ -62,8 +62,7 @@ Namespace BRABox.Manage.Dlayer
                 End If
 
 
-                ' This is only an initial capacity. The lists below are returned empty and
-                ' HitCount stays 0.
+                ' This is only an initial capacity; the lists grow with the rows read.
                 Dim maxItem As Integer = 100
 
 
@@ -85,6 +84,30 @@ Namespace BRABox.Manage.Dlayer
 
                 hitCount = 0
 
+                ' Table and column names come from the configuration; the query takes no values.
+                conn.Command.CommandText = "SELECT " & idColumn & " , " & categoryColumn & " , " & messageColumn & " " & itemParam & "FROM " & tableName
+                Using reader As IDataReader = conn.ExecuteDataReader()
+                    While reader.Read()
+                        id = ToText(reader(0))
+                        category = ToText(reader(1))
+                        message = ToText(reader(2))
+                        additionalItems = New String(additionalItemColumns.Length - 1) {}
+                        For i As Integer = 0 To additionalItemColumns.Length - 1
+                            additionalItems(i) = ToText(reader(3 + i))
+                        Next
+                        rv.ID.Add(id)
+                        rv.Category.Add(category)
+                        rv.Message.Add(message)
+                        rv.AdditionalItems.Add(additionalItems)
+                        hitCount += 1
+                    End While
+                End Using
+                systemInfoOut.HitCount = hitCount
+
+                If systemInfoIn.TransactCtrl Then
+                    CloseTransactWithCommit()
+                End If
+
                 WriteLogSystemInfoIn()
                 WriteLogSystemInfoOut(systemInfoOut)
 
@@ -101,13 +124,23 @@ Namespace BRABox.Manage.Dlayer
             Finally
 
                 ' Must mirror the check in the Try block, so only a connection saved by
-                ' BackupConnection is restored.
+                ' BackupConnection is restored; a connection opened here that an error left open
+                ' is rolled back and closed.
                 If Not systemInfoIn.TransactCtrl Then
                     ' Close connection
                     RestoreConnection()
+                Else
+                    CloseTransactWithRollback()
                 End If
                 WriteEndLog()
             End Try
+        End Function
+
+        ''' <summary>
+        ''' A database null becomes Nothing, any other value its text.
+        ''' </summary>
+        Private Shared Function ToText(value As Object) As String
+            Return If(Convert.IsDBNull(value), Nothing, Convert.ToString(value))
         End Function
 
         ''' <summary>

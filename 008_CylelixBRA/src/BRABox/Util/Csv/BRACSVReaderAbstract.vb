@@ -157,7 +157,7 @@ Namespace BRABox.Util.Csv
                     Loop
                 End If
 
-                Dim result(Me.list.Count) As String
+                Dim result(Me.list.Count - 1) As String
                 For i As Integer = 0 To CInt(Me.list.Count() - 1)
                     result(i) = CStr(Me.list.Item(i))
                 Next
