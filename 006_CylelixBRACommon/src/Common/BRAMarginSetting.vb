@@ -13,8 +13,8 @@ Namespace Common
         ''' <summary>
         ''' The logger is created on first use, not when the class loads.
         ''' </summary>
-        Private Shared ReadOnly _logger As New Lazy(Of BRALogger.BRALogger)(Function()
-                                                                                Return New BRALogger.BRALogger(
+        Private Shared ReadOnly _logger As New Lazy(Of BRALogger)(Function()
+                                                                                Return New BRALogger(
                                                                                 System.Reflection.MethodBase.GetCurrentMethod().DeclaringType.Name)
                                                                             End Function)
         ''' <summary>ファイルのフルパス</summary>
@@ -68,7 +68,7 @@ Namespace Common
             Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' The old file lives under a different user directory and uses a name from a constant,
             ' not FullPath.
-            Dim filePath As String = UserInfo.KnUserDirPath & "\SYS\CONF\" & BRACommonConst.NCJ_MARGINSETTINGXMLNAMEOLD
+            Dim filePath As String = UserInfo.KnUserDirPath & "\SYS\CONF\" & BRACommonConst.WELNERIO_MARGINSETTINGXMLNAMEOLD
             Dim settings As DataContractSerializer = New DataContractSerializer(GetType(MarginSettings))
             Dim myFileStream As FileStream = Nothing
             Try

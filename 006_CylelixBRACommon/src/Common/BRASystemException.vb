@@ -15,9 +15,13 @@ Public Class BRASystemException
         Me._messageArgs = args
     End Sub
 
-    Public Sub New(ByVal msgID As String, ByVal innerException As System.Exception, Optional ByVal args() As String = Nothing)
+    ''' <remarks>
+    ''' innerException is typed Object so that the common call New BRASystemException(code, Nothing)
+    ''' binds to the constructor above (String() is the more specific type), while (code, ex) binds here.
+    ''' </remarks>
+    Public Sub New(ByVal msgID As String, ByVal innerException As Object, Optional ByVal args() As String = Nothing)
         ' The base message is an empty string here, unlike the other constructor.
-        MyBase.New("", innerException)
+        MyBase.New("", TryCast(innerException, System.Exception))
         Me._messageId = msgID
         Me._messageArgs = args
     End Sub

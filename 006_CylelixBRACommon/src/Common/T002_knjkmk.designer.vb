@@ -569,6 +569,21 @@ Public Class T002_knjkmk
         End Set
     End Property
     
+    ''' <summary>
+    ''' 減価償却資産 (T114_gnkssn) of this account: joined on Kmk_cd and Hj_kmk_cd, the columns both tables have.
+    ''' </summary>
+    Private _T114_gnkssn As New Global.System.Data.Linq.EntitySet(Of T114_gnkssn)
+
+    <Global.System.Data.Linq.Mapping.AssociationAttribute(Storage:="_T114_gnkssn", ThisKey:="Kmk_cd,Hj_kmk_cd", OtherKey:="Kmk_cd,Hj_kmk_cd")>  _
+    Public Property T114_gnkssn() As Global.System.Data.Linq.EntitySet(Of T114_gnkssn)
+        Get
+            Return Me._T114_gnkssn
+        End Get
+        Set
+            Me._T114_gnkssn.Assign(value)
+        End Set
+    End Property
+    
     Public Event PropertyChanging As Global.System.ComponentModel.PropertyChangingEventHandler Implements Global.System.ComponentModel.INotifyPropertyChanging.PropertyChanging
     
     Public Event PropertyChanged As Global.System.ComponentModel.PropertyChangedEventHandler Implements Global.System.ComponentModel.INotifyPropertyChanged.PropertyChanged

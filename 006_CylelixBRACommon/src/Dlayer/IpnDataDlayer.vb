@@ -66,7 +66,7 @@ Namespace Dlayer
                 result.T308_ipnkshhead = T308_ipnkshhead
                 Return result
 
-            Catch recordEx As BRARecordNotFoundException
+            Catch recordEx As BRABox.Common.BRARecordNotFoundException
                 ' A record-not-found exception reaches the caller as it is, with no error log.
                 ' Every other failure is logged and replaced below.
                 Throw recordEx

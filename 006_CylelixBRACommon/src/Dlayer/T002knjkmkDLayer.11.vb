@@ -21,7 +21,7 @@ Partial Public Class T002knjkmkDLayer
 
         Try
             Dim queryResult As List(Of T002_knjkmk)
-            _logger.WriteInfoLog(Method, C_LOG_START)
+            _logger.WriteInfoLog(Method, LoggerConst.METHOD_START)
             ' A row is kept only if both Kmk_cd and Hj_kmk_cd differ from the input. The input
             ' Hj_kmk_cd is left-padded to three characters first, e.g. "5" becomes "  5".
             Using db As New BRADataContext(DBConnection.GetConnection)
@@ -29,9 +29,7 @@ Partial Public Class T002knjkmkDLayer
                 'SELECT句
                 Dim q = From knjkmk In db.T002_knjkmk _
                         From gnkssn In knjkmk.T114_gnkssn _
-                        Where knjkmk.Kmk_main_cd = gnkssn.Kmk_main_cd _
-                              And knjkmk.Kmk_sub_cd = gnkssn.Kmk_sub_cd _
-                              And knjkmk.Kmk_cd = gnkssn.Kmk_cd _
+                        Where knjkmk.Kmk_cd = gnkssn.Kmk_cd _
                               And knjkmk.Hj_kmk_cd = gnkssn.Hj_kmk_cd _
                               And knjkmk.Kmk_cd <> inParam.Kmk_cd _
                               And knjkmk.Hj_kmk_cd <> inParam.Hj_kmk_cd.PadLeft(3) _
@@ -56,7 +54,7 @@ Partial Public Class T002knjkmkDLayer
             ' log.
             Throw New BRASystemException("ZZM499E")
         Finally
-            _logger.WriteInfoLog(Method, C_LOG_END)
+            _logger.WriteInfoLog(Method, LoggerConst.METHOD_END)
         End Try
 
     End Function

@@ -91,7 +91,7 @@ Namespace Dlayer
                 'DBコンテキストの生成
                 Using ctx As New Common.BRADataContext(Common.DBConnection.GetConnection())
 
-                    result = (From knjkmk In ctx.T002_knjkmk _
+                    result = (From knjkmk In ctx.T002_knjkmk.AsEnumerable() _
                               Where condition.Invoke(knjkmk) _
                               Order By knjkmk.Kmk_cd _
                               Select knjkmk).ToList

@@ -15,7 +15,7 @@ Partial Public Class T002knjkmkDLayer
             _logger.WriteInfoLog(callingMethod, "METHOD_START")
 
             'DBコネクションの取得
-            Dim dbConnection As BRADataContext = New BRADataContext(DBConnection.GetConnection())
+            Dim dbConnection As BRADataContext = New BRADataContext(Common.DBConnection.GetConnection())
 
             '科目マスタを取得する
             outParam.T002_knjkmklist = (From knjkmk In dbConnection.T002_knjkmk
@@ -52,7 +52,7 @@ Partial Public Class T002knjkmkDLayer
             _logger.WriteInfoLog(callingMethod, "METHOD_START")
 
             'DBコネクションの取得
-            Dim dbConnection As BRADataContext = New BRADataContext(DBConnection.GetConnection())
+            Dim dbConnection As BRADataContext = New BRADataContext(Common.DBConnection.GetConnection())
 
             '科目マスタを取得する
             outParam.T002_knjkmklist = (From knjkmk In dbConnection.T002_knjkmk
@@ -87,7 +87,7 @@ Partial Public Class T002knjkmkDLayer
             _logger.WriteInfoLog(callingMethod, "METHOD_START")
 
             'DBコネクションの取得
-            Dim dbConnection As BRADataContext = New BRADataContext(DBConnection.GetConnection())
+            Dim dbConnection As BRADataContext = New BRADataContext(Common.DBConnection.GetConnection())
 
             '科目マスタを取得する
             outParam.T002_knjkmk = (From knjkmk In dbConnection.T002_knjkmk

@@ -1,4 +1,3 @@
-Imports System.Data.Common
 Imports System.Data.Linq
 Imports System.Reflection
 Imports Cylelix.BRA.Common.Common

@@ -82,7 +82,7 @@ Public Class T010swksysskjDLayer
 
                 ' Every record goes through the caller's condition, and the matches are returned
                 ' in ascending Sysskj_date order.
-                Return ctx.T010_swksysskj _
+                Return ctx.T010_swksysskj.AsEnumerable() _
                           .Select(Function(swksysskj) swksysskj) _
                           .Where(Function(swksysskj) condition(swksysskj)) _
                           .OrderBy(Function(swksysskj) swksysskj.Sysskj_date) _

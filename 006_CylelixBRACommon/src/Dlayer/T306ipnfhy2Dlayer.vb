@@ -6,7 +6,6 @@ Imports System.Data.Linq
 Imports Cylelix.BRA.Common.Common
 Imports Cylelix.BRA.Common.Common.Bean
 Imports System.Data.SQLite
-Imports System.Data.Common
 
 
 Namespace Dlayer

@@ -1,4 +1,3 @@
-Imports System.Data.Common
 Imports System.Reflection
 Imports Cylelix.BRA.Common.Common
 Imports Cylelix.BRA.Common.Common.Bean

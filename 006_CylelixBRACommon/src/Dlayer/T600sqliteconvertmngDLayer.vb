@@ -201,7 +201,7 @@ Public Class T600sqliteconvertmngDLayer
             ' The list is built before the method returns, so callers do not need the context.
             ' Rows come sorted by File_mei ascending, and an empty table gives an empty list
             ' rather than Nothing.
-            Dim idxs As Generic.List(Of T600_sqlite_convert_mng) = (From idx In db.T600_sqlite_convert_mng Order By idx.File_mei Ascending Select idx).ToList()
+            Dim idxs As List(Of T600_sqlite_convert_mng) = (From idx In db.T600_sqlite_convert_mng Order By idx.File_mei Ascending Select idx).ToList()
             outParam.T600_sqlite_convert_mnglist = idxs
 
             Return outParam

@@ -310,7 +310,7 @@ Namespace Dlayer
                     tableCountDLayer_st.type = TryCast(dbReader("type"), String)
                     tableCountDLayer_st.name = TryCast(dbReader("name"), String)
                     tableCountDLayer_st.tbl_name = TryCast(dbReader("tbl_name"), String)
-                    tableCountDLayer_st.rootpage = TryCast(dbReader("rootpage"), String)
+                    tableCountDLayer_st.rootpage = Convert.ToString(dbReader("rootpage"))
                     ' sql is NULL for indexes that SQLite creates automatically, so it comes back
                     ' as Nothing for them.
                     tableCountDLayer_st.sql = TryCast(dbReader("sql"), String)

@@ -60,7 +60,8 @@ Public Class BRAExceptionHandler
 
     ''' <summary>
     ''' Opens one level above the common documents folder, then
-    ''' BlueReturnA\LOG\WarnErrorFatalLog.csv. GetFullPath resolves the "..".
+    ''' BlueReturnA\LOG\TjrWarnErrorFatalLog.csv, the error log BRALogger.AddLogConfig is given.
+    ''' GetFullPath resolves the "..".
     ''' </summary>
     Public Shared Sub openErrorLog()
 
@@ -68,7 +69,7 @@ Public Class BRAExceptionHandler
         result = System.IO.Path.Combine(result, "..")
         result = System.IO.Path.Combine(result, "BlueReturnA")
         result = System.IO.Path.Combine(result, "LOG")
-        result = System.IO.Path.Combine(result, "WarnErrorFatalLog.csv")
+        result = System.IO.Path.Combine(result, "TjrWarnErrorFatalLog.csv")
 
         result = System.IO.Path.GetFullPath(result)
 

@@ -57,5 +57,16 @@ Public Class BusinessCommonPLayer
 
     End Function
 
+    ''' <summary>
+    ''' 画面上部の表示文字列をUserInfoに設定する (the base forms show UserInfo.KhnjhViewArea1/2)
+    ''' </summary>
+    ''' <remarks>Line 1: owner, business code and fiscal year. Line 2: office name and tax label.</remarks>
+    Public Shared Sub SetKhnjhViewArea(ByVal KhnjhTbl As Common.T000_khnjh,
+                                       ByVal CdTbl As List(Of Common.T006_cd))
+        Dim arrData As String() = GetKhnjhViewArea(KhnjhTbl, CdTbl)
+        UserInfo.KhnjhViewArea1 = arrData(0) & " " & arrData(1)
+        UserInfo.KhnjhViewArea2 = arrData(2) & arrData(3)
+    End Sub
+
 End Class
 End Namespace

@@ -570,13 +570,14 @@ Public Class KeyWordKmkDialogForm
 
                 Else
                     ' それ以外
-                    Dim IsMother = Not CType(targetKnjKmk.Hj_kmk_umu_kbn, Integer?) = 1
+                    ' A NULL Hj_kmk_umu_kbn counts as no sub-accounts.
+                    Dim IsMother = CType(targetKnjKmk.Hj_kmk_umu_kbn, Integer?).GetValueOrDefault() <> 1
                     If Not IsMother Then
                         Continue For
                     End If
 
                     ' A blank Kmk_cd also leaves the row out.
-                    If Not String.Equals(targetKnjKmk.Kmk_cd, "   ") AndAlso IsMother.HasValue Then
+                    If Not String.Equals(targetKnjKmk.Kmk_cd, "   ") Then
                         sbKnjKmk.Append("　")
                         sbKnjKmk.Append(targetKnjKmk.Kmk_cd)
                         sbKnjKmk.Append(" ")

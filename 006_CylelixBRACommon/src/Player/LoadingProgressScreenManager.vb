@@ -16,15 +16,10 @@ Public Class LoadingProgressScreenManager
     Private _loadingctsAlign As Drawing.ContentAlignment?
 
     ''' <summary>
-    ''' The worker disposes this form and sets the field to Nothing when it ends.
+    ''' Made anew by each ShowLoadingScreen; the worker disposes it and sets the field to Nothing
+    ''' when it ends.
     ''' </summary>
-    Private _loadingProgressForm As LoadingProgressForm = New LoadingProgressForm
-
-    <DllImport("USER32.DLL", CharSet:=CharSet.Auto)> _
-    Private Shared Function SetParent( _
-        ByVal hWndChild As IntPtr, _
-        ByVal hWndNewParent As IntPtr) As IntPtr
-    End Function
+    Private _loadingProgressForm As LoadingProgressForm
 
     Public Sub New(ByVal form As Form)
         _threadStop = True
@@ -42,9 +37,10 @@ Public Class LoadingProgressScreenManager
         Dim _loadingFormLeft As Integer = (_targetForm.ClientRectangle.Width - _loadingFormWidth) / 2
 
         Try
-            ' Parents the panel before Show, so SetBounds places it inside the target's client
-            ' area.
-            SetParent(_loadingProgressForm.Handle, _targetHandle)
+            ' The framework's owner relation keeps the panel over the target; the client-area
+            ' position is turned into screen coordinates for SetBounds.
+            _loadingProgressForm.Owner = _targetForm
+            Dim location As Point = _targetForm.PointToScreen(New Point(_loadingFormLeft, _loadingFormTop))
 
             _loadingProgressForm.LoadingMessage = _loadingmsg
             If _loadingmsgAlign.HasValue Then
@@ -53,12 +49,12 @@ Public Class LoadingProgressScreenManager
 
             _loadingProgressForm.LoadingContents = _loadingcts
             If _loadingctsAlign.HasValue Then
-                _loadingProgressForm.TextAlignment = _loadingctsAlign.Value
+                _loadingProgressForm.TxContents.TextAlign = _loadingctsAlign.Value
             End If
 
             _loadingProgressForm.StartPosition = FormStartPosition.Manual
 
-            _loadingProgressForm.SetBounds(_loadingFormLeft, _loadingFormTop, _loadingFormWidth, _loadingFormHeight)
+            _loadingProgressForm.SetBounds(location.X, location.Y, _loadingFormWidth, _loadingFormHeight)
 
             _loadingProgressForm.Show()
 
@@ -93,6 +89,7 @@ Public Class LoadingProgressScreenManager
         _loadingmsgAlign = align
         _loadingcts = cts
         _loadingctsAlign = cts_align
+        _loadingProgressForm = New LoadingProgressForm
 
         Dim _thread As System.Threading.Thread = New System.Threading.Thread(AddressOf threadWorker)
         _thread.IsBackground = True

@@ -13,12 +13,6 @@ Public Class LoadingScreenManager
     Private _loadingmsg As String
     Private _loadingmsgAlign As Drawing.ContentAlignment?
 
-    <DllImport("USER32.DLL", CharSet:=CharSet.Auto)> _
-    Private Shared Function SetParent( _
-        ByVal hWndChild As IntPtr, _
-        ByVal hWndNewParent As IntPtr) As IntPtr
-    End Function
-
     Public Sub New(ByVal form As Form)
         _threadStop = True
         _threadStart = False
@@ -37,9 +31,10 @@ Public Class LoadingScreenManager
         Dim _loadingFormLeft As Integer = (_targetForm.ClientRectangle.Width - _loadingFormWidth) / 2
 
         Try
-            ' Parenting first makes the SetBounds coordinates relative to the target's client
-            ' area.
-            SetParent(_loadingForm.Handle, _targetHandle)
+            ' The framework's owner relation keeps the panel over the target; the client-area
+            ' position is turned into screen coordinates for SetBounds.
+            _loadingForm.Owner = _targetForm
+            Dim location As Point = _targetForm.PointToScreen(New Point(_loadingFormLeft, _loadingFormTop))
 
             _loadingForm.LoadingMessage = _loadingmsg
             If _loadingmsgAlign.HasValue Then
@@ -48,7 +43,7 @@ Public Class LoadingScreenManager
 
             _loadingForm.StartPosition = FormStartPosition.Manual
 
-            _loadingForm.SetBounds(_loadingFormLeft, _loadingFormTop, _loadingFormWidth, _loadingFormHeight)
+            _loadingForm.SetBounds(location.X, location.Y, _loadingFormWidth, _loadingFormHeight)
 
             _loadingForm.Show()
 

@@ -612,11 +612,14 @@ Public NotInheritable Class BRADateUtil
 
         Select Case form
 
-            Case "d", "dd"
-                ' Both "d" and "dd" return an unpadded number, and "M"/"MM" behave the same way.
+            Case "d"
                 FormatBase = data.Day
-            Case "M", "MM"
+            Case "dd"
+                FormatBase = data.Day.ToString.PadLeft(2, "0")
+            Case "M"
                 FormatBase = data.Month
+            Case "MM"
+                FormatBase = data.Month.ToString.PadLeft(2, "0")
             Case "ggjjMMdd"
                 Dim S As New StringBuilder
                 S.Append(eraCode)
@@ -632,12 +635,12 @@ Public NotInheritable Class BRADateUtil
                 FormatBase = (data.Year - startYear + 1).ToString()
             Case "gjjMM"
                 FormatBase = eraSymbol & (data.Year - startYear + 1).ToString.PadLeft(2, "0") & data.Month.ToString.PadLeft(2, "0")
-            Case "yyyy/M/d"
+            Case "yyyy/M/d", "yyyy/MM/dd"
                 Dim S As New StringBuilder
                 S.Append(data.Year)
                 S.Append("/")
-                ' Month and day are zero-padded despite the format name, so the output looks like
-                ' "2021/03/05".
+                ' Month and day are zero-padded for "yyyy/M/d" too, so the output looks like
+                ' "2021/03/05" and such strings compare in date order.
                 S.Append(data.Month.ToString.PadLeft(2, "0"))
                 S.Append("/")
                 S.Append(data.Day.ToString.PadLeft(2, "0"))

@@ -190,15 +190,16 @@ Namespace Player.BaseForm
             ' closeLoadingScreen's wait always ends.
             Try
 
-                '読込画面を対象画面に移動
-                SetParent(loadingfrm.Handle, _targetHandle)
+                '読込画面を対象画面に移動 (the framework's owner relation keeps it over the target)
+                loadingfrm.Owner = _targetForm
                 '読込中のメッセージ（タイトル）を表示
                 loadingfrm.LoadingMessage = _loadingmsg
                 '位置を指定
                 loadingfrm.StartPosition = FormStartPosition.Manual
 
-                '読込中画面の設置
-                loadingfrm.SetBounds(_left, _top, _width, _height)
+                '読込中画面の設置 (an owned window is placed in screen coordinates)
+                Dim location As Point = _targetForm.PointToScreen(New Point(_left, _top))
+                loadingfrm.SetBounds(location.X, location.Y, _width, _height)
                 loadingfrm.Show()
                 ' Repaints until closeLoadingScreen clears ThreadStart.
                 Do While ThreadStart
@@ -263,15 +264,6 @@ Namespace Player.BaseForm
         Private _targetForm As Form
         Private _targetHandle As IntPtr
         Private _loadingmsg As String
-
-        ''' <summary>
-        '''読込中のフォームハンドルに対する外部関数利用宣言
-        ''' </summary>
-        ''' <param name="hWndChild"></param>
-        ''' <param name="hWndNewParent"></param>
-        ''' <returns></returns>
-        ''' <remarks></remarks>
-        Private Declare Auto Function SetParent Lib "USER32.DLL" (ByVal hWndChild As IntPtr, ByVal hWndNewParent As IntPtr) As IntPtr
 
         ''' <summary>
         '''読込中画面の状態を終了に変更し、制御を復帰する関数

@@ -56,7 +56,7 @@ Namespace Player.BaseForm
 			_imeModeSetteing.TextBoxAddEnterEventHandler(Me)
 
 			'画面、コントロールのサイズ調整
-			AdjustWindowByDPI(Me)
+			BRACommonPlayer.AdjustWindowByDPI(Me)
 		End Sub
 
 #Region "EventHandler"
@@ -268,13 +268,14 @@ Namespace Player.BaseForm
 			' Any exception ends the overlay; Finally still runs, so a waiting close call is
 			' released.
 			Try
-				' 親フォームを登録
-				SetParent(loadingwindow.Handle, _targetHandle)
+				' 親フォームを登録 (the framework's owner relation keeps it over the target)
+				loadingwindow.Owner = _targetForm
 				' ロード
 				loadingwindow.LoadingMessage = _loadingmsg
 				' フォーム座標開始（0，0）左上隅から
 				loadingwindow.StartPosition = FormStartPosition.Manual
-				loadingwindow.SetBounds(LoadingFormStartPositionX, LoadingFormStartPositionY, loadingFormWidth, loadingFormHeight)
+				Dim location As Point = _targetForm.PointToScreen(New Point(LoadingFormStartPositionX, LoadingFormStartPositionY))
+				loadingwindow.SetBounds(location.X, location.Y, loadingFormWidth, loadingFormHeight)
 				loadingwindow.Show()
 
 				' Spins on the worker thread until closeLoadingScreen clears ThreadStart.
@@ -303,8 +304,6 @@ Namespace Player.BaseForm
 		Private _targetHandle As IntPtr
 
 		Private _loadingmsg As String
-
-		Private Declare Auto Function SetParent Lib "USER32.DLL" (ByVal hWndChild As IntPtr, ByVal hWndNewParent As IntPtr) As IntPtr
 
 		'スレッド処理が完了したかどうかを制御するフラグ
 		'閉じられた場合、ThreadStartはtrue（開始された）、ThreadStopはtrue（終了した）になります

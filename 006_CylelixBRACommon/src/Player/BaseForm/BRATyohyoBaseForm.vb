@@ -339,9 +339,6 @@ Public Class BRATyohyoBaseForm
   ''' <summary>操作対象のハンドラ</summary>
   Private _targetHandle As IntPtr
 
-  ''' <summary>制御対象のフォームの子フォームにする</summary>
-  Private Declare Auto Function SetParent Lib "USER32.DLL" (ByVal hWndChild As IntPtr, ByVal hWndNewParent As IntPtr) As IntPtr
-
   ''' <summary> ローディング画面に表示する文字 </summary>
   Dim _loadingmsg As String
 
@@ -358,7 +355,8 @@ Public Class BRATyohyoBaseForm
         Try
 
             ' 親フォームに子ウィンドウにする ※MDI子フォームの場合には強制的に表示・サイズ指定できないため
-            SetParent(f.Handle, _targetHandle)
+            ' (the framework's owner relation keeps it over the target)
+            f.Owner = _targetForm
 
             ' ローディングメッセージをフォームに渡す
             f.LoadingMessage = _loadingmsg
@@ -367,7 +365,8 @@ Public Class BRATyohyoBaseForm
             f.StartPosition = FormStartPosition.Manual
 
             ' ウィンドウの「位置・サイズ」を現在の画面解像度&Dpi(zoom)で採り直してから調整
-            f.SetBounds(left, top, width, height)
+            Dim location As Point = _targetForm.PointToScreen(New Point(left, top))
+            f.SetBounds(location.X, location.Y, width, height)
 
             ' 表示
             f.Show()
