@@ -27,7 +27,7 @@ Partial Class LoadingForm
         Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label1.Location = New System.Drawing.Point(0, 87)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(234, 30)
+        Me.Label1.Size = New System.Drawing.Size(234, 32)
         Me.Label1.TabIndex = 1
         Me.Label1.Text = "ただいま、処理を行っています。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "しばらくお待ちください。"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.TopCenter

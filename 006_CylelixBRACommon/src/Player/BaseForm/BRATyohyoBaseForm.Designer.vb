@@ -348,10 +348,10 @@ Partial Class BRATyohyoBaseForm
     Me.LblKhJhU.AutoSize = True
     Me.LblKhJhU.BackColor = System.Drawing.Color.White
     Me.LblKhJhU.Location = New System.Drawing.Point(303, 11)
-    Me.LblKhJhU.MaximumSize = New System.Drawing.Size(215, 12)
-    Me.LblKhJhU.MinimumSize = New System.Drawing.Size(215, 12)
+    Me.LblKhJhU.MaximumSize = New System.Drawing.Size(215, 13)
+    Me.LblKhJhU.MinimumSize = New System.Drawing.Size(215, 13)
     Me.LblKhJhU.Name = "LblKhJhU"
-    Me.LblKhJhU.Size = New System.Drawing.Size(215, 12)
+    Me.LblKhJhU.Size = New System.Drawing.Size(215, 13)
     Me.LblKhJhU.TabIndex = 8
     Me.LblKhJhU.Text = "_"
     '
@@ -361,10 +361,10 @@ Partial Class BRATyohyoBaseForm
     Me.LblKhJhD.AutoSize = True
     Me.LblKhJhD.BackColor = System.Drawing.Color.White
     Me.LblKhJhD.Location = New System.Drawing.Point(303, 24)
-    Me.LblKhJhD.MaximumSize = New System.Drawing.Size(215, 12)
-    Me.LblKhJhD.MinimumSize = New System.Drawing.Size(215, 12)
+    Me.LblKhJhD.MaximumSize = New System.Drawing.Size(215, 13)
+    Me.LblKhJhD.MinimumSize = New System.Drawing.Size(215, 13)
     Me.LblKhJhD.Name = "LblKhJhD"
-    Me.LblKhJhD.Size = New System.Drawing.Size(215, 12)
+    Me.LblKhJhD.Size = New System.Drawing.Size(215, 13)
     Me.LblKhJhD.TabIndex = 9
     Me.LblKhJhD.Text = "_"
     '
