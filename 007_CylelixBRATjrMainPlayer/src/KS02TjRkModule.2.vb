@@ -18,7 +18,7 @@ Partial Public Module KS02TjRkModule
     Private Sub GetKsSkData()
         Dim loginfo As String = MethodBase.GetCurrentMethod().Name
         Try
-            _logger.WriteInfoLog(loginfo, BRAKeys.METHOD_START, Nothing, Nothing)
+            _logger.WriteInfoLog(loginfo, "METHOD_START", Nothing, Nothing)
 
             'インスタンス化
             Dim ks02flayer As New KS02FLayer
@@ -192,8 +192,8 @@ Partial Public Module KS02TjRkModule
                     _t305ipnsnk = ks02flayer.SearchT305ipnsnk(_t000khnjh.Kaik_nend, "SYSTEM")
                     '■消費税の確定申告 2-5-1-0.様式
                     _t352_shohizei_ippan_shinkokusho_dai2hyo = ks02flayer.SearchT352ipnsnk
-                    '消費税経過措置経過有無の検索
-                    If ks02flayer.SearchT362shohizeiOldtaxrateTransactionExistenseIppan().Torihiki_umu = True Then
+                    '消費税経過措置経過有無の検索 (no T362 row: no old-rate transactions, as an unset flag)
+                    If ks02flayer.SearchT362shohizeiOldtaxrateTransactionExistenseIppan()?.Torihiki_umu = True Then
 
                         '■別表1-1_様式・別表2-1_様式
                         '■消費税の確定申告   別表1-1
@@ -229,7 +229,7 @@ Partial Public Module KS02TjRkModule
                     _t379_shzsnkst = ks02flayer.SearchT379shzsnkst
 
                     '消費税経過措置経過有無の検索
-                    If ks02flayer.SearchT362shohizeiOldtaxrateTransactionExistenseKani().Torihiki_umu = True Then
+                    If ks02flayer.SearchT362shohizeiOldtaxrateTransactionExistenseKani()?.Torihiki_umu = True Then
 
                         '■消費税の確定申告 4-1_様式データ_事業区分なし・簡易課税用付表 4-1_様式
                         '■消費税の確定申告 4-1_様式データ_事業区分なし_簡易課税用経過控除用・簡易課税用付表 4-1_様式_経過控除用
@@ -278,7 +278,7 @@ Partial Public Module KS02TjRkModule
                     _t379_shzsnkst = ks02flayer.SearchT379shzsnkst
 
                     '消費税経過措置経過有無の検索
-                    If ks02flayer.SearchT362shohizeiOldtaxrateTransactionExistenseKani().Torihiki_umu = True Then
+                    If ks02flayer.SearchT362shohizeiOldtaxrateTransactionExistenseKani()?.Torihiki_umu = True Then
 
                         '■消費税の確定申告 4-1_様式データ_事業区分なし・簡易課税用付表 4-1_様式
                         '■消費税の確定申告 4-1_様式データ_事業区分なし_簡易課税用経過控除用・簡易課税用付表 4-1_様式_経過控除用
@@ -330,7 +330,7 @@ Partial Public Module KS02TjRkModule
             ' METHOD_END when a search fails.
             Throw
         Finally
-            _logger.WriteInfoLog(loginfo, BRAKeys.METHOD_END, Nothing, Nothing)
+            _logger.WriteInfoLog(loginfo, "METHOD_END", Nothing, Nothing)
         End Try
     End Sub
 
@@ -341,7 +341,7 @@ Partial Public Module KS02TjRkModule
         Dim loginfo As String = MethodBase.GetCurrentMethod().Name
 
         Try
-            _logger.WriteInfoLog(loginfo, BRAKeys.METHOD_START, Nothing, Nothing)
+            _logger.WriteInfoLog(loginfo, "METHOD_START", Nothing, Nothing)
 
 
             ' The relative path is resolved against the process's current directory, not the
@@ -384,7 +384,7 @@ Partial Public Module KS02TjRkModule
             '例外をスロー
             Throw
         Finally
-            _logger.WriteInfoLog(loginfo, BRAKeys.METHOD_END, Nothing, Nothing)
+            _logger.WriteInfoLog(loginfo, "METHOD_END", Nothing, Nothing)
         End Try
 
     End Function
@@ -396,7 +396,7 @@ Partial Public Module KS02TjRkModule
     Private Sub SetEleSystemValue(ByRef xElement As XElement)
         Dim loginfo As String = MethodBase.GetCurrentMethod().Name
         Try
-            _logger.WriteInfoLog(loginfo, BRAKeys.METHOD_START, Nothing, Nothing)
+            _logger.WriteInfoLog(loginfo, "METHOD_START", Nothing, Nothing)
             ' The PARAM list is taken once, and the loops below update those same element objects.
             Dim addInfos = xElement.Elements("ADDINFO").Elements("PARAM").ToList()
             SetSingleElementValue(xElement, "FILEVERSION", 1, "1.0.0", "WORD")
@@ -407,9 +407,8 @@ Partial Public Module KS02TjRkModule
                 ' A PARAM is matched on its first attribute only, so the name must be the first
                 ' attribute. A PARAM with no attributes makes FirstAttribute Nothing and throws.
                 If addInfos(i).FirstAttribute.Value = "RENDO_IDKEY" Then
-                    Dim xElement1 = xElement.Element("ADDINFO")
                     ' This runs once for each RENDO_IDKEY entry found.
-                    SetSingleElementValue(xElement1, "PARAM", 1, "CYLELIX", "WORD")
+                    SetDirectElementValue(addInfos(i), 1, "CYLELIX", "WORD")
                 End If
             Next
             mac = getMacAddress()
@@ -453,7 +452,7 @@ Partial Public Module KS02TjRkModule
             '例外をスロー
             Throw
         Finally
-            _logger.WriteInfoLog(loginfo, BRAKeys.METHOD_END, Nothing, Nothing)
+            _logger.WriteInfoLog(loginfo, "METHOD_END", Nothing, Nothing)
         End Try
     End Sub
 

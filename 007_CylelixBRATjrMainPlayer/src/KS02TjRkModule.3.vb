@@ -116,22 +116,22 @@ Partial Public Module KS02TjRkModule
                 For loop4 As Integer = 0 To Dataeleiny.Count - 1
                     If Dataeleiny(loop4).FirstAttribute.Value = "SYOTOKU" Then '<DATA DATA_ID="SYOTOKU">
                         '状態
-                        Dim rinataiEle = xElement.Element("DATA")
+                        Dim rinataiEle = Dataeleiny(loop4)
                         SetSingleElementValue(rinataiEle, "STATUS", 0, "0", "WORD")
                         '納税者(private) 
-                        rinataiEle = xElement.Element("DATA")
+                        rinataiEle = Dataeleiny(loop4)
                         SetSingleElementValue(rinataiEle, "NOZEISHA_ID", 0, _userIdentify, "NUMBER")
                         '納税者氏名:法人名
-                        rinataiEle = xElement.Element("DATA")
+                        rinataiEle = Dataeleiny(loop4)
                         SetSingleElementValue(rinataiEle, "NOZEISHA_NM", 0, _t000khnjh.Jgynusi_mei, "WORD")
                         '納税者氏名かな:法人名（フリガナ）
-                        rinataiEle = xElement.Element("DATA")
+                        rinataiEle = Dataeleiny(loop4)
                         SetSingleElementValue(rinataiEle, "NOZEISHA_NM_KN", 0, _t000khnjh.Jgynusi_kana, "WORD")
                         '納税者住所: 所在地表示
-                        rinataiEle = xElement.Element("DATA")
+                        rinataiEle = Dataeleiny(loop4)
                         SetSingleElementValue(rinataiEle, "NOZEISHA_ADR", 0, Nozeisyajyusyo, "WORD")
                         '税務署名:
-                        rinataiEle = xElement.Element("DATA")
+                        rinataiEle = Dataeleiny(loop4)
                         SetSingleElementValue(rinataiEle, "ZEIMUSHO_NM", 0, Nozeishazeinusimei, "WORD")
                     End If
                 Next

@@ -20,7 +20,7 @@ Partial Public Module KS02TjRkModule
     ''' <param name="nodeValue"></param>
     ''' <param name="nodeType"></param>
     ''' <remarks></remarks>
-    Private Sub SetSingleElementValue(ByRef xElement As XElement, nodeName As String, minKaisu As Short, nodeValue As Object, Optional nodeType As String = "-")
+    Private Sub SetSingleElementValue(ByRef xElement As XElement, nodeName As String, Optional minKaisu As Short = 0, Optional nodeValue As Object = Nothing, Optional nodeType As String = "-")
         Dim element = xElement.Element(nodeName)
 
         SetDirectElementValue(element, minKaisu, nodeValue, nodeType)
@@ -157,6 +157,7 @@ Partial Public Module KS02TjRkModule
             _logger.WriteInfoLog(funcName, "METHOD_START")
 
             _ks05Form = New KS05Form()
+            AddHandler _ks05Form.Shown, Sub() _ks05Shown.Set()
 
             sb.Append("連携プログラム  ")
             sb.Append("(")
@@ -184,7 +185,8 @@ Partial Public Module KS02TjRkModule
         Try
             _logger.WriteInfoLog(funcName, "METHOD_START")
             If _ks05Form IsNot Nothing Then
-                _ks05Form.TopMost = True
+                ' The form belongs to the status window thread; other threads go through Invoke.
+                If _ks05Form.InvokeRequired Then _ks05Form.Invoke(Sub() _ks05Form.TopMost = True) Else _ks05Form.TopMost = True
             End If
 
             KS05Form._frequency = 0

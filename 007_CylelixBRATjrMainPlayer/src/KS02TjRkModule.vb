@@ -17,6 +17,8 @@ Imports Cylelix.BRA.TjrMain.TjrExtension
 
 Partial Public Module KS02TjRkModule
     Private _ks05Form As KS05Form
+    ' Set by the status window thread once KS05Form is on screen; Main reaches the form only after that.
+    Private ReadOnly _ks05Shown As New ManualResetEvent(False)
     Private _currentVer As String
     Private _logger As BRALogger
     Private illList As List(Of String) = New List(Of String) From {"0x007F"}
@@ -147,6 +149,9 @@ Partial Public Module KS02TjRkModule
 
             'KS05FormのUI表示用のスレッドを起動
             Dim uiThread As Thread = New Thread(AddressOf StartKS05)
+            uiThread.SetApartmentState(ApartmentState.STA)
+            ' The run ends with Main, whatever state the status window is left in.
+            uiThread.IsBackground = True
 
             ' Outside a ClickOnce deployment no arguments are read and the UI thread never starts.
             ' Main only logs and exits.
@@ -168,6 +173,7 @@ Partial Public Module KS02TjRkModule
                 _currentVer = ad.CurrentVersion.ToString
                 'KS05Formのスレッドを開始
                 uiThread.Start()
+                _ks05Shown.WaitOne()
 
                 'アップデートをチェックし、必要であればアップデートを実行します。
                 ad = System.Deployment.Application.ApplicationDeployment.CurrentDeployment
@@ -434,17 +440,17 @@ Partial Public Module KS02TjRkModule
                     Dim cryptkind As TjCryptLib.TJCRYPT_TYPE = If(String.IsNullOrEmpty(_Password), TjCryptLib.TJCRYPT_TYPE.DEFAULT, TjCryptLib.TJCRYPT_TYPE.PASSWORD)
                     Dim err As TjCryptLib.TJCRYPT_ERROR = TjCryptLib.TjCryptEncryptMemToFile(TjrEncrpteData, CUInt(TjrEncrpteData.Length), sdfd.FileName, cryptkind, _Password)
 
-                    'マイナンバーログ
-                    If Not String.IsNullOrEmpty(_MyNumberItems.ToCommandlineParamText()) Then
-                        Outputマイナンバー出力Log(LogType.ファイル出力, _t000khnjh)
-                    End If
-
                     ' Cancelling the save dialog skips this block. No file is written and Main
                     ' simply ends.
-                    If err <> TjCryptLib.TJCRYPT_ERROR.OK Then
+                    If err <> TjCryptLib.TJCRYPT_ERROR.SUCCESS Then
                         BRAMsgBox.Show(Nothing, "KSM033E")
                         _logger.WriteErrorLog(BRAMethodBaseName, "「電子申告データファイル」の出力に失敗しました。（" & err.ToString & ")")
                         Return
+                    End If
+
+                    'マイナンバーログ
+                    If Not String.IsNullOrEmpty(_MyNumberItems.ToCommandlineParamText()) Then
+                        Outputマイナンバー出力Log(LogType.電子申告データファイル出力, _t000khnjh)
                     End If
                 End If
             End If
@@ -467,7 +473,12 @@ Partial Public Module KS02TjRkModule
             ' method end is logged when a logger exists, and the database is closed even if it was
             ' never opened.
             If _ks05Form IsNot Nothing Then
-                _ks05Form.Close()
+                ' Posted to the status window thread. After BRAExceptionHandler's Application.Exit that
+                ' thread may have left its loop and the window may be gone already.
+                Try
+                    _ks05Form.BeginInvoke(Sub() _ks05Form.Close())
+                Catch ex As InvalidOperationException
+                End Try
             End If
 
             If _logger IsNot Nothing Then

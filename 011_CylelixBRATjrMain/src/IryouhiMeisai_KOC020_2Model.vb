@@ -7,7 +7,7 @@ Public Class IryouhiMeisai_KOC020_2Model
   ''' Not initialized, so this is Nothing until assigned. Each inner list is one row of untyped
   ''' cells, which readers must cast.
   ''' </summary>
-  Public Property DetailRows1 As System.Collections.Generic.List(Of System.Collections.Generic.List(Of Object))
+  Public Property 買換_交換_代替資産_取得資産_買換資産等_買換資産等 As System.Collections.Generic.List(Of System.Collections.Generic.List(Of Object))
   Public Property Text01 As String
   Public Property Text02 As String
   Public Property Text03 As String
@@ -15,7 +15,7 @@ Public Class IryouhiMeisai_KOC020_2Model
   Public Property Text05 As String
   Public Property Text06 As String
   Public Property Text07 As String
-  Public Property DetailRows2 As System.Collections.Generic.List(Of System.Collections.Generic.List(Of Object))
+  Public Property 買換_交換_代替資産_取得資産_購入代金_取得資産の購入代金等 As System.Collections.Generic.List(Of System.Collections.Generic.List(Of Object))
   Public Property Text08 As String
   Public Property Text09 As String
   Public Property Text10 As String
@@ -24,8 +24,8 @@ Public Class IryouhiMeisai_KOC020_2Model
   ''' Nullable, so an unentered amount stays Nothing, distinct from an entered zero.
   ''' </summary>
   Public Property Amount01 As System.Nullable(Of Long)
-  Public Property Amount02 As System.Nullable(Of Long)
-  Public Property Text12 As String
+  Public Property 買換_交換_代替資産_取得資産_購入代金_買換_交換取得_代替資産の取得価額の合計額 As System.Nullable(Of Long)
+  Public Property 譲渡所得金額の計算_特定の事業用資産の買換え_交換の場合_短期_長期の区分 As String
   Public Property 譲渡所得金額の計算_特定の事業用資産の買換え_交換の場合_上段_条1 As System.Nullable(Of Long)
   Public Property 譲渡所得金額の計算_特定の事業用資産の買換え_交換の場合_上段_条2 As System.Nullable(Of Long)
   Public Property 譲渡所得金額の計算_特定の事業用資産の買換え_交換の場合_下段_条1 As System.Nullable(Of Long)
@@ -40,16 +40,16 @@ Public Class IryouhiMeisai_KOC020_2Model
   Public Property 譲渡所得金額の計算_特定の事業用資産の買換え_交換の場合_差引金額 As System.Nullable(Of Long)
   Public Property 譲渡所得金額の計算_特定の事業用資産の買換え_交換の場合_特別控除額 As System.Nullable(Of Long)
   Public Property 譲渡所得金額の計算_特定の事業用資産の買換え_交換の場合_譲渡所得金額 As System.Nullable(Of Long)
-  Public Property Text13 As String
-  Public Property Text14 As String
-  Public Property Text15 As String
-  Public Property Amount03 As System.Nullable(Of Long)
-  Public Property Amount04 As System.Nullable(Of Long)
-  Public Property Amount05 As System.Nullable(Of Long)
-  Public Property Text16 As String
-  Public Property Text17 As String
-  Public Property Amount06 As System.Nullable(Of Long)
-  Public Property Amount07 As System.Nullable(Of Long)
-  Public Property Amount08 As System.Nullable(Of Long)
-  Public Property Amount09 As System.Nullable(Of Long)
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_短期_長期の区分 As String
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_特例適用条文の区分_所法 As String
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_特例適用条文の区分_措法 As String
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_上段_条1 As System.Nullable(Of Long)
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_下段_条1 As System.Nullable(Of Long)
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_収入金額 As System.Nullable(Of Long)
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_必要経費_上段 As String
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_必要経費_中段 As String
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_必要経費_下段 As System.Nullable(Of Long)
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_差引金額 As System.Nullable(Of Long)
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_特別控除額 As System.Nullable(Of Long)
+  Public Property 譲渡所得金額の計算_固定資産の交換_収用代替の場合_譲渡所得金額 As System.Nullable(Of Long)
 End Class

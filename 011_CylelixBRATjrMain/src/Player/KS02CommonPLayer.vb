@@ -13,7 +13,7 @@ Namespace Player
 Public Class KS02CommonPLayer
 
 
-    Private _logger As BRALogger = New BRALogger(MethodBase.GetCurrentMethod.DeclaringType.Name)
+    Private _logger As Global.Cylelix.BRA.Common.Common.BRALogger = New Global.Cylelix.BRA.Common.Common.BRALogger(MethodBase.GetCurrentMethod.DeclaringType.Name)
 
     ''' <summary>
     ''' Maps a flag to "1" for True and "2" for False; Nothing gives Nothing.

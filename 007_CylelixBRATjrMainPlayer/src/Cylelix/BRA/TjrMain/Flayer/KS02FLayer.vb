@@ -1877,12 +1877,12 @@ Namespace Global.Cylelix.BRA.TjrMain.Flayer
                 Using ctx As New BRADataContext(DBConnection.GetConnection)
 
                     ' T362 is shared by the Ippan and Kanni readers, and this query keeps only
-                    ' rows whose Kazei_houshiki equals DControl.KazeiHoushiki.Ippan. The Where is
+                    ' rows whose Kazei_houshiki equals 1 (一般, Ippan). The Where is
                     ' part of the query, so the filter is applied before SingleOrDefault sees any
                     ' rows. At most one Ippan row may exist. A second Ippan row fails this method
                     ' with ZZM499E while the Kanni reader can still succeed. A missing row gives
                     ' Nothing.
-                    Return (From k In ctx.T362_shohizei_oldtaxrate_transaction_existence Where k.Kazei_houshiki = DControl.KazeiHoushiki.Ippan).SingleOrDefault
+                    Return (From k In ctx.T362_shohizei_oldtaxrate_transaction_existence Where k.Kazei_houshiki = 1).SingleOrDefault
                 End Using
 
             Catch ex As Exception
@@ -1900,10 +1900,10 @@ Namespace Global.Cylelix.BRA.TjrMain.Flayer
 
                 Using ctx As New BRADataContext(DBConnection.GetConnection)
 
-                    ' Mirror of the Ippan reader, filtered on DControl.KazeiHoushiki.Kanni. The
+                    ' Mirror of the Ippan reader, filtered on Kazei_houshiki 2 (簡易, Kanni). The
                     ' same one-row rule applies per Kazei_houshiki value, not per table, so one
                     ' Ippan row and one Kanni row together are valid.
-                    Return (From k In ctx.T362_shohizei_oldtaxrate_transaction_existence Where k.Kazei_houshiki = DControl.KazeiHoushiki.Kanni).SingleOrDefault
+                    Return (From k In ctx.T362_shohizei_oldtaxrate_transaction_existence Where k.Kazei_houshiki = 2).SingleOrDefault
                 End Using
 
             Catch ex As Exception

@@ -11,7 +11,6 @@ Imports Cylelix.BRA.TjrMain.Player.TjrMainCommonModule
 Imports Cylelix.BRA.TjrMain.Player.BanPLayer
 Imports Cylelix.BRA.TjrMain.Player.KS02CommonPLayer
 
-Namespace Player
 
     Partial Public Module KS02TjRkModule
 
@@ -211,4 +210,3 @@ Namespace Player
 
     End Module
 
-End Namespace

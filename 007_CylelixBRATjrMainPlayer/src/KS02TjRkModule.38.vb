@@ -1,7 +1,6 @@
 Imports System.Reflection
 Imports Cylelix.BRA.Common.Common
 
-Namespace Player
 Partial Module KS02TjRkModule
 
 
@@ -392,4 +391,3 @@ Partial Module KS02TjRkModule
 #End Region
 
 End Module
-End Namespace

@@ -1,6 +1,5 @@
 Imports Cylelix.BRA.Common.Common
 
-Namespace Player
     Partial Public Module KS02TjRkModule
 
 #Region "KSの情報を設定（SHB025 一般用付表２(1)）"
@@ -278,4 +277,3 @@ Namespace Player
 
 #End Region
     End Module
-End Namespace
