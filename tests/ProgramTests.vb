@@ -83,7 +83,7 @@ Public Class ProgramTests
 
     ' The program's debug log (Shift_JIS CSV).
     Private Function ReadLog() As String
-        Return File.ReadAllText(Path.Combine(_dir, "public", "BlueReturnA", "LOG", "TjrDebugInfoLog.csv"), Text.Encoding.GetEncoding(932))
+        Return File.ReadAllText(Path.Combine(_dir, "public", "BlueReturnA", "LOG", "TjrDebugInfoLog.csv"), System.Text.Encoding.GetEncoding(932))
     End Function
 
     Private Shared Function Field(name As String) As Object
