@@ -48,6 +48,10 @@ VALUES ('01', 12000000, 800000, 7200000, 900000,
 INSERT INTO T102_ksn2ipn (kssnsh_skbt_kbn, sishksn_date, sishksnusr_mei) VALUES ('01', '2025-02-20 10:00:00', 'SYSTEM');
 INSERT INTO T103_ksn3ipn (kssnsh_skbt_kbn, sishksn_date, sishksnusr_mei) VALUES ('01', '2025-02-20 10:00:00', 'SYSTEM');
 INSERT INTO T104_ksn4ipn (kssnsh_skbt_kbn, sishksn_date, sishksnusr_mei) VALUES ('01', '2025-02-20 10:00:00', 'SYSTEM');
+-- 決算書の記載欄（譲渡・裏面・任意の記載欄）: one row each, left empty.
+INSERT INTO T118_jdychuwk (data_no) VALUES (1);
+INSERT INTO T119_uragkngk (data_no) VALUES (1);
+INSERT INTO T120_sirkngk (data_no) VALUES (1);
 
 -- 所得税の確定申告書 第一表 / 第二表
 INSERT INTO T200_snkb1 (kaik_nend, jgynusi_mei, zmsho_mei, teshts_date, kaik_nend_wrk, snkksh_mei, jush_kbn, post_no,
