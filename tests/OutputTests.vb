@@ -177,11 +177,6 @@ Friend Module TjrRun
                     Catch ex As ArgumentException
                         Continue While
                     End Try
-                    ' The status window's one-second repaint from its own thread races the dialogs' painting in
-                    ' Mono's X11 drawing (a native crash now and then): its timer is stopped.
-                    For Each status As KS05Form In forms.OfType(Of KS05Form)().Where(Function(f) f.TmrStatus.Enabled)
-                        status.Invoke(Sub() status.TmrStatus.Stop())
-                    Next
                     ' A dialog is answered until it closes (an answer given before its modal loop starts is
                     ' lost) and recorded once.
                     For Each dialog As Form In forms.Where(Function(f) f IsNot Nothing AndAlso Not TypeOf f Is KS05Form AndAlso f.Visible)
@@ -230,6 +225,9 @@ Friend Module TjrRun
                                   shown = "open:" & fileDialog.InitialDirectory
                                   name.Text = import
                               End If
+                              ' The box gives up the caret first: Mono's X11 caret left on a closed dialog is drawn
+                              ' by the status window's next repaint on its own thread and crashes.
+                              ok.Focus()
                               ok.PerformClick()
                           End Sub)
             Return shown
