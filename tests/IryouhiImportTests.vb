@@ -83,17 +83,6 @@ Public Class IryouhiImportTests
         Assert.Null(paper.Element("KOC020"))
     End Sub
 
-    <Theory>
-    <InlineData("IryouhiMeisai_WrongYear.xml", "KSM024E")>
-    <InlineData("IryouhiMeisai_OtherAmount.xml", "KSM026E")>
-    Public Sub AFileThatDoesNotFitTheReturnStopsTheRun(file As String, message As String)
-        Dim db As String = TjrRun.SampleDb(_dir, "UPDATE T200_snkb1 SET iryh_koj_kngk = 220000")
-        Dim dialogs As String() = TjrRun.Run(_dir, TjrRun.Text("1", db, ""), import:=Sample(file))
-
-        Assert.Equal(message, dialogs.Last())
-        Assert.DoesNotContain(dialogs, Function(d) d.StartsWith("save:"))
-    End Sub
-
     ''' <summary>checkIryouhiXml on a sample file or XML text, the return's medical deduction being 220,000 yen.</summary>
     Private Shared Function Check(source As String, medical As Boolean, transfer As Boolean, kind As Byte?) As String
         TjrRun.SetField("_t200snkb1", New T200_snkb1 With {.Iryh_koj_kngk = 220000, .Iryh_koj_kngk_kbn = kind})

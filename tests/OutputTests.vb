@@ -25,13 +25,19 @@ Public Class OutputTests
     End Sub
 
     <Theory>
-    <InlineData("1", "", "SHA010", "SHA020", "AAJ00050", "616909", 0)>
-    <InlineData("2", "secret", "SHA020", "SHA010", "ABI00050", "680721", 7)>
-    Public Sub TheTjdHoldsTheReturnForTheTaxKbn(taxKbn As String, password As String, form As String, otherForm As String, taxTag As String, tax As String, otherPasswordCode As Integer)
+    <InlineData("1", "", "", "SHA010", "SHA020", "AAJ00050", "616909", 0)>
+    <InlineData("2", "secret", ",1-0-123456789018", "SHA020", "SHA010", "ABI00050", "680721", 7)>
+    Public Sub TheTjdHoldsTheReturnForTheTaxKbn(taxKbn As String, password As String, myNumbers As String, form As String, otherForm As String, taxTag As String, tax As String, otherPasswordCode As Integer)
         Dim db As String = TjrRun.SampleDb(_dir)
-        Dim dialogs As String() = TjrRun.Run(_dir, TjrRun.Text(taxKbn, db, password))
+        Dim log As String = TjrRun.MyNumberLog()
+        Try
+            Dim dialogs As String() = TjrRun.Run(_dir, TjrRun.Text(taxKbn, db, password) & myNumbers)
 
-        Assert.Equal({"KSM031I", "save:00012345_青空　太郎_01_R06.tjd"}, dialogs)
+            Assert.Equal({"KSM031I", "save:00012345_青空　太郎_01_R06.tjd"}, dialogs)
+            Assert.Equal(myNumbers <> "", File.Exists(log) AndAlso File.ReadAllLines(log).Single().EndsWith(",電子申告データファイル出力,00012345,青空　太郎"))
+        Finally
+            If File.Exists(log) Then File.Delete(log)
+        End Try
         Dim tjd As String = Path.Combine(_dir, "00012345_青空　太郎_01_R06.tjd")
         Assert.Equal(otherPasswordCode, TjrRun.Decrypt(tjd, "other", Path.Combine(_dir, "other.xml")))
         Dim xml As XDocument = TjrRun.Read(tjd, password)
@@ -53,29 +59,19 @@ Public Class OutputTests
     End Sub
 
     <Fact>
-    Public Sub MyNumberOutputIsLoggedOnlyForAFileWritten()
+    Public Sub AFileNotWrittenShowsKSM033EAndLogsNoMyNumber()
         Dim db As String = TjrRun.SampleDb(_dir)
-        Dim text As String = TjrRun.Text("1", db, "") & ",1-0-123456789018"
-        ' The log's folder as MyNumberLogUtil finds it from the program's folder (the current directory).
-        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
-        Dim log As String = Path.Combine(CStr(GetType(MyNumber.MyNumberLogUtil).GetProperty("LogDir", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)), "MyNumberOutoutLog.csv")
-        File.Delete(log)
-        Try
-            ' A file name longer than the file system takes: the stand-in cannot write it, KSM033E and no log line.
-            Assert.Equal({"KSM031I", "save:00012345_青空　太郎_01_R06.tjd", "KSM033E"}, TjrRun.Run(_dir, text, saveAs:=New String("a"c, 300) & ".tjd"))
-            Assert.False(File.Exists(log))
-
-            Assert.Equal({"KSM031I", "save:00012345_青空　太郎_01_R06.tjd"}, TjrRun.Run(_dir, text))
-            Assert.EndsWith(",電子申告データファイル出力,00012345,青空　太郎", File.ReadAllLines(log).Single())
-        Finally
-            File.Delete(log)
-        End Try
+        Dim log As String = TjrRun.MyNumberLog()
+        ' A file name longer than the file system takes: the stand-in cannot write it.
+        Assert.Equal({"KSM031I", "save:00012345_青空　太郎_01_R06.tjd", "KSM033E"},
+                     TjrRun.Run(_dir, TjrRun.Text("1", db, "") & ",1-0-123456789018", saveAs:=New String("a"c, 300) & ".tjd"))
+        Assert.False(File.Exists(log))
     End Sub
 
     <Fact>
     Public Sub SystemValuesGoToTheParamNamed()
         Dim system As XElement = XElement.Parse("<SYSTEM><FILEVERSION/><PREFIX/><ADDINFO><PARAM NAME=""FILETYPE""/><PARAM NAME=""DATA_IDKEY""/><PARAM NAME=""RENDO_IDKEY""/></ADDINFO></SYSTEM>")
-        TjrRun.Prepare()
+        TjrRun.Prepare(_dir)
         TjrRun.SetField("_t000khnjh", New T000_khnjh With {.Gysh_kbn = 1})
         TjrRun.SetField("_t006cd", New List(Of T006_cd) From {New T006_cd With {.Code_kbn = "001", .In_cd = "1", .Out_cd = "01"}})
         TjrRun.Invoke("SetEleSystemValue", system)
@@ -90,7 +86,7 @@ Public Class OutputTests
         Dim keyInfo As XElement = XElement.Parse("<KEYINFO><USER_CATEGORY_CODE/><USER_CODE/><SAVEDATE/>" &
             "<DATA DATA_ID=""SYOHI""><STATUS/><NOZEISHA_ID/><NOZEISHA_NM/><NOZEISHA_NM_KN/><NOZEISHA_ADR/><ZEIMUSHO_NM/></DATA>" &
             "<DATA DATA_ID=""SYOTOKU""><STATUS/><NOZEISHA_ID/><NOZEISHA_NM/><NOZEISHA_NM_KN/><NOZEISHA_ADR/><ZEIMUSHO_NM/></DATA></KEYINFO>")
-        TjrRun.Prepare()
+        TjrRun.Prepare(_dir)
         TjrRun.SetField("_t000khnjh", New T000_khnjh With {.Kain_no = "00012345", .Kssnsh_ver_no = "2024", .Jgynusi_mei = "青空　太郎", .Jgynusi_kana = "アオゾラ　タロウ"})
         TjrRun.SetField("_shohzKbn", "1")
         TjrRun.SetField("_braUserno", "100001")
@@ -151,9 +147,7 @@ Friend Module TjrRun
             domain.DoCallBack(AddressOf RunInDomain)
             Return CStr(domain.GetData("result")).Split({ChrW(30)}, StringSplitOptions.RemoveEmptyEntries)
         Finally
-            System.IO.File.AppendAllText("/tmp/scratch-out/trace.txt", DateTime.Now.ToString("HH:mm:ss.fff ") & "unload" & vbLf)
             AppDomain.Unload(domain)
-            System.IO.File.AppendAllText("/tmp/scratch-out/trace.txt", DateTime.Now.ToString("HH:mm:ss.fff ") & "unloaded" & vbLf)
         End Try
     End Function
 
@@ -164,6 +158,8 @@ Friend Module TjrRun
                                                             New String() {CStr(domain.GetData("text"))})
         Environment.CurrentDirectory = domain.BaseDirectory
 
+        ' Mono's X11 driver is set up once here, before the program's two UI threads start together.
+        Dim screen As Drawing.Rectangle = SystemInformation.WorkingArea
         Dim seen As New List(Of String)
         Dim answered As New HashSet(Of Form)
         Dim done As Boolean = False
@@ -181,7 +177,6 @@ Friend Module TjrRun
                     ' lost) and recorded once.
                     For Each dialog As Form In forms.Where(Function(f) f IsNot Nothing AndAlso Not TypeOf f Is KS05Form AndAlso f.Visible)
                         Dim shown As String = Answer(dialog, CStr(domain.GetData("dir")), CStr(domain.GetData("import")), CStr(domain.GetData("saveAs")))
-                        System.IO.File.AppendAllText("/tmp/scratch-out/trace.txt", DateTime.Now.ToString("HH:mm:ss.fff ") & dialog.GetType().Name & " " & shown.Replace(vbLf, " ") & vbLf)
                         If answered.Add(dialog) Then
                             SyncLock seen
                                 seen.Add(shown)
@@ -197,7 +192,12 @@ Friend Module TjrRun
         main.SetApartmentState(ApartmentState.STA)
         main.Start()
         main.Join(TimeSpan.FromMinutes(2))
-        System.IO.File.AppendAllText("/tmp/scratch-out/trace.txt", DateTime.Now.ToString("HH:mm:ss.fff ") & "main joined " & main.IsAlive & vbLf)
+        ' Main closes the status window from its own thread; the window's thread is let finish that close
+        ' before the domain goes (otherwise Mono may run it from the finalizer and fail).
+        Dim wait As Stopwatch = Stopwatch.StartNew()
+        While Application.OpenForms.Count > 0 AndAlso wait.Elapsed < TimeSpan.FromSeconds(10)
+            Thread.Sleep(20)
+        End While
         done = True
         SyncLock seen
             domain.SetData("result", String.Join(ChrW(30), seen))
@@ -213,11 +213,9 @@ Friend Module TjrRun
             Dim ok As Button = DirectCast(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(fileDialog), Button)
             Dim shown As String = Nothing
             dialog.Invoke(Sub()
-                              If shown Is Nothing AndAlso name.Width < 20000 Then
-                                  ' A path wider than the box makes Mono scroll it, which under Xvfb can wait
-                                  ' for ever on the events the other UI thread takes.
-                                  name.Width = 20000
-                              End If
+                              ' A path wider than the box makes Mono scroll it, which under Xvfb can wait for
+                              ' ever on the events the other UI thread takes.
+                              name.Width = 20000
                               If TypeOf fileDialog Is SaveFileDialog Then
                                   shown = "save:" & name.Text
                                   name.Text = Path.Combine(dir, If(saveAs, name.Text))
@@ -255,10 +253,21 @@ Friend Module TjrRun
         Return XDocument.Parse(xml.Root.Element("DATA").Element(name).Value).Root
     End Function
 
+    ''' <summary>
+    ''' The My Number output log as MyNumberLogUtil finds it from the program's folder (the current
+    ''' directory of a run), deleted beforehand.
+    ''' </summary>
+    Friend Function MyNumberLog() As String
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Dim log As String = Path.Combine(CStr(GetType(MyNumber.MyNumberLogUtil).GetProperty("LogDir", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)), "MyNumberOutoutLog.csv")
+        If File.Exists(log) Then File.Delete(log)
+        Return log
+    End Function
+
     ''' <summary>Module state for calling the module's pieces directly in this domain.</summary>
-    Friend Sub Prepare()
-        Environment.SetEnvironmentVariable("PUBLIC", Path.GetTempPath())
-        Environment.SetEnvironmentVariable("ALLUSERSPROFILE", Path.GetTempPath())
+    Friend Sub Prepare(dir As String)
+        Environment.SetEnvironmentVariable("PUBLIC", dir)
+        Environment.SetEnvironmentVariable("ALLUSERSPROFILE", dir)
         SetField("_logger", New BRALogger("KS02TjRkModule"))
     End Sub
 
