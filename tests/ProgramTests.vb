@@ -119,6 +119,8 @@ Public Class ProgramTests
         ' The runs end at the linkage file: without TmpRenkeiFile.xml in the working folder EditRenkeiFile
         ' stops with KSM017E, after the return data is read.
         Environment.CurrentDirectory = CStr(domain.GetData("dir"))
+        ' Mono's X11 driver is set up once here, before the program's two UI threads start together.
+        Dim workingArea As Drawing.Rectangle = SystemInformation.WorkingArea
 
         Dim seen As New List(Of String)
         Dim done As Boolean = False
