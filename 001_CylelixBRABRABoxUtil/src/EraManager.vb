@@ -431,11 +431,11 @@ Public Class EraManager
         ' reported as error 102.
         AddHandler readerSettings.ValidationEventHandler, AddressOf ValidationDtdXmlErrorHandler
 
-        Dim reader As XmlReader
+        Dim reader As XmlReader = Nothing
         ' This is a separate read of the file that only validates. The document used for the
         ' era data is loaded again by ReadDateConfig.
-        reader = XmlReader.Create(xmlFileFullName, readerSettings)
         Try
+            reader = XmlReader.Create(xmlFileFullName, readerSettings)
             'validationを実行する
             Do While reader.Read()
             Loop
@@ -446,7 +446,9 @@ Public Class EraManager
         Catch ex As Exception
             Throw New BRA.BRABox.Common.BRAResourceException(102)
         Finally
-            reader.Close()
+            If reader IsNot Nothing Then
+                reader.Close()
+            End If
         End Try
 
     End Sub
