@@ -144,9 +144,9 @@ Namespace Util
                             Util.LogConfigReader.GetConfigValue(logConfigParamList, ConstValue.CONFIGURATION_LOG_LEAVE_OPEN),
                             Util.LogConfigReader.GetConfigValue(logConfigParamList, ConstValue.CONFIGURATION_LOG_BACKUP_MODE),
                             Util.LogConfigReader.GetConfigValue(logConfigParamList, ConstValue.CONFIGURATION_LOG_ENCODING),
-                            UtilFunction.GetEnvironmentVariable(ConstValue.CONFIGURATION_LOG_QUOT_CHARACTER),
-                            UtilFunction.GetEnvironmentVariable(ConstValue.CONFIGURATION_LOG_NULL_TO_STRING),
-                            UtilFunction.GetEnvironmentVariable(ConstValue.CONFIGURATION_LOG_MESSAGE_CODE_DELIMITER),
+                            Util.LogConfigReader.GetConfigValue(logConfigParamList, ConstValue.CONFIGURATION_LOG_QUOT_CHARACTER),
+                            Util.LogConfigReader.GetConfigValue(logConfigParamList, ConstValue.CONFIGURATION_LOG_NULL_TO_STRING),
+                            Util.LogConfigReader.GetConfigValue(logConfigParamList, ConstValue.CONFIGURATION_LOG_MESSAGE_CODE_DELIMITER),
                             Util.LogConfigReader.GetConfigValue(logConfigParamList, ConstValue.CONFIGURATION_LOG_FLUSH_RATE),
                             Util.LogConfigReader.GetConfigValue(logConfigParamList, ConstValue.CONFIGURATION_LOG_OUTPUT_FORMAT),
                             Util.LogConfigReader.GetConfigValue(logConfigParamList, ConstValue.CONFIGURATION_LOG_FORMAT_SERVER_NAME),
@@ -163,8 +163,7 @@ Namespace Util
                         )
                         ' Names already registered are skipped, so the first registration wins.
                         ' The quote character, null-to-string and message code delimiter come from
-                        ' the application's appSettings, not from this file, so every file shares
-                        ' them.
+                        ' this file, like every other value.
                         BRALogger.logConfigList.Add(configurationName, cLog)
                     End If
                 Next
