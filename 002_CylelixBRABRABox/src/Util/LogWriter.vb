@@ -59,6 +59,7 @@ Namespace Util
 
                         Finally
                             mutex.ReleaseMutex()
+                            mutex.Dispose()
                         End Try
                     Next
                 Catch ex As Exception
@@ -255,6 +256,7 @@ Namespace Util
                     End If
                     '排他制御終了
                     logFile.ReleaseMutex()
+                    logFile.Dispose()
                 End Try
 
             Catch ex As Exception
@@ -401,6 +403,7 @@ Namespace Util
                     End If
                     '排他制御終了
                     logFile.ReleaseMutex()
+                    logFile.Dispose()
                 End Try
 
             Catch ex As Exception
