@@ -414,7 +414,7 @@ Public Class BRANumberFormat
       If s IsNot Nothing AndAlso s <> EMPTY Then
         positiveOutBuf.Append(s)
         negativeOutBuf.Append(s)
-        patternStrBuf.Append(s)
+        patternStrBuf.Append(ToPatternString(s))
       End If
     Next
     Return groupCounter
