@@ -512,7 +512,7 @@ Public Class BRANumberFormatNC
             If (_groupStr IsNot Nothing) AndAlso (_groupStr <> EMPTY) Then
                 positiveOutBuf.Append(_groupStr)
                 negativeOutBuf.Append(_groupStr)
-                PatternStrBuf.Append(_groupStr)
+                PatternStrBuf.Append(ToPatternString(_groupStr))
             End If
         Next m0
 
