@@ -933,9 +933,12 @@ Namespace [String]
 									End If
 
 								Case "ﾟ"c
-									' currentChar is not range-checked here, unlike in the ﾞ
-									' branch. ﾊ gives index 21 and ﾎ gives index 25.
-									Return TBL_DAKUTEN(ascStr - &HFF8A + 21)(1)
+									' ﾊ gives index 21 and ﾎ gives index 25. Any other character
+									' matches no branch and ends at the final throw.
+									If currentChar >= "ﾊ"c AndAlso currentChar <= "ﾎ"c Then
+										Return TBL_DAKUTEN(ascStr - &HFF8A + 21)(1)
+
+									End If
 
 							End Select
 
