@@ -44,11 +44,17 @@ Namespace Common
                 '　最終行の最終セルでない場合、次のセルへ
                 ' ReadOnlyのセルをスキップ
                 SelectionActions.MoveToNextCell.Execute(target)
-                ' Only one read-only cell is skipped. If the next one is also read-only, the
-                ' cursor stays on it.
-                If target.CurrentCell.ReadOnly Then
+                ' Read-only cells are skipped until an editable cell is reached or the cursor
+                ' stops moving to a new cell.
+                Dim firstPosition As CellPosition = target.CurrentCellPosition
+                Dim previous As CellPosition = firstPosition
+                Do While target.CurrentCell IsNot Nothing AndAlso target.CurrentCell.ReadOnly
                     SelectionActions.MoveToNextCell.Execute(target)
-                End If
+                    If target.CurrentCellPosition.Equals(previous) OrElse target.CurrentCellPosition.Equals(firstPosition) Then
+                        Exit Do
+                    End If
+                    previous = target.CurrentCellPosition
+                Loop
 
             Else
                 '　最終行の最終セルの場合、先頭の行へ移動して、次のコントロールへ
