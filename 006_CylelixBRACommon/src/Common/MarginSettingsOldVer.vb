@@ -1821,12 +1821,12 @@ Namespace Common
         End Property
         Public Shared ReadOnly Property KSSNMARGINTOPDEFAULT() As Decimal
             Get
-                Return _pja01reportDefaultMargin.MarginTop
+                Return _kssnDefaultMargin.MarginTop
             End Get
         End Property
         Public Shared ReadOnly Property KSSNMARGINLEFTDEFAULT() As Decimal
             Get
-                Return _pja01reportDefaultMargin.MarginLeft
+                Return _kssnDefaultMargin.MarginLeft
             End Get
         End Property
 #End Region
