@@ -143,9 +143,9 @@ Namespace Common.MyNumber
       If (t201第二表 IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(t201第二表.Higush_shme_mei)) Then
 
         Dim item配偶者 As New ItemImpl(Kisairan.配偶者控除, 0, t201第二表.Higush_shme_mei, t201第二表.Higush_birth_gngo_kbn, t201第二表.Higush_birth_date, "配偶者", myNumberItemsOld)
-        If myNumberItemsOld IsNot Nothing Then
-          ' This copy runs after the constructor's name-matched copy, so the spouse keeps the old
-          ' number even when the name has changed.
+        If myNumberItemsOld IsNot Nothing AndAlso Is同一氏名(myNumberItemsOld, Kisairan.配偶者控除, t201第二表.Higush_shme_mei) Then
+          ' This copy runs after the constructor's name-matched copy, and only when the old item
+          ' has the same name or no name.
           item配偶者.マイナンバー = myNumberItemsOld.Get配偶者マイナンバー()
         End If
 
@@ -206,7 +206,7 @@ Namespace Common.MyNumber
       If (t201第二表 IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(t201第二表.Tishkshtk_ar_shnzk_shmi)) Then
 
         Dim item退職所得のある親族 As New ItemImpl(Kisairan.退職所得のある親族, 0, t201第二表.Tishkshtk_ar_shnzk_shmi, t201第二表.Tishkshtk_ar_shnzk_birth_gngo_kbn, t201第二表.Tishkshtk_ar_shnzk_birth_date, t201第二表.Tishkshtk_ar_shnzk_tsdkgr, myNumberItemsOld)
-        If myNumberItemsOld IsNot Nothing Then
+        If myNumberItemsOld IsNot Nothing AndAlso Is同一氏名(myNumberItemsOld, Kisairan.退職所得のある親族, t201第二表.Tishkshtk_ar_shnzk_shmi) Then
           item退職所得のある親族.マイナンバー = myNumberItemsOld.Get退職所得親族マイナンバー()
         End If
 
@@ -240,6 +240,11 @@ Namespace Common.MyNumber
       myNumberItemsOld._Items(0).Overwrite氏名(arg本人氏名)
       Return myNumberItemsOld
 
+    End Function
+
+    Private Shared Function Is同一氏名(argOldItems As MyNumberItems, arg記載欄 As Kisairan, arg氏名 As String) As Boolean
+      Dim oldItem As IItem = argOldItems.GetItem(arg記載欄, 0)
+      Return (oldItem Is Nothing) OrElse String.IsNullOrEmpty(oldItem.氏名) OrElse (oldItem.氏名 = arg氏名)
     End Function
 
     Private ReadOnly _Items As ItemImpl()
