@@ -217,7 +217,7 @@ Public NotInheritable Class BRADateUtil
         sb.Append(":")
         sb.Append(second)
         sb.Append(".")
-        sb.Append(millisecond)
+        sb.Append(millisecond.ToString().PadLeft(3, "0"))
         Return DateTime.Parse(sb.ToString())
     End Function
 
@@ -378,8 +378,8 @@ Public NotInheritable Class BRADateUtil
             Case "yyyy/MM/dd"  'yyyy/MM/dd
                 Dim times As DateTime
                 Dim sb As New StringBuilder
-                ' Fixed positions: input shorter than 10 characters makes Substring throw rather
-                ' than return False.
+                ' Fixed positions: input shorter than 10 characters returns False.
+                If data.Length < 10 Then Return False
                 sb.Append(data.Substring(0, 4))
                 sb.Append("/")
                 sb.Append(data.Substring(5, 2))
@@ -394,6 +394,7 @@ Public NotInheritable Class BRADateUtil
                 End If
             Case "yyyyMMdd"  '2016/01/01
                 Dim times As DateTime
+                If data.Length < 8 Then Return False
                 Dim sb As New StringBuilder
                 sb.Append(data.Substring(0, 4))
                 sb.Append("/")
@@ -774,6 +775,10 @@ Public NotInheritable Class BRADateUtil
         S.Append("01")
         S.Append("/")
         S.Append("01")
+        Dim adDate As DateTime
+        If DateTime.TryParse(S.ToString, adDate) = False Then
+            Return False
+        End If
 
         For i = 0 To Integer.Parse(startYearNode.Count) - 1
             Dim YYYYstart As New StringBuilder
@@ -1000,9 +1005,9 @@ Public NotInheritable Class BRADateUtil
             ' Fails when the file is missing from the working directory.
             Throw New SystemException
         End If
-        xml = New XmlDocument()
-        xml.Load(configPath)
-        Dim root As XmlElement = xml.DocumentElement
+        Dim doc As New XmlDocument()
+        doc.Load(configPath)
+        Dim root As XmlElement = doc.DocumentElement
         codeNode = root.GetElementsByTagName("era-code")
         startYearNode = root.GetElementsByTagName("start-year")
         endYearNode = root.GetElementsByTagName("end-year")
@@ -1035,6 +1040,7 @@ Public NotInheritable Class BRADateUtil
                 End If
             Next
         Next
+        xml = doc
     End Sub
 
 
