@@ -33,13 +33,14 @@ Partial Public Class T002knjkmkDLayer
                               And knjkmk.Hj_kmk_cd = gnkssn.Hj_kmk_cd _
                               And knjkmk.Kmk_cd <> inParam.Kmk_cd _
                               And knjkmk.Hj_kmk_cd <> inParam.Hj_kmk_cd.PadLeft(3) _
-                        Order By knjkmk.Kmk_main_cd, knjkmk.Kmk_sub_cd, knjkmk.Kmk_cd, knjkmk.Hj_kmk_cd _
-                        Select knjkmk
+                        Select knjkmk _
+                        Distinct _
+                        Order By knjkmk.Kmk_main_cd, knjkmk.Kmk_sub_cd, knjkmk.Kmk_cd, knjkmk.Hj_kmk_cd
 
 
                 ' The join gives one row per matching T114_gnkssn row, so Distinct keeps each
                 ' subject once.
-                queryResult = q.Distinct.ToList
+                queryResult = q.ToList
 
                 '検索結果を返す
                 outParam.T002_knjkmklist = queryResult
