@@ -22,7 +22,7 @@ Namespace Dlayer
                     ' log.
                     context.Log = writer
 
-                    ' Kmk_cd is left-padded with spaces to three characters before matching, e.g.
+                    ' Hj_kmk_cd is left-padded with spaces to three characters before matching, e.g.
                     ' "5" becomes "  5". SingleOrDefault throws when more than one row matches.
                     ' When none matches it yields Nothing and the first assignment below fails, so
                     ' both cases end as ZZM499E.
@@ -30,8 +30,8 @@ Namespace Dlayer
                                       Where _
                                           q.Kmk_main_cd = inParam.T002_knjkmk.Kmk_main_cd AndAlso _
                                              q.Kmk_sub_cd = inParam.T002_knjkmk.Kmk_sub_cd AndAlso _
-                                             q.Kmk_cd = inParam.T002_knjkmk.Kmk_cd.PadLeft(3) AndAlso _
-                                             q.Hj_kmk_cd = inParam.T002_knjkmk.Hj_kmk_cd _
+                                             q.Kmk_cd = inParam.T002_knjkmk.Kmk_cd AndAlso _
+                                             q.Hj_kmk_cd = inParam.T002_knjkmk.Hj_kmk_cd.PadLeft(3) _
                                           Select q).SingleOrDefault
 
                     ' Every listed column is overwritten with the value from inParam, including
