@@ -20,9 +20,9 @@ Partial Public Class T002knjkmkDLayer
             '科目マスタを取得する
             outParam.T002_knjkmklist = (From knjkmk In dbConnection.T002_knjkmk
                                                Where
-                                                    knjkmk.Kmk_main_cd <> inParam.Kmk_main_cd AndAlso
-                                                    knjkmk.Kmk_sub_cd <> inParam.Kmk_sub_cd AndAlso
-                                                    knjkmk.Kmk_cd <> inParam.Kmk_cd AndAlso
+                                                    Not (knjkmk.Kmk_main_cd = inParam.Kmk_main_cd AndAlso
+                                                    knjkmk.Kmk_sub_cd = inParam.Kmk_sub_cd AndAlso
+                                                    knjkmk.Kmk_cd = inParam.Kmk_cd) AndAlso
                                                     knjkmk.Hj_kmk_cd = inParam.Hj_kmk_cd.PadLeft(3) AndAlso
                                                     knjkmk.Kmk_mei = inParam.Kmk_mei
                                                Order By knjkmk.Kmk_main_cd, knjkmk.Kmk_sub_cd, knjkmk.Kmk_cd, knjkmk.Hj_kmk_cd
