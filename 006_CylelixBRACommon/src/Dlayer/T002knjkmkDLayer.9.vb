@@ -139,14 +139,14 @@ Namespace Dlayer
             Try
 
                 _logger.WriteInfoLog(methodName, "METHOD_START", Nothing, Nothing)
-                ' A row must have both Fdsnchntikng_flg and Nogykng_flg set; a row with only one
-                ' of the two flags is left out.
+                ' A row must have Fdsnchntikng_flg set and Nogykng_flg not set; delivery subjects
+                ' are left out.
                 Dim bradc As New BRADataContext(CType(DBConnection.GetConnection, IDbConnection))
 
                 ' SELECT文の生成
                 Dim query = From knjkmk In bradc.T002_knjkmk _
                     Where CType(knjkmk.Fdsnchntikng_flg, Boolean) = True _
-                    And CType(knjkmk.Nogykng_flg, Boolean) = True _
+                    And CType(knjkmk.Nogykng_flg, Boolean) = False _
                     Select knjkmk _
                     Order By knjkmk.Kmk_main_cd, knjkmk.Kmk_sub_cd, knjkmk.Kmk_cd, knjkmk.Hj_kmk_cd
 
