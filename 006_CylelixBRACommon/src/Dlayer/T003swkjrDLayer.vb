@@ -468,7 +468,7 @@ Namespace Dlayer
 
                 _logger.WriteInfoLog(nameSpaceClassMethod, "METHOD_START")
 
-                Dim bdc = New BRADataContext(_dbTransaction.Connection)
+                Using bdc = New BRADataContext(_dbTransaction.Connection)
 
                 bdc.Transaction = _dbTransaction
                 Using writer = New OutputWriter
@@ -483,6 +483,8 @@ Namespace Dlayer
                     bdc.SubmitChanges()
 
                     _logger.WriteOperaLog(nameSpaceClassMethod, writer.GetLog, _formId)
+
+                End Using
 
                 End Using
 
