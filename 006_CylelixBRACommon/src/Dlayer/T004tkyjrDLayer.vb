@@ -217,10 +217,10 @@ Namespace Dlayer
                 Dim dbContext As New BRADataContext(DBConnection.GetConnection)
 
                 ' 次行追加
-                Dim maxNo = (From tkyjr In dbContext.T004_tkyjr Select tkyjr.Knr_no).Max
+                Dim maxNo = If(dbContext.T004_tkyjr.Any(), (From tkyjr In dbContext.T004_tkyjr Select tkyjr.Knr_no).Max, Nothing)
 
-                ' maxNo is the SQL MAX of Knr_no. With no rows MAX yields NULL, and an exception
-                ' from mapping that result is reported as ZZM499E.
+                ' maxNo is the SQL MAX of Knr_no. With no rows it is the default value of the
+                ' Knr_no type.
                 outParam.Max_knr_no = maxNo
 
                 Return outParam
