@@ -126,11 +126,11 @@ Public Class T347_shohizei_kani_shinkokusho_dai2hyoDLayer
                 context.Log = logWriter
 
                 '** 削除処理 **
-                context.T347_shohizei_kani_shinkokusho_dai2hyo.DeleteOnSubmit((From q In context.T347_shohizei_kani_shinkokusho_dai2hyo
+                context.T347_shohizei_kani_shinkokusho_dai2hyo.DeleteAllOnSubmit((From q In context.T347_shohizei_kani_shinkokusho_dai2hyo
                 where
                     q.Kaik_nen_date = inParam.Kaik_nen_date _
                     AndAlso q.Jgynusi_mei = inParam.Jgynusi_mei
-                Select q).SingleOrDefault())
+                Select q).ToList())
 
                 context.SubmitChanges()
 
