@@ -120,7 +120,7 @@ Public Class T500idxDLayer
         Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
         Try
             _logger.WriteInfoLog(methodName, "METHOD_START")
-            Dim datacon As BRAIDXDataContext = New BRAIDXDataContext(DBConnection.GetConnection())
+            Dim datacon As BRAIDXDataContext = New BRAIDXDataContext(_dbTransaction.Connection())
             datacon.Transaction = _dbTransaction
             Using writer As New OutputWriter
 
