@@ -161,7 +161,7 @@ Public Class T600sqliteconvertmngDLayer
         Try
             _logger.WriteInfoLog(METHOD_NAME, "METHOD_START", Nothing, Nothing)
 
-            Dim db As BRAIDXDataContext = New BRAIDXDataContext(DBConnection.GetConnection())
+            Dim db As BRAIDXDataContext = New BRAIDXDataContext(_dbTransaction.Connection)
             db.Transaction = _dbTransaction
             Using outputWriter As New OutputWriter
                 db.Log = outputWriter
