@@ -16,7 +16,10 @@ Public Class BRACommonPlayer
         ' Sizes below are a constant divided by DPI, so the pixel height stays fixed: 864 / DPI
         ' points is 864 / 72 = 12 px at any DPI. That is 9 pt at 96 DPI and 7.2 pt at 120 DPI.
         ' Only the horizontal DPI is used.
-        Dim DPI As Single = frm.CreateGraphics().DpiX
+        Dim DPI As Single
+        Using g As Graphics = frm.CreateGraphics()
+            DPI = g.DpiX
+        End Using
 
         For Each c As Control In allControls
             ' Buttons always get the 12 px size.
@@ -287,6 +290,9 @@ Public Class BRACommonPlayer
         If showHelp Then
             Dim helpMenu As ToolStripMenuItem = GetHelpMenu()
             If helpMenu IsNot Nothing Then
+                If contextMenu Is Nothing Then
+                    contextMenu = New ContextMenuStrip()
+                End If
                 contextMenu.Items.Add(helpMenu)
             End If
         End If
