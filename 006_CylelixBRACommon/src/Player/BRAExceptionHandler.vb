@@ -77,13 +77,15 @@ Public Class BRAExceptionHandler
         ' both fail, nothing is shown.
         Try
             ' The quotes keep a path with spaces as one argument.
-            System.Diagnostics.Process.Start("notepad.exe", """" & result & """")
+            Using proc = System.Diagnostics.Process.Start("notepad.exe", """" & result & """")
+            End Using
             Exit Sub
         Catch ex As System.ComponentModel.Win32Exception
         End Try
 
         Try
-            System.Diagnostics.Process.Start("""" & result & """")
+            Using proc = System.Diagnostics.Process.Start("""" & result & """")
+            End Using
             Exit Sub
         Catch ex As System.ComponentModel.Win32Exception
         End Try
