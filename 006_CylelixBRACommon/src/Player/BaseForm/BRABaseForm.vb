@@ -186,7 +186,7 @@ Namespace Player.BaseForm
             '左右位置
             Dim _left As Int32 = (_targetForm.ClientRectangle.Width - _width) / 2
 
-            ' Exceptions are dropped here, but Finally still sets ThreadStop, so
+            ' Exceptions are traced here, and Finally still sets ThreadStop, so
             ' closeLoadingScreen's wait always ends.
             Try
 
@@ -210,6 +210,7 @@ Namespace Player.BaseForm
                 Loop
 
             Catch ex As Exception
+                System.Diagnostics.Trace.WriteLine(ex.ToString())
 
             Finally
 
@@ -272,8 +273,9 @@ Namespace Player.BaseForm
         Public Sub closeLoadingScreen()
 
             ' ThreadStop is False only between showLoadingScreen and the worker's Finally.
+            ' ThreadStart stays True after a failed worker until this call clears it.
             ' Otherwise this call does nothing.
-            If ThreadStop = False Then
+            If ThreadStop = False OrElse ThreadStart Then
                 ThreadStart = False
 
                 _targetForm.Enabled = True
