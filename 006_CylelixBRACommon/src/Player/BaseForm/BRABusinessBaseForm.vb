@@ -351,9 +351,9 @@ Namespace Player.BaseForm
 		''' ThreadStartをFalseにしてから閉じられていない場合、すべてメッセージを処理する。
 		''' </summary>
 		Public Sub closeLoadingScreen()
-			' ThreadStop is True when no overlay was started or the worker already finished, so a
-			' call without a matching show does nothing.
-			If ThreadStop Then
+			' ThreadStop is True and ThreadStart False when no overlay was started, so a call
+			' without a matching show does nothing.
+			If ThreadStop AndAlso Not ThreadStart Then
 				Return
 			End If
 
