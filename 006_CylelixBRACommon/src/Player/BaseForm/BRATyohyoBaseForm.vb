@@ -43,7 +43,13 @@ Public Class BRATyohyoBaseForm
     Me.BtnEsc.Caption = _btnNameList(13)
   End Sub
 
-  Private _currentDpiX As Single = Me.CreateGraphics().DpiX
+  Private _currentDpiX As Single = GetCurrentDpiX()
+
+  Private Function GetCurrentDpiX() As Single
+    Using g As System.Drawing.Graphics = Me.CreateGraphics()
+      Return g.DpiX
+    End Using
+  End Function
 
   Private Sub BRATyohyoBaseFrom_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
