@@ -167,6 +167,7 @@ Public Class KeyWordKmkDialogForm
                         ' nothing. Confirmation still needs the current row to be selected and not
                         ' a heading.
                         If DgvKmk.RowCount > 0 Then
+                            DgvKmk.CurrentCell = DgvKmk.Rows(0).Cells(0)
                             DgvKmk.Rows(0).Selected = True
                             Me.BtnCtrlEnter_Click(Nothing, Nothing)
                         End If
@@ -332,6 +333,9 @@ Public Class KeyWordKmkDialogForm
     Private Sub DgvKmk_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvKmk.CellClick
         ' A heading cannot stay selected, which also disables the confirm button through
         ' SelectionChanged.
+        If DgvKmk.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         Dim selectedKnjKmkRecord As T002_knjkmk = TryCast(_filterKmkDt.Rows(DgvKmk.CurrentRow.Index)(1), T002_knjkmk)
         If selectedKnjKmkRecord IsNot Nothing Then
             If String.Equals("   ", selectedKnjKmkRecord.Kmk_sub_cd) Then
