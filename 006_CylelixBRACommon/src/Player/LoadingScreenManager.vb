@@ -88,7 +88,7 @@ Public Class LoadingScreenManager
     End Sub
 
     Public Sub CloseLoadingScreen()
-        If _threadStop Then
+        If _threadStop AndAlso Not _threadStart Then
             Exit Sub
         End If
 
