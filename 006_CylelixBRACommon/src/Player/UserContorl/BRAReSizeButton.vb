@@ -331,12 +331,15 @@ Public Class BRAReSizeButton
     End Sub
 
     ''' <summary>
-    ''' These are the gray released images, applied when the control loads.
+    ''' These are the gray released images, applied when the control loads unless ShortcutKey is
+    ''' CtrlEnter, which has already set the blue released images.
     ''' </summary>
     Private Sub BRAReSizeButton_Load(sender As Object, e As EventArgs) Handles Me.Load
-        swapPanelImage(Me.PnlCenter, My.Resources.BTNBG_CENTER)
-        swapPictureBoxImage(Me.PibLeft, My.Resources.BTNBG_LEFT)
-        swapPictureBoxImage(Me.PibRight, My.Resources.BTNBG_RIGHT)
+        If (Me.ShortcutKey <> ShortcutKeyEnum.CtrlEnter) Then
+            swapPanelImage(Me.PnlCenter, My.Resources.BTNBG_CENTER)
+            swapPictureBoxImage(Me.PibLeft, My.Resources.BTNBG_LEFT)
+            swapPictureBoxImage(Me.PibRight, My.Resources.BTNBG_RIGHT)
+        End If
     End Sub
 End Class
 End Namespace
