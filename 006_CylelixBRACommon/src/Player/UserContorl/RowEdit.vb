@@ -1,4 +1,5 @@
 Imports System.ComponentModel
+Imports System.Globalization
 Imports Cylelix.BRA.Common.Common
 Namespace Player.UserContorl
 
@@ -137,13 +138,13 @@ Public Class RowEdit
     End Sub
 
     Private Sub EditLabelByNo(lblNo As Integer)
-        ' Nothing changes unless lblNo is within _editCount and that label is enabled. On success
-        ' the text box shows the two-digit prefix and _editNo follows.
-        If (lblNo > -1 AndAlso lblNo < _editCount AndAlso _lblAllList(lblNo).Enabled) Then
+        ' Nothing changes unless lblNo is within _editCount and that label is enabled and has text.
+        ' On success the text box shows the two-digit prefix and _editNo follows.
+        If (lblNo > -1 AndAlso lblNo < _editCount AndAlso _lblAllList(lblNo).Enabled AndAlso Not String.IsNullOrEmpty(_lblAllList(lblNo).Text)) Then
             For i As Integer = 0 To _editCount - 1 Step 1
                 If (i = lblNo) Then
                     _lblAllList(i).BackColor = Color.AliceBlue
-                    _lblAllList(i).Font = New Font(_lblAllList(i).Font, FontStyle.Bold)
+                    SetLabelFontStyle(_lblAllList(i), FontStyle.Bold)
                     _lblAllList(i).BorderStyle = BorderStyle.FixedSingle
                     Dim lblText As String = _lblAllList(i).Text
                     TxtNo_RowEdit.Text = lblText.Substring(0, 2)
@@ -151,10 +152,21 @@ Public Class RowEdit
                     _editNo = i
                 Else
                     _lblAllList(i).BackColor = Color.Transparent
-                    _lblAllList(i).Font = New Font(_lblAllList(i).Font, FontStyle.Regular)
+                    SetLabelFontStyle(_lblAllList(i), FontStyle.Regular)
                     _lblAllList(i).BorderStyle = BorderStyle.None
                 End If
             Next
+        End If
+    End Sub
+
+    Private Sub SetLabelFontStyle(lbl As Label, style As FontStyle)
+        If (lbl.Font.Style = style) Then
+            Return
+        End If
+        Dim oldFont As Font = lbl.Font
+        lbl.Font = New Font(oldFont, style)
+        If (Not lbl.Parent Is Nothing AndAlso Not oldFont Is lbl.Parent.Font AndAlso Not oldFont Is Control.DefaultFont) Then
+            oldFont.Dispose()
         End If
     End Sub
 
@@ -163,7 +175,7 @@ Public Class RowEdit
         ' The scan wraps with Mod over all _editCount slots starting at lblNo. It returns -1 if
         ' none is enabled.
         For i As Integer = stLblNo To lblNo + _editCount - 1 Step 1
-            If (_lblAllList(i Mod _editCount).Enabled) Then
+            If (_lblAllList(i Mod _editCount).Enabled AndAlso Not String.IsNullOrEmpty(_lblAllList(i Mod _editCount).Text)) Then
                 Return i Mod _editCount
             End If
         Next
@@ -175,7 +187,7 @@ Public Class RowEdit
         ' values and returns -1 when nothing is enabled.
         Dim stLblNo As Integer = lblNo + _editCount
         For i As Integer = stLblNo To lblNo Step -1
-            If (_lblAllList(i Mod _editCount).Enabled) Then
+            If (_lblAllList(i Mod _editCount).Enabled AndAlso Not String.IsNullOrEmpty(_lblAllList(i Mod _editCount).Text)) Then
                 Return i Mod _editCount
             End If
         Next
@@ -218,8 +230,8 @@ Public Class RowEdit
                         '行編集イベント発生
                         RaiseEvent EditRow(lblRowEditOption)
                         ' With the continuous-paste flag set, the panel stays open for repeated
-                        ' operations.
-                        If Not _renzokuHaritukeKbn Then
+                        ' operations, except for the close item.
+                        If Not _renzokuHaritukeKbn OrElse _lblAllList(lblNo - 1) Is Lbl9_RowEdit Then
                             Me.Visible = False
                         End If
                     End If
@@ -266,7 +278,8 @@ Public Class RowEdit
     End Sub
 
     Private Sub TxtNo_RowEdit_TextChanged(sender As Object, e As EventArgs) Handles TxtNo_RowEdit.TextChanged
-        If (Not String.IsNullOrEmpty(TxtNo_RowEdit.Text)) Then
+        Dim parsedNo As Integer
+        If (Not String.IsNullOrEmpty(TxtNo_RowEdit.Text)) AndAlso Integer.TryParse(TxtNo_RowEdit.Text, NumberStyles.None, CultureInfo.InvariantCulture, parsedNo) Then
 
             If (TxtNo_RowEdit.Text.Length > 1) Then
                 '２文字入力されたら先頭文字は置き換えられる
