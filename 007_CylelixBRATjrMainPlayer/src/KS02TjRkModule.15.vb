@@ -539,8 +539,8 @@ Partial Public Module KS02TjRkModule
                     items.Add(data.Shkyk_kis_kngk)
 
                     ' 新定額減価償却期間があるチェック
-                    Dim hikakuSTR As String = kokfunc.EditYMD("gjjMM", strDate, "yyyy/M/d")
-                    Dim hikakuSTR2 As String = kokfunc.EditYMD("gjjMM", "H1904", "yyyy/M/d")
+                    Dim hikakuSTR As String = kokfunc.EditYMD("gjjMM", strDate, "yyyy/MM/dd")
+                    Dim hikakuSTR2 As String = kokfunc.EditYMD("gjjMM", "H1904", "yyyy/MM/dd")
                     Dim wkSHKYKK As String
                     ' Method text: flags 3 and 4 give "", and flag 5 gives "その他". Otherwise
                     ' the result depends on the month check above, Shhnkn_sists_sntk_flg and
