@@ -173,10 +173,10 @@ Partial Public Module KS02TjRkModule
                     valueList1.Add(t114.Shkyk_kis_kngk)
 
                     '償却方法
-                    Dim Ssn_shutoku As String = common.EditYMD("gjjMM", ssn_shtk_gng_yy, "yyyy/M/d")
+                    Dim Ssn_shutoku As String = common.EditYMD("gjjMM", ssn_shtk_gng_yy, "yyyy/MM/dd")
                     ' The cutoff is era H, year 19, month 04 read as "gjjMM". Acquisitions on
                     ' or after it take the 定率/定額 names, earlier ones the 旧 names.
-                    Dim Ssn_kisei As String = common.EditYMD("gjjMM", "H1904", "yyyy/M/d")
+                    Dim Ssn_kisei As String = common.EditYMD("gjjMM", "H1904", "yyyy/MM/dd")
 
 
                     If t114.Shkyk_hoh_flg = 3 OrElse
