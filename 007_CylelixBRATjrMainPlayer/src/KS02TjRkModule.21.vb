@@ -922,7 +922,7 @@ Partial Public Module KS02TjRkModule
             ' The fourth medical row is not appended to the APF01610 list. Its five values are
             ' written one by one straight under xElement, each with the type given in its own
             ' call. Changing the column types of rows 1 to 3 does not affect these calls.
-            Call SetSingleElementValue(xElement, "APF01710", 0, _t106ksn2ngy.Ytnn_shme4_mei, "NUMBER")
+            Call SetSingleElementValue(xElement, "APF01710", 0, _t106ksn2ngy.Ytnn_shme4_mei, "WORD")
             Call SetSingleElementValue(xElement, "APF01720", 0, _t106ksn2ngy.Ytnn_ni4_su, "NUMBER")
             Call SetSingleElementValue(xElement, "APF01740", 0, _t106ksn2ngy.Ytnn_chngn4_kngk, "MONEY")
             Call SetSingleElementValue(xElement, "APF01750", 0, _t106ksn2ngy.Ytnn_gnbts4_kngk, "MONEY")
