@@ -91,16 +91,18 @@ Partial Public Module KS02TjRkModule
                     Exit For
                 Next
             Else
-                Dim management As New System.Management.ManagementObjectSearcher(
+                Using management As New System.Management.ManagementObjectSearcher(
                 "SELECT * FROM Win32_NetworkAdapterConfiguration WHERE MACAddress is not null"
                 )
-                Dim collection As System.Management.ManagementObjectCollection = management.Get()
-                Dim obj As System.Management.ManagementObject
-                For Each obj In collection
-                    macAddresses = obj("macaddress")
+                    Using collection As System.Management.ManagementObjectCollection = management.Get()
+                        Dim obj As System.Management.ManagementObject
+                        For Each obj In collection
+                            macAddresses = obj("macaddress")
 
-                    Exit For
-                Next
+                            Exit For
+                        Next
+                    End Using
+                End Using
             End If
 
             Return macAddresses
