@@ -17,8 +17,9 @@ Namespace BRABox.Manage
                                                              System.Text.Encoding.Default)
 
                 Else
+                    Dim charset As System.Text.Encoding = System.Text.Encoding.GetEncoding(charsetName)
                     Me.bufferedReader = New StreamReader(New FileStream(fileName, FileMode.Open, FileAccess.Read),
-                                                             System.Text.Encoding.GetEncoding(charsetName))
+                                                             charset)
                 End If
             Catch e As BRAException
                 Throw
