@@ -400,11 +400,11 @@ Public Class KS02CommonPLayer
             ' datNyusha stays at the default Date, the earliest value, when the era code is
             ' missing or the check fails. It is then earlier than datkssn.
             If Not IsNothing(strGngoCode) Then
-                ' The year is trimmed but not padded, while the month is padded to two digits; for
+                ' The year and the month are both trimmed and padded to two digits; for
                 ' example, "4" becomes "04". Checking before Parse keeps an invalid value from
                 ' throwing.
-                If BRADateUtil.Check("gjjMM", strGngoCode & CvtNothingToBlank(i_gnkssn.Ssn_shtk_yy) & (CvtNothingToBlank(i_gnkssn.Ssn_shtk_mm)).Trim().PadLeft(2, "0")) Then
-                    datNyusha = BRADateUtil.Parse("gjjMM", strGngoCode & CvtNothingToBlank(i_gnkssn.Ssn_shtk_yy) & (CvtNothingToBlank(i_gnkssn.Ssn_shtk_mm)).Trim().PadLeft(2, "0"))
+                If BRADateUtil.Check("gjjMM", strGngoCode & CvtNothingToBlank(i_gnkssn.Ssn_shtk_yy).PadLeft(2, "0") & (CvtNothingToBlank(i_gnkssn.Ssn_shtk_mm)).Trim().PadLeft(2, "0")) Then
+                    datNyusha = BRADateUtil.Parse("gjjMM", strGngoCode & CvtNothingToBlank(i_gnkssn.Ssn_shtk_yy).PadLeft(2, "0") & (CvtNothingToBlank(i_gnkssn.Ssn_shtk_mm)).Trim().PadLeft(2, "0"))
                 End If
             End If
             ' Fixed cutoff in the same gjjMM format. Rows dated at or after it give True for flags
