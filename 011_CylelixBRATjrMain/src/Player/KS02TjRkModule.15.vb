@@ -1,4 +1,5 @@
 Imports System.Text
+Imports System.Globalization
 Imports System.Xml.Linq
 Imports BRCommon.Util.Logger
 Imports BRCommon.Restriction
@@ -37,6 +38,8 @@ Partial Module KS02TjRkModule
             Dim S_STK1_YMD As String 'MMDD編集後摘要の一年前年月日
             Dim S_STK2_YMD As String 'MMDD編集後摘要の摘要開始日
             Dim FlgS_STK2_YMD As Boolean '①②判定フラグ
+            Dim dS_STK2_YMD As Date
+            Dim dT_SUM As Date
             Dim G As String = ""
             Dim T_SUM As String
 
@@ -415,8 +418,8 @@ Partial Module KS02TjRkModule
                     uragSetArray.Add(t114gnkssn.Shkyk_kis_kngk)
 
                     ' The acquisition month is converted to a Western date string. T_SUM is built
-                    ' with the same formats, so the two strings can be compared against each other
-                    ' below.
+                    ' with the same formats, so the two strings can be read as dates and compared
+                    ' against each other below.
                     S_STK2_YMD = comPlayer.EditYMD("gjjMM", S_STK1_YMD, "yyyy/M/d")
 
                     T_SUM = comPlayer.EditYMD("gjjMM", "H1904", "yyyy/M/d")
@@ -429,7 +432,7 @@ Partial Module KS02TjRkModule
                     ElseIf t114gnkssn.Shkyk_hoh_flg = 5 Then
                         sBuf = "その他"
                     Else
-                        If (String.Compare(S_STK2_YMD, T_SUM) >= 0) Then
+                        If (Date.TryParseExact(S_STK2_YMD, "yyyy/M/d", CultureInfo.InvariantCulture, DateTimeStyles.None, dS_STK2_YMD) AndAlso Date.TryParseExact(T_SUM, "yyyy/M/d", CultureInfo.InvariantCulture, DateTimeStyles.None, dT_SUM) AndAlso dS_STK2_YMD >= dT_SUM) Then
                             ' Assets on or after T_SUM get the current labels only when
                             ' Shhnkn_sists_sntk_flg is False. Otherwise they are handled like
                             ' earlier assets.
