@@ -803,7 +803,7 @@ Partial Public Module KS02TjRkModule
             SetElementValueList(xElement.Element("APF01610"), names, lengths, types, values)
             ' The fourth row is not part of the APF01610 repetition. Its five values go to
             ' separate single elements directly under xElement, one call per field.
-            SetSingleElementValue(xElement, "APF01710", 0, _t106ksn2ngy.Ytnn_shme4_mei, "NUMBER")
+            SetSingleElementValue(xElement, "APF01710", 0, _t106ksn2ngy.Ytnn_shme4_mei, "WORD")
             SetSingleElementValue(xElement, "APF01720", 0, _t106ksn2ngy.Ytnn_ni4_su, "NUMBER")
             SetSingleElementValue(xElement, "APF01740", 0, _t106ksn2ngy.Ytnn_chngn4_kngk, "MONEY")
             SetSingleElementValue(xElement, "APF01750", 0, _t106ksn2ngy.Ytnn_gnbts4_kngk, "MONEY")
