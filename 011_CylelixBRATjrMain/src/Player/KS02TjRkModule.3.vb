@@ -109,28 +109,28 @@ Namespace Player
                     For i As Integer = 0 To lstDataElm.Count - 1 Step 1
                         If lstDataElm.Item(i).FirstAttribute.Value = "SYOTOKU" Then
                             Dim ele As XElement
-                            ele = xElement.Element("DATA")
+                            ele = lstDataElm.Item(i)
                             SetSingleElementValue(ele, "STATUS", 0,
                                                    "0",
                                                    "WORD")
 
-                            ele = xElement.Element("DATA")
+                            ele = lstDataElm.Item(i)
                             SetSingleElementValue(ele, "NOZEISHA_ID", 0,
                                                    _userIdentify, "NUMBER")
 
-                            ele = xElement.Element("DATA")
+                            ele = lstDataElm.Item(i)
                             SetSingleElementValue(ele, "NOZEISHA_NM", 0,
                                                    _t000khnjh.Jgynusi_mei, "WORD")
 
-                            ele = xElement.Element("DATA")
+                            ele = lstDataElm.Item(i)
                             SetSingleElementValue(ele, "NOZEISHA_NM_KN", 0,
                                                    _t000khnjh.Jgynusi_kana, "WORD")
 
-                            ele = xElement.Element("DATA")
+                            ele = lstDataElm.Item(i)
                             SetSingleElementValue(ele, "NOZEISHA_ADR", 0,
                                                    jushoValue, "WORD")
 
-                            ele = xElement.Element("DATA")
+                            ele = lstDataElm.Item(i)
                             SetSingleElementValue(ele, "ZEIMUSHO_NM", 0,
                                                    zeimushoValue, "WORD")
                         End If
