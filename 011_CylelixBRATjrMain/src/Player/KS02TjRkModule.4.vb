@@ -107,7 +107,7 @@ Partial Public Module KS02TjRkModule
             ' _t206snkb42 is Nothing.
             If _t206snkb42 Is Nothing Then
                 _koa020_6ele.Remove()
-            ElseIf _t200snkb1.Snkk_snshts_snsi_flg = False Then
+            ElseIf _t200snkb1 Is Nothing OrElse _t200snkb1.Snkk_snshts_snsi_flg = False Then
                 _koa020_6ele.Remove()
             Else
                 'KOA020_6の新規項目を設定
@@ -122,7 +122,7 @@ Partial Public Module KS02TjRkModule
             ' Same gate as KOA020-6.
             If _t206snkb42 Is Nothing Then
                 _koa020_7ele.Remove()
-            ElseIf _t200snkb1.Snkk_snshts_snsi_flg = False Then
+            ElseIf _t200snkb1 Is Nothing OrElse _t200snkb1.Snkk_snshts_snsi_flg = False Then
                 _koa020_7ele.Remove()
             Else
                 'KOA020_7の新規項目を設定
@@ -137,7 +137,7 @@ Partial Public Module KS02TjRkModule
             ' Same gate as KOA020-6.
             If _t206snkb42 Is Nothing Then
                 _koa020_8ele.Remove()
-            ElseIf _t200snkb1.Snkk_snshts_snsi_flg = False Then
+            ElseIf _t200snkb1 Is Nothing OrElse _t200snkb1.Snkk_snshts_snsi_flg = False Then
                 _koa020_8ele.Remove()
             Else
                 'KOA020_8の新規項目を設定
