@@ -139,7 +139,9 @@ Namespace [String]
                                 ' and U+FF8E is row 0x19.
                                 Case ChrW(&HFF9F)
                                     '入力された文字が半角カナ + 半濁点の時
-                                    Return TBL_DAKUTEN(iAscW - &HFF8A + &H15)(2)
+                                    If currentChar >= ChrW(&HFF8A) And currentChar <= ChrW(&HFF8E) Then
+                                        Return TBL_DAKUTEN(iAscW - &HFF8A + &H15)(2)
+                                    End If
                                 Case Else
                             End Select
                         End If
