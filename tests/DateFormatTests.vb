@@ -68,6 +68,13 @@ Public Class DateFormatTests
     End Sub
 
     <Fact>
+    Public Sub MissingEraFileIsResourceError102()
+        Dim missing As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xml")
+        Dim ex = Assert.Throws(Of BRAResourceException)(Sub() EraManager.GetEraManager().ValidationDtdXml(missing))
+        Assert.Equal(102, ex.Code)
+    End Sub
+
+    <Fact>
     Public Sub SharedDefaultAttributeCannotBeChanged()
         Assert.Throws(Of BRAIllegalArgumentException)(Sub() BRADateFormatAttribute.DEFAULT.Gengou = "平成")
     End Sub

@@ -103,6 +103,10 @@ Public Class LoggerTests
         logger.WriteErrorLog("移行失敗")
     End Sub
 
+    Private Shared Sub WriteBatchLog()
+        Call New BRALogger("batch").WriteInfoLog("一括")
+    End Sub
+
     <Fact>
     Public Sub AppSettingsLoggerWritesInfoAndErrorLinesToTheirFiles()
         Assert.Null(RunInDomain(_dir, AppSettings(_dir), AddressOf WriteEveryLevel))
@@ -130,6 +134,22 @@ Public Class LoggerTests
         Assert.Contains("""shared""", defaultLog)
         Assert.DoesNotContain("own", defaultLog)
         Assert.Equal("BRAConfigurationException: コンフィグ [ BRATjr ] は既に存在します。", result)
+    End Sub
+
+    <Fact>
+    Public Sub ConfigFileSetsItsOwnQuoteCharacter()
+        Dim configFile As String = Path.Combine(_dir, "conf", "batch.config")
+        Directory.CreateDirectory(Path.GetDirectoryName(configFile))
+        File.WriteAllText(configFile, "<configuration><appSettings><add key=""Log_Level"" value=""Info"" />" &
+            $"<add key=""Log_Common_DebugInfo_FileName"" value=""{Path.Combine(_dir, "batch.csv")}"" />" &
+            $"<add key=""Log_Common_WarnErrorFatal_FileName"" value=""{Path.Combine(_dir, "batch-error.csv")}"" />" &
+            "<add key=""Log_QuotCharacter"" value=""single"" /></appSettings></configuration>")
+        Dim settings As Dictionary(Of String, String) = AppSettings(_dir)
+        settings("Log_ConfigFilePath") = Path.GetDirectoryName(configFile)
+
+        Assert.Null(RunInDomain(_dir, settings, AddressOf WriteBatchLog))
+
+        Assert.EndsWith(",'一括'", File.ReadAllText(Path.Combine(_dir, "batch.csv"), Sjis).TrimEnd())
     End Sub
 
     <Fact>

@@ -52,6 +52,12 @@ Public Class NumberFormatTests
         Assert.Equal(541, ex.Code)
     End Sub
 
+    <Fact>
+    Public Sub PlainAffixTextIsMatchedLiterally()
+        Assert.Equal(1234D, BRANumberFormat.Parse("\#,##0", "\1,234"))
+        Assert.Equal(1234D, BRANumberFormatNC.Parse("\#,##0", "\1,234"))
+    End Sub
+
     <Theory>
     <InlineData("#,##0.#0")>
     <InlineData("$#,##0$")>
