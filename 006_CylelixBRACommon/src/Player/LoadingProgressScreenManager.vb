@@ -105,7 +105,7 @@ Public Class LoadingProgressScreenManager
     End Sub
 
     Public Sub CloseLoadingScreen()
-        If _threadStop Then
+        If _threadStop AndAlso Not _threadStart Then
             Exit Sub
         End If
 
