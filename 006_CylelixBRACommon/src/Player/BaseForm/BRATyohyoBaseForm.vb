@@ -442,7 +442,7 @@ Public Class BRATyohyoBaseForm
   ''' <summary> ローディング画面消す(処理が終わったら呼ぶ) </summary>
   Public Sub closeLoadingScreen()
     ' ThreadStop starts out True, so calling this without a prior showLoadingScreen does nothing.
-    If Not (ThreadStop) Then
+    If Not (ThreadStop) OrElse ThreadStart Then
       ThreadStart = False
 
       ' フォームの使用許可
