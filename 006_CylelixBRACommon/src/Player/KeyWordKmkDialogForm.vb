@@ -354,6 +354,9 @@ Public Class KeyWordKmkDialogForm
     ''' <remarks></remarks>
     Private Sub DgvKmk_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvKmk.CellDoubleClick
         ' A double-click on a non-heading row confirms at once.
+        If DgvKmk.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         Dim selectedKnjKmkRecord As T002_knjkmk = TryCast(_filterKmkDt.Rows(DgvKmk.CurrentRow.Index)(1), T002_knjkmk)
         If selectedKnjKmkRecord IsNot Nothing Then
             If String.Equals("   ", selectedKnjKmkRecord.Kmk_sub_cd) Then
