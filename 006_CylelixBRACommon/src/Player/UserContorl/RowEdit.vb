@@ -219,8 +219,8 @@ Public Class RowEdit
                 changedLblNo = SelectNextEnabled(changedLblNo)
                 EditLabelByNo(changedLblNo)
             Case Keys.Enter
-                If (Not String.IsNullOrEmpty(TxtNo_RowEdit.Text)) Then
-                    Dim lblNo As Integer = CInt(TxtNo_RowEdit.Text)
+                Dim lblNo As Integer
+                If (Not String.IsNullOrEmpty(TxtNo_RowEdit.Text)) AndAlso Integer.TryParse(TxtNo_RowEdit.Text, NumberStyles.None, CultureInfo.InvariantCulture, lblNo) Then
                     If (lblNo > 0 AndAlso lblNo <= _editCount AndAlso _lblAllList(lblNo - 1).Enabled) Then
                         '行編集内容取得
                         Dim lblText As String = _lblAllList(lblNo - 1).Text
@@ -256,7 +256,7 @@ Public Class RowEdit
                 '活性なし
                 For Each Lbl As Label In _lblAllList
                     Lbl.BackColor = Color.Transparent
-                    Lbl.Font = New Font(Lbl.Font, FontStyle.Regular)
+                    SetLabelFontStyle(Lbl, FontStyle.Regular)
                     Lbl.BorderStyle = BorderStyle.None
                 Next
                 TxtNo_RowEdit.Text = String.Empty
