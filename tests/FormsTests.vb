@@ -101,6 +101,21 @@ Public Class FormsTests
         Assert.Null(dialog.SelectedKnjKmkInfo)
     End Sub
 
+    <Fact>
+    Public Sub KeywordLookupEnterInTheBoxTakesTheTopRowAfterMovingDown()
+        Dim dialog As New KeyWordKmkDialogForm With {.InputValue = "genkin", .KnjKmkList = New List(Of T002_knjkmk) From {
+            Account("1", "111", "   ", "001", "現金", "ｹﾞﾝｷﾝ", "genkin", 0),
+            Account("1", "115", "   ", "005", "現金過不足", "ｹﾞﾝｷﾝｶﾌﾞｿｸ", "genkinkabusoku", 0)}}
+        dialog.Show()
+        Pump()
+        Dim grid = Find(Of DataGridView)(dialog, "DgvKmk")
+        grid.CurrentCell = grid.Rows(1).Cells(0)
+        dialog.ActiveControl = Find(Of TextBox)(dialog, "TxtKmk")
+        Press(dialog, Keys.Enter)
+        Assert.False(dialog.Visible)
+        Assert.Equal("111", dialog.SelectedKnjKmkInfo.KnjKmkCd)
+    End Sub
+
     Private Shared Function SampleKhnjh() As T000_khnjh
         Return New T000_khnjh With {.Jgynusi_mei = "青色太郎", .Gysh_kbn = 1, .Kaik_nend = 2025, .Jgysho_mei = "青色商店",
                                     .Tndshhiz_flg = True, .Tndshhiz_kbn = 1}
@@ -231,6 +246,35 @@ Public Class FormsTests
         Dim processCmdKey = GetType(RowEdit).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance)
         processCmdKey.Invoke(rowEdit, New Object() {msg, Keys.Enter})
         Assert.Equal({"行挿入"}, edits)
+        Assert.False(rowEdit.Visible)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RowEditArrowsSkipTheSlotsWithoutAnOption()
+        Dim form As New Form()
+        Dim rowEdit As New RowEdit With {.RowEditOptionsList = {BRACommonConst.RowEditOptions.ROWDEL, BRACommonConst.RowEditOptions.ROWINSERT}}
+        form.Controls.Add(rowEdit)
+        form.Show()
+        Pump()
+        Dim processCmdKey = GetType(RowEdit).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance)
+        processCmdKey.Invoke(rowEdit, New Object() {New Message(), Keys.Right})
+        processCmdKey.Invoke(rowEdit, New Object() {New Message(), Keys.Right})
+        Assert.Equal("09", Find(Of TextBox)(rowEdit, "TxtNo_RowEdit").Text)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RowEditCloseItemByNumberHidesThePanelInContinuousPaste()
+        Dim form As New Form()
+        Dim rowEdit As New RowEdit With {.RowEditOptionsList = {BRACommonConst.RowEditOptions.ROWPASTE},
+                                         .RowEditEnabledList = {True}, .RenzokuHaritukeKbn = True}
+        form.Controls.Add(rowEdit)
+        form.Show()
+        Pump()
+        Find(Of TextBox)(rowEdit, "TxtNo_RowEdit").Text = "9"
+        Dim processCmdKey = GetType(RowEdit).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance)
+        processCmdKey.Invoke(rowEdit, New Object() {New Message(), Keys.Enter})
         Assert.False(rowEdit.Visible)
         form.Close()
     End Sub
@@ -406,6 +450,17 @@ Public Class FormsTests
         grid.CurrentCellPosition = New CellPosition(1, 1)
         nextAction.Execute(grid)
         Assert.Equal(New CellPosition(0, 0), grid.CurrentCellPosition)
+    End Sub
+
+    <Fact>
+    Public Sub GridEnterSkipsAdjacentReadOnlyCells()
+        Dim grid = SampleGrid()
+        grid.Rows(0).Cells("kind").ReadOnly = True
+        grid.Rows(1).Cells("name").ReadOnly = True
+        grid.CurrentCellPosition = New CellPosition(0, 0)
+        Dim nextAction As New CommonCustomNext()
+        nextAction.Execute(grid)
+        Assert.Equal(New CellPosition(1, 1), grid.CurrentCellPosition)
     End Sub
 
 End Class

@@ -48,6 +48,21 @@ Public Class MyNumberTests
     End Sub
 
     <Fact>
+    Public Sub SpouseAndRetirementRelativeOfAnotherNameDoNotTakeTheEarlierNumbers()
+        UserInfo.PrintMyNumberItems = Nothing
+        Dim old = MyNumberItems.GetInstance(2024, Nothing, New T201_snkb2 With {.Higush_shme_mei = "花子", .Higush_jumnze_other_chosei_flg = False,
+                                                                               .Tishkshtk_ar_shnzk_shmi = "一郎"}, Nothing, Nothing, Nothing, Nothing)
+        For Each item In old.GetItemsFor全件一覧表示().Skip(1)
+            item.マイナンバー = "123456789018"
+        Next
+        UserInfo.PrintMyNumberItems = old
+        Dim items = MyNumberItems.GetInstance(2024, Nothing, New T201_snkb2 With {.Higush_shme_mei = "良子", .Higush_jumnze_other_chosei_flg = False,
+                                                                                 .Tishkshtk_ar_shnzk_shmi = "二郎"}, Nothing, Nothing, Nothing, Nothing)
+        UserInfo.PrintMyNumberItems = Nothing
+        Assert.Equal({"", ""}, {items.Get配偶者マイナンバー(), items.Get退職所得親族マイナンバー()})
+    End Sub
+
+    <Fact>
     Public Sub AgeCountsUpOnTheDayBeforeTheBirthday()
         Assert.True(New Age(New Date(2002, 1, 2)).IsUnder23(2024))
         Assert.False(New Age(New Date(2002, 1, 1)).IsUnder23(2024))
