@@ -243,13 +243,13 @@ Partial Public Module KS02TjRkModule
                     Dim shhns_ym As String = comCls.EditYMD("gjjMM", shtksyymm, "yyyy/M/d") '資格取得日の年月を西暦の日付に変換する。
                     ' The cutoff goes through the same EditYMD conversion as shhns_ym, so both
                     ' values are in the same "yyyy/M/d" form before comparing.
-                    Dim tanetsuke_sikishho_histy As String = comCls.EditYMD("gjjMM", "H1904", "yyyy/M/d") '平成31年4月
+                    Dim tanetsuke_sikishho_histy As String = comCls.EditYMD("gjjMM", "H1904", "yyyy/M/d") '平成19年4月
                     Dim shhnsDate As Date
                     Dim tanetsukeDate As Date
                     ' String.Compare is only the fallback when either value fails to parse as
                     ' "yyyy/M/d". When both parse, the date comparison replaces it.
                     ' String.Compare ranks Nothing below any string, so a Nothing shhns_ym
-                    ' lands in the before-平成31年4月 branch.
+                    ' lands in the before-平成19年4月 branch.
                     Dim compareResult As Integer = String.Compare(shhns_ym, tanetsuke_sikishho_histy)
                     If Date.TryParseExact(shhns_ym, "yyyy/M/d", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, shhnsDate) AndAlso
                             Date.TryParseExact(tanetsuke_sikishho_histy, "yyyy/M/d", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, tanetsukeDate) Then
@@ -265,7 +265,7 @@ Partial Public Module KS02TjRkModule
                         nofukbn_nm = "その他"
 
                     Else '区分が普通徴収・現年度以外・免除以外の場合
-                        If compareResult >= 0 Then '資格取得日が平成31/4月以降の場合か調べる
+                        If compareResult >= 0 Then '資格取得日が平成19/4月以降の場合か調べる
                             If t114.Shhnkn_sists_sntk_flg = False Then '単一年度納付決定対象者でないか調べる
 
                                 ' Flag 2 is the only value that gives a 定率 name. Every other
@@ -293,7 +293,7 @@ Partial Public Module KS02TjRkModule
                                     End If
                                 End If
                             End If
-                        Else '平成31年4月より前の場合
+                        Else '平成19年4月より前の場合
                             Dim result As Boolean
                             result = comCls.SetLocalvariable(t114, _t006cd, _t000khnjh)
                             '中でNothingが返ってきたら処理をとにかく飛ばすために次に進めるようにする。

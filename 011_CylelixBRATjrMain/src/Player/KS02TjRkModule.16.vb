@@ -225,7 +225,7 @@ Namespace Player
         End If
 
         ' AMG00700 and AMG00720 are skipped here because they are Kmt columns of the repeating
-        ' groups. Jgynusi_kri_kngk takes AMG00730, which lies between them.
+        ' groups. Jgynusi_kri_kngk takes AMG00730, which follows them.
         ConditionalSetSingleElementValue(xElement, "AMG00640", 0, _t104ksn4ipn.Kmt_shritgt_kngk, "MONEY", print_flg)
         ConditionalSetSingleElementValue(xElement, "AMG00650", 0, _t104ksn4ipn.Kmt_kikke_kngk, "MONEY", print_flg)
         ConditionalSetSingleElementValue(xElement, "AMG00660", 0, _t104ksn4ipn.Kmt_krir_kngk, "MONEY", print_flg)
