@@ -101,6 +101,22 @@ Public Class OutputTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AnAssetBoughtInASingleDigitEraYearAfterTheCutoffKeepsItsUsefulLife()
+        ' 令和3年4月 is after the 平成19年4月 cutoff, so the nearly written-off row keeps its useful life.
+        UserInfo.SdfFilePath = TjrRun.SampleDb(_dir)
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Try
+            Dim asset As New T114_gnkssn With {.Gngo_cd = 5, .Ssn_shtk_yy = "3", .Ssn_shtk_mm = "4", .Shkyk_hoh_flg = 1,
+                                               .Shhnkn_sists_sntk_flg = False, .Shtk_kngk = 1000000, .Ksh_mishkyak_kngk = 1}
+            Dim codes As New List(Of T006_cd) From {New T006_cd With {.Code_kbn = "102", .In_cd = "5", .Out_cd = "R"}}
+            Dim khnjh As New T000_khnjh With {.Kaikkknstr_date = New Date(2024, 1, 1), .Kaikkknend_date = New Date(2024, 12, 31)}
+            Assert.True(New KS02CommonPLayer().EditGnKssnMeisai(asset, codes, khnjh, False))
+        Finally
+            DBConnection.CloseDB()
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>
