@@ -37,12 +37,14 @@ Partial Public Class T002knjkmkDLayer
                               Where (knjkmk.Kmk_cd = ksn1ipn.Kmk1_cd Or knjkmk.Kmk_cd = ksn1ipn.Kmk2_cd Or knjkmk.Kmk_cd = ksn1ipn.Kmk3_cd Or knjkmk.Kmk_cd = ksn1ipn.Kmk4_cd Or knjkmk.Kmk_cd = ksn1ipn.Kmk5_cd Or knjkmk.Kmk_cd = ksn1ipn.Kmk6_cd _
                               Or knjkmk.Kmk_cd = ksn1ipn.Kmk_krmd1_cd Or knjkmk.Kmk_cd = ksn1ipn.Kmk_krmd2_cd Or knjkmk.Kmk_cd = ksn1ipn.Kmk_krir1_cd Or knjkmk.Kmk_cd = ksn1ipn.Kmk_krir2_cd) _
                               AndAlso knjkmk.Kmk_cd <> inParam.Kmk_cd AndAlso knjkmk.Hj_kmk_cd = inParam.Hj_kmk_cd.PadLeft(3)
+                              Select knjkmk
+                              Distinct
                               Order By knjkmk.Kmk_main_cd, knjkmk.Kmk_sub_cd, knjkmk.Kmk_cd, knjkmk.Hj_kmk_cd)
 
 
-            ' One code matching several slots or rows appears once per match, so duplicates are
-            ' removed here.
-            out.T002_knjkmklist = selectData.Select(Of T002_knjkmk)(Function(knjkmk) knjkmk.knjkmk).Distinct.ToList 'DISTINCT
+            ' One code matching several slots or rows appears once per match, so Distinct above
+            ' removes the duplicates.
+            out.T002_knjkmklist = selectData.ToList 'DISTINCT
 
             Return out
 

@@ -74,6 +74,8 @@ Partial Public Class T002knjkmkDLayer
                                     ) AndAlso
                                     knjkmk.Kmk_cd <> inParam.Kmk_cd AndAlso
                                     knjkmk.Hj_kmk_cd <> inParam.Hj_kmk_cd.PadLeft(3)
+                                 Select knjkmk
+                                 Distinct
                                  Order By knjkmk.Kmk_main_cd,
                                           knjkmk.Kmk_sub_cd,
                                           knjkmk.Kmk_cd,
@@ -83,7 +85,7 @@ Partial Public Class T002knjkmkDLayer
             ' The join yields one row for each matching voucher line, so the same account can
             ' repeat. Select keeps only the account record and Distinct removes the repeats. The
             ' query runs here, so database errors surface inside the Try.
-            returnValue.T002_knjkmklist = w_t002_knjkmk.Select(Function(s) s.knjkmk).Distinct().ToList()
+            returnValue.T002_knjkmklist = w_t002_knjkmk.ToList()
 
 
             ' The Finally block still writes the end log after this return.

@@ -59,14 +59,15 @@ Partial Public Class T002knjkmkDLayer
                             knjkmk.Kmk_cd = ksn4ipn.Kmk37_cd) AndAlso
                             knjkmk.Kmk_cd <> inParam.Kmk_cd AndAlso
                             knjkmk.Hj_kmk_cd = inParam.Hj_kmk_cd.PadLeft(3)
+                        Select
+                            knjkmk
+                        Distinct
                         Order By
                             knjkmk.Kmk_main_cd,
                             knjkmk.Kmk_sub_cd,
                             knjkmk.Kmk_cd,
                             knjkmk.Hj_kmk_cd
-                        Select
-                            knjkmk
-                    ).Distinct().ToList
+                    ).ToList
 
             '戻り値設定
             outParam.T002_knjkmklist = list

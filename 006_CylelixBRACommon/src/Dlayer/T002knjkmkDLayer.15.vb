@@ -36,12 +36,12 @@ Partial Public Class T002knjkmkDLayer
             AndAlso ( _
                 knjkmk.Hj_kmk_cd = (inParam.Hj_kmk_cd.PadLeft(3)) _
             ) _
-            Order By knjkmk.Kmk_main_cd, knjkmk.Kmk_sub_cd, knjkmk.Kmk_cd, knjkmk.Hj_kmk_cd _
-                Select knjkmk
+                Select knjkmk Distinct _
+            Order By knjkmk.Kmk_main_cd, knjkmk.Kmk_sub_cd, knjkmk.Kmk_cd, knjkmk.Hj_kmk_cd
             '20250924 追加処理 end
 
             '20250924 追加処理 start
-            Dim list = query.Distinct.ToList()
+            Dim list = query.ToList()
             '20250924 追加処理 end
             outParam.T002_knjkmklist = list
 

@@ -50,12 +50,12 @@ ByVal inParam As T002knjkmkDLayer_SelectT002knjkmk10JListIn
                                    s.knjkmk.Kmk_cd = s.ksn1ngy.Kmk_krir2_cd And s.knjkmk.Hj_kmk_cd = s.ksn1ngy.Hjkmk_krir2_cd) AndAlso
                                   s.knjkmk.Kmk_cd <> inParam.Kmk_cd AndAlso
                                   s.knjkmk.Hj_kmk_cd <> inParam.Hj_kmk_cd.PadLeft(3)).
-                OrderBy(Function(s) s.knjkmk.Kmk_main_cd).
-                ThenBy(Function(s) s.knjkmk.Kmk_sub_cd).
-                ThenBy(Function(s) s.knjkmk.Kmk_cd).
-                ThenBy(Function(s) s.knjkmk.Hj_kmk_cd).
                 Select(Function(s) s.knjkmk).
-                Distinct().ToList()
+                Distinct().
+                OrderBy(Function(knjkmk) knjkmk.Kmk_main_cd).
+                ThenBy(Function(knjkmk) knjkmk.Kmk_sub_cd).
+                ThenBy(Function(knjkmk) knjkmk.Kmk_cd).
+                ThenBy(Function(knjkmk) knjkmk.Hj_kmk_cd).ToList()
 
                 returnValue.T002_knjkmklist = lResultKmkList
 

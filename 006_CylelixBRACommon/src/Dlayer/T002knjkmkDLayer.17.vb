@@ -48,14 +48,15 @@ Partial Public Class T002knjkmkDLayer
                           knjkmk.Kmk_cd = ksn4ngy.Kmk37_cd) AndAlso
                           knjkmk.Kmk_cd <> inParam.Kmk_cd AndAlso
                           knjkmk.Hj_kmk_cd = inParam.Hj_kmk_cd.PadLeft(3)
+                          Select knjkmk
+                          Distinct
                           Order By knjkmk.Kmk_main_cd,
                           knjkmk.Kmk_sub_cd,
                           knjkmk.Kmk_cd,
-                          knjkmk.Hj_kmk_cd
-                          Select knjkmk)
+                          knjkmk.Hj_kmk_cd)
 
             '重複レコードは除く
-            outParam.T002_knjkmklist = qResult.Distinct.ToList
+            outParam.T002_knjkmklist = qResult.ToList
 
             ' The query runs only at ToList above; no matching account gives an empty list, not
             ' Nothing.

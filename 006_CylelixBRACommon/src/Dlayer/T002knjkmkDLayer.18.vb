@@ -57,8 +57,9 @@ Partial Public Class T002knjkmkDLayer
                             (knjkmk.Kmk_cd = ksn4ngy.Kmk37_cd And knjkmk.Hj_kmk_cd = ksn4ngy.Hjkmk37_cd)) _
                         AndAlso knjkmk.Kmk_cd <> inParam.Kmk_cd _
                         AndAlso knjkmk.Hj_kmk_cd <> inParam.Hj_kmk_cd.PadLeft(3) _
-                     Order By knjkmk.Kmk_main_cd, knjkmk.Kmk_sub_cd, knjkmk.Kmk_cd, knjkmk.Hj_kmk_cd _
-                     Select knjkmk).Distinct().ToList()
+                     Select knjkmk _
+                     Distinct _
+                     Order By knjkmk.Kmk_main_cd, knjkmk.Kmk_sub_cd, knjkmk.Kmk_cd, knjkmk.Hj_kmk_cd).ToList()
 
             'returnデータ作成
             outParam.T002_knjkmklist = T002_knjkmklist

@@ -40,11 +40,12 @@ Partial Public Class T002knjkmkDLayer
                          knjkmk.Kmk_cd <> inParam.Kmk_cd AndAlso
                          knjkmk.Hj_kmk_cd _
                             = inParam.Hj_kmk_cd.PadLeft(3)
+                   Select knjkmk
+                   Distinct
                    Order By knjkmk.Kmk_main_cd,
                             knjkmk.Kmk_sub_cd,
                             knjkmk.Kmk_cd,
-                            knjkmk.Hj_kmk_cd
-                   Select knjkmk).Distinct().ToList()
+                            knjkmk.Hj_kmk_cd).ToList()
 
             outParam.T002_knjkmklist = col
 

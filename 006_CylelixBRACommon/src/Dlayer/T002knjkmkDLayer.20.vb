@@ -34,14 +34,14 @@ Namespace Dlayer
                                               (knjkmk.Kmk_cd = ksn1fdsn.Kmk5_cd And knjkmk.Hj_kmk_cd = ksn1fdsn.Hjkmk5_cd)) AndAlso
                                              knjkmk.Kmk_cd <> inParam.Kmk_cd AndAlso
                                              knjkmk.Hj_kmk_cd <> inParam.Hj_kmk_cd.PadLeft(3)
+                                       Select
+                                       knjkmk
+                                       Distinct
                                        Order By
                                        knjkmk.Kmk_main_cd,
                                        knjkmk.Kmk_sub_cd,
                                        knjkmk.Kmk_cd,
-                                       knjkmk.Hj_kmk_cd
-                                       Select
-                                       knjkmk
-                                       Distinct).ToList()
+                                       knjkmk.Hj_kmk_cd).ToList()
 
                 outParam.T002_knjkmklist = T002_knjkmklist
 

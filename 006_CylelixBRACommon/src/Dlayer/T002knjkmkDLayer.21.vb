@@ -37,9 +37,10 @@ Partial Public Class T002knjkmkDLayer
                     AndAlso _
                     knjkmk.Kmk_cd <> inParam.Kmk_cd AndAlso _
                     knjkmk.Hj_kmk_cd = inParam.Hj_kmk_cd.PadLeft(3) _
-                Order By knjkmk.Kmk_main_cd, knjkmk.Kmk_sub_cd, knjkmk.Kmk_cd, knjkmk.Hj_kmk_cd _
                 Select knjkmk _
-            ).Distinct()
+                Distinct _
+                Order By knjkmk.Kmk_main_cd, knjkmk.Kmk_sub_cd, knjkmk.Kmk_cd, knjkmk.Hj_kmk_cd _
+            )
 
             ' The query runs here. Distinct keeps one entry per code that several mapping rows or
             ' columns match, and no match gives an empty list.
