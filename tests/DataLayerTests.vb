@@ -90,6 +90,24 @@ Public Class DataLayerTests
         Assert.Empty(layer.SelectT002knjkmk(Function(k) True))
     End Sub
 
+    ' The update takes the sub-account code unpadded, as the delete and the selects do.
+    <Fact>
+    Public Sub T002_UpdateWithUnpaddedSubAccountCode()
+        Dim layer As New T002knjkmkDLayer("TEST", _tx)
+        layer.InsertT002knjkmk(New T002knjkmkDLayer_InsertT002knjkmkIn With {.T002_knjkmk = New T002_knjkmk With {.Kmk_main_cd = "1", .Kmk_sub_cd = "1", .Kmk_cd = "101", .Hj_kmk_cd = "  5", .Kmk_mei = "現金"}})
+        layer.UpdateT002knjkmk(New T002knjkmkDLayer_UpdateT002knjkmkIn With {.T002_knjkmk = New T002_knjkmk With {.Kmk_main_cd = "1", .Kmk_sub_cd = "1", .Kmk_cd = "101", .Hj_kmk_cd = "5", .Kmk_mei = "小口現金"}})
+        Assert.Equal("小口現金", layer.SelectT002knjkmk(Function(k) True).Single().Kmk_mei)
+    End Sub
+
+    ' Detail-form accounts without the delivery accounts.
+    <Fact>
+    Public Sub T002_DetailFormAccountsLeaveOutDeliveryAccounts()
+        Dim layer As New T002knjkmkDLayer("TEST", _tx)
+        layer.InsertT002knjkmk(New T002knjkmkDLayer_InsertT002knjkmkIn With {.T002_knjkmk = New T002_knjkmk With {.Kmk_main_cd = "1", .Kmk_sub_cd = "1", .Kmk_cd = "101", .Hj_kmk_cd = "  0", .Fdsnchntikng_flg = True, .Nogykng_flg = False}})
+        layer.InsertT002knjkmk(New T002knjkmkDLayer_InsertT002knjkmkIn With {.T002_knjkmk = New T002_knjkmk With {.Kmk_main_cd = "1", .Kmk_sub_cd = "1", .Kmk_cd = "102", .Hj_kmk_cd = "  0", .Fdsnchntikng_flg = True, .Nogykng_flg = True}})
+        Assert.Equal({"101"}, layer.SelectT002knjkmk36List().T002_knjkmklist.Select(Function(k) k.Kmk_cd))
+    End Sub
+
     ' Accounts that own depreciable assets, through T002_knjkmk's association to T114_gnkssn: each
     ' once, in account order, whatever order the rows were written in.
     <Fact>
@@ -113,6 +131,15 @@ Public Class DataLayerTests
         Assert.Equal("家賃", layer.SelectT004tkyjr01List().T004_tkyjrlist.Single().Tky_mei)
         layer.DeleteT004tkyjr03()
         Assert.Empty(layer.SelectT004tkyjr01List().T004_tkyjrlist)
+    End Sub
+
+    ' The largest entry number, from which the next entry is numbered; 0 while the table is empty.
+    <Fact>
+    Public Sub T004_LargestEntryNumber_ZeroWhenEmpty()
+        Dim layer As New T004tkyjrDLayer("TEST", _tx)
+        Assert.Equal(0, layer.SelectT004tkyjr01().Max_knr_no)
+        layer.InsertT004tkyjr(New T004tkyjrDLayer_InsertT004tkyjrIn With {.T004_tkyjr = New T004_tkyjr With {.Knr_no = 3, .Tky_mei = "家賃"}})
+        Assert.Equal(3, layer.SelectT004tkyjr01().Max_knr_no)
     End Sub
 
     <Fact>

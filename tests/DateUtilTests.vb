@@ -57,6 +57,16 @@ Public Class DateUtilTests
     End Sub
 
     <Fact>
+    Public Sub ToDateTimeKeepsMillisecondsBelow100()
+        Assert.Equal(New Date(2025, 3, 1, 9, 30, 0, 5), BRADateUtil.ToDateTime(7, 3, 1, 9, 30, 0, 5, 5))
+    End Sub
+
+    <Fact>
+    Public Sub CheckRefusesAShortFixedWidthWesternDate()
+        Assert.False(BRADateUtil.Check("yyyyMMdd", "2025031"))
+    End Sub
+
+    <Fact>
     Public Sub TwoDigitFormatsArePaddedAndYearMonthDayWithSlashesIsServed()
         Dim d As New Date(2025, 3, 7)
         Assert.Equal({"3", "03", "7", "07"}, {BRADateUtil.Format("M", d), BRADateUtil.Format("MM", d), BRADateUtil.Format("d", d), BRADateUtil.Format("dd", d)})
