@@ -151,17 +151,15 @@ Namespace Dlayer
                     dbContext.Log = ow
 
                     'キーが一致するT308ipnkshheadモデルを削除する
-                    dbContext.T308_ipnkshhead.DeleteOnSubmit(
+                    dbContext.T308_ipnkshhead.DeleteAllOnSubmit(
                        (From q In dbContext.T308_ipnkshhead
                                    Where q.Kaik_nen_date = inParam.Kaik_nen_date _
                                       And q.Jgynusi_mei = inParam.Jgynusi_mei
-                                   Select q).SingleOrDefault())
+                                   Select q).ToList())
                     'DBの変更を実行する
                     dbContext.SubmitChanges()
 
-                    ' The delete assumes the date and name pair exists. If nothing matches,
-                    ' DeleteOnSubmit receives Nothing and fails, and the caller sees
-                    ' BRASystemException.
+                    ' If nothing matches the date and name pair, nothing is deleted.
                     Me._logger.WriteOperaLog(METHOD_NAME, ow.GetLog(), _formId)
 
                 End Using

@@ -127,18 +127,17 @@ Namespace Dlayer
                 Using writer = New OutputWriter
                     dbContext.Log = writer
 
-                    ' If no record matches, Nothing is passed to DeleteOnSubmit, which throws. A
-                    ' missing record therefore fails with ZZM499E rather than deleting nothing.
+                    ' If no record matches, nothing is deleted.
                     Dim tbl = dbContext.T302_knisnk
 
                     ' メーカー登録（申請者）削除処理
-                    tbl.DeleteOnSubmit(
+                    tbl.DeleteAllOnSubmit(
                         (From q In dbContext.T302_knisnk
                            Where
                              q.Kaik_nen_date = inParam.Kaik_nen_date AndAlso
                              q.Jgynusi_mei = inParam.Jgynusi_mei
                              Select q
-                             ).SingleOrDefault
+                             ).ToList()
                              )
                     dbContext.SubmitChanges()
                     _logger.WriteOperaLog(methodName, writer.GetLog(), _formId)

@@ -151,15 +151,13 @@ Public Class T303knifhy5DLayer
                 ' コンテキストのログ出力先を設定
                 db.Log = writer
                 ' 削除対象の情報を取得
-                db.T303_knifhy5.DeleteOnSubmit(
+                db.T303_knifhy5.DeleteAllOnSubmit(
                     (From q In db.T303_knifhy5 _
                     Where _
                     q.Kaik_nen_date = inParam.Kaik_nen_date And _
                     q.Jgynusi_mei = inParam.Jgynusi_mei _
-                    Select q).SingleOrDefault())
-                ' Reaching here means exactly one row matched; with no match, DeleteOnSubmit
-                ' receives Nothing and throws, and more than one match makes SingleOrDefault
-                ' throw, so both end as ZZM499E.
+                    Select q).ToList())
+                ' With no match nothing is deleted.
                 db.SubmitChanges()
                 ' ログを出力
                 _logger.WriteOperaLog(currentMethod, writer.GetLog(), _formId)

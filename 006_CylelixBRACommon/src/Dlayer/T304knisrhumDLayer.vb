@@ -140,11 +140,10 @@ Namespace Dlayer
                     updateContext.Log = outputLogWriter
 
                     '更新処理
-                    updateContext.T304_knisrhum.DeleteOnSubmit(
+                    updateContext.T304_knisrhum.DeleteAllOnSubmit(
                         (From q In updateContext.T304_knisrhum
-                         Where q.Kaik_nen_date = inParam.Kaik_nen_date AndAlso q.Jgynusi_mei = inParam.Jgynusi_mei Select q).SingleOrDefault)
-                    ' If no row matches, DeleteOnSubmit gets Nothing and throws, so deleting a
-                    ' missing key ends in ZZM499E.
+                         Where q.Kaik_nen_date = inParam.Kaik_nen_date AndAlso q.Jgynusi_mei = inParam.Jgynusi_mei Select q).ToList())
+                    ' If no row matches, nothing is deleted.
                     updateContext.SubmitChanges()
 
                     '操作ログ

@@ -106,12 +106,11 @@ Public Class T305ipnsnkDlayer
 
             Using writer As New OutputWriter()
                 context.Log = writer
-                ' When no row matches, Nothing reaches DeleteOnSubmit, which throws, so a missing
-                ' record ends in ZZM499E.
-                context.T305_ipnsnk.DeleteOnSubmit(context.T305_ipnsnk.Where(Function(q) _
+                ' When no row matches, nothing is deleted.
+                context.T305_ipnsnk.DeleteAllOnSubmit(context.T305_ipnsnk.Where(Function(q) _
                              q.Kaik_nen_date = inParam.Kaik_nen_date AndAlso _
                              q.Jgynusi_mei = inParam.Jgynusi_mei _
-                             ).Select(Function(q) q).SingleOrDefault)
+                             ).Select(Function(q) q).ToList())
 
                 context.SubmitChanges()
 

@@ -118,13 +118,13 @@ Namespace Dlayer
                     bdc.Log = writer
 
 
-                    ' The row is fetched first because DeleteOnSubmit needs a loaded entity. More
-                    ' than one match throws here.
-                    bdc.T306_ipnfhy2.DeleteOnSubmit(
+                    ' The rows are fetched first because DeleteAllOnSubmit needs loaded entities. No
+                    ' match deletes nothing.
+                    bdc.T306_ipnfhy2.DeleteAllOnSubmit(
                     (From q In bdc.T306_ipnfhy2
                     Where q.Kaik_nen_date = inParam.Kaik_nen_date _
                     AndAlso q.Jgynusi_mei = inParam.Jgynusi_mei
-                    Select q).SingleOrDefault()
+                    Select q).ToList()
                     )
 
                     bdc.SubmitChanges()

@@ -89,13 +89,12 @@ Public Class T307ipnsrmsDlayer
             db.Transaction = _dbTransaction
             Using writer = New OutputWriter()
                 db.Log = writer
-                ' When no row matches, Nothing is passed to DeleteOnSubmit, which throws, so a
-                ' missing key ends as ZZM499E rather than a silent no-op.
-                db.T307_ipnsrms.DeleteOnSubmit( _
+                ' When no row matches, nothing is deleted.
+                db.T307_ipnsrms.DeleteAllOnSubmit( _
                      (From q In db.T307_ipnsrms
                       Where q.Kaik_nen_date = inParam.Kaik_nen_date AndAlso _
                             q.Jgynusi_mei = inParam.Jgynusi_mei
-                      Select q).SingleOrDefault)
+                      Select q).ToList())
 
                 db.SubmitChanges()
                 _logger.WriteOperaLog(methodName, writer.GetLog(), Me._formId)

@@ -101,12 +101,11 @@ Public Class T312ipnkztrhkngksykDlayer
 
             Using owr = New OutputWriter
                 db.Log = owr
-                ' When no row matches, SingleOrDefault yields Nothing and DeleteOnSubmit rejects
-                ' it, so deleting a missing key ends in ZZM499E.
-                db.T312_ipnkztrhkngksyk.DeleteOnSubmit((From q In db.T312_ipnkztrhkngksyk
+                ' When no row matches, nothing is deleted.
+                db.T312_ipnkztrhkngksyk.DeleteAllOnSubmit((From q In db.T312_ipnkztrhkngksyk
                                       Where q.Kaik_nen_date = inParam.Kaik_nen_date AndAlso
                                             q.Jgynusi_mei = inParam.Jgynusi_mei
-                                      Select q).SingleOrDefault())
+                                      Select q).ToList())
                 db.SubmitChanges()
                 _logger.WriteOperaLog(methodName, owr.GetLog, _formId)
             End Using

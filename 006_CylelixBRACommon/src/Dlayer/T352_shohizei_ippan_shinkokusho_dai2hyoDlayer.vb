@@ -94,19 +94,16 @@ Public Class T352_shohizei_ippan_shinkokusho_dai2hyoDlayer
         Try
             _logger.WriteInfoLog(methodName, "METHOD_START", Nothing, Nothing)
 
-            ' If no row matches the key, SingleOrDefault yields Nothing and DeleteOnSubmit throws,
-            ' which is reported as ZZM499E.
+            ' If no row matches the key, nothing is deleted.
             Dim dc As New Common.BRADataContext(_dbTransaction.Connection)
             dc.Transaction = _dbTransaction
 
             Using writer As New Common.OutputWriter
                 dc.Log = writer
-                ' SingleOrDefault also throws when more than one row shares the fiscal year and
-                ' owner.
-                dc.T352_shohizei_ippan_shinkokusho_dai2hyo.DeleteOnSubmit((From q In dc.T352_shohizei_ippan_shinkokusho_dai2hyo
+                dc.T352_shohizei_ippan_shinkokusho_dai2hyo.DeleteAllOnSubmit((From q In dc.T352_shohizei_ippan_shinkokusho_dai2hyo
                                                 Where q.Kaik_nen_date = inParam.Kaik_nen_date _
                                                     And q.Jgynusi_mei = inParam.Jgynusi_mei _
-                                                    Select q).SingleOrDefault)
+                                                    Select q).ToList())
                 dc.SubmitChanges()
                 _logger.WriteOperaLog(methodName, writer.GetLog(), _formId)
             End Using
