@@ -222,6 +222,8 @@ Public Class DataLayerTests
         Assert.Equal(2024, layer.SelectT302knisnk(key).T302_knisnk.Kaik_nen_date)
         layer.DeleteT302knisnk(New T302knisnkDLayer_DeleteT302knisnkIn With {.Kaik_nen_date = 2024, .Jgynusi_mei = "山田"})
         Assert.Null(layer.SelectT302knisnk(key).T302_knisnk)
+        ' A second delete of the same year finds no row and deletes nothing.
+        layer.DeleteT302knisnk(New T302knisnkDLayer_DeleteT302knisnkIn With {.Kaik_nen_date = 2024, .Jgynusi_mei = "山田"})
         Assert.Equal(2023, layer.SelectT302knisnk01List().T302_knisnklist.Single().Kaik_nen_date)
     End Sub
 
