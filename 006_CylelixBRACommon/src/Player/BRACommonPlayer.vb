@@ -488,7 +488,7 @@ Public Class BRACommonPlayer
         Dim frmIT01 As System.Windows.Forms.Form = Nothing
         For Each f As System.Windows.Forms.Form In Application.OpenForms
             If f.Name = "IT01Form" Then
-                frmIT01 = DirectCast(f, System.Windows.Forms.Form)
+                frmIT01 = f
                 Exit For
             End If
         Next
@@ -547,7 +547,7 @@ Public Class BRACommonPlayer
         Dim frmIT01 As System.Windows.Forms.Form = Nothing
         For Each f As System.Windows.Forms.Form In Application.OpenForms
             If f.Name = "IT01Form" Then
-                frmIT01 = DirectCast(f, System.Windows.Forms.Form)
+                frmIT01 = f
                 Exit For
             End If
         Next

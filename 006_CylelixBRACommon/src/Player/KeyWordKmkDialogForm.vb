@@ -578,7 +578,7 @@ Public Class KeyWordKmkDialogForm
                 Else
                     ' それ以外
                     ' A NULL Hj_kmk_umu_kbn counts as no sub-accounts.
-                    Dim IsMother = CType(targetKnjKmk.Hj_kmk_umu_kbn, Integer?).GetValueOrDefault() <> 1
+                    Dim IsMother = targetKnjKmk.Hj_kmk_umu_kbn.GetValueOrDefault() <> 1
                     If Not IsMother Then
                         Continue For
                     End If

@@ -61,7 +61,7 @@ Namespace BRABox.Util.Csv
                         If c = Me.delimiter Then
                             '2014/02/21 move Start
                             Me.list.Add(Me.sb.ToString())
-                            Me.sb.Remove(0, CInt(Me.sb.Length))
+                            Me.sb.Remove(0, Me.sb.Length)
                             '2014/02/21 move End
                             If i = length - 1 Then
                                 Me.list.Add("")
@@ -71,7 +71,7 @@ Namespace BRABox.Util.Csv
                             Me.sb.Append(c)
                             If i = length - 1 Then
                                 Me.list.Add(Me.sb.ToString())
-                                Me.sb.Remove(0, CInt(Me.sb.Length))
+                                Me.sb.Remove(0, Me.sb.Length)
                             End If
                         End If
                     Next
@@ -88,7 +88,7 @@ Namespace BRABox.Util.Csv
                                     Me.inQuote = False
                                     '2014/02/21 add Start
                                     Me.list.Add(Me.sb.ToString())
-                                    Me.sb.Remove(0, CInt(Me.sb.Length))
+                                    Me.sb.Remove(0, Me.sb.Length)
                                     '2014/02/21 add End
                                     Exit Do
                                 End If
@@ -99,7 +99,7 @@ Namespace BRABox.Util.Csv
                                     Me.inQuote = False
                                     '2014/02/21 add Start
                                     Me.list.Add(Me.sb.ToString())
-                                    Me.sb.Remove(0, CInt(Me.sb.Length))
+                                    Me.sb.Remove(0, Me.sb.Length)
                                     ' Skips the delimiter so the increment below starts the next
                                     ' field.
                                     i += 1
@@ -136,7 +136,7 @@ Namespace BRABox.Util.Csv
                             ElseIf c = Me.delimiter Then
                                 '2014/02/21 add Start
                                 Me.list.Add(Me.sb.ToString())
-                                Me.sb.Remove(0, CInt(Me.sb.Length))
+                                Me.sb.Remove(0, Me.sb.Length)
                                 '2014/02/21 add End
 
                                 If i = length - 1 Then
@@ -148,7 +148,7 @@ Namespace BRABox.Util.Csv
                                 Me.sb.Append(c)
                                 If i = length - 1 Then
                                     Me.list.Add(Me.sb.ToString())
-                                    Me.sb.Remove(0, CInt(Me.sb.Length))
+                                    Me.sb.Remove(0, Me.sb.Length)
                                     Exit Do
                                 End If
                             End If
@@ -158,7 +158,7 @@ Namespace BRABox.Util.Csv
                 End If
 
                 Dim result(Me.list.Count - 1) As String
-                For i As Integer = 0 To CInt(Me.list.Count() - 1)
+                For i As Integer = 0 To Me.list.Count() - 1
                     result(i) = CStr(Me.list.Item(i))
                 Next
 
