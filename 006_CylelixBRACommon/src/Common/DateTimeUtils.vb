@@ -72,7 +72,7 @@ Public NotInheritable Class DateTimeUtils
     '生成前にあった全てのアイテムを除去する事ができる
     Dim t006_cd_tmp As List(Of T006_cd) = t006_Cd
     ' A null year makes this comparison null, which counts as false, so no code is removed.
-    If kaikei_nendo < 2019 Then
+    If kaikei_nendo < BRACommonConst.ERA_CHANGE_YEAR Then
       ' The caller's variable is pointed at a new list and the original list is left unchanged.
       ' The codes are compared after Trim.
       t006_Cd = New List(Of T006_cd)

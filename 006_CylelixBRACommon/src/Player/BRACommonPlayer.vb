@@ -487,7 +487,7 @@ Public Class BRACommonPlayer
         Dim menus As MenuStrip = Nothing
         Dim frmIT01 As System.Windows.Forms.Form = Nothing
         For Each f As System.Windows.Forms.Form In Application.OpenForms
-            If f.Name = "IT01Form" Then
+            If f.Name = BRACommonConst.STR_ITO1FORM Then
                 frmIT01 = f
                 Exit For
             End If
@@ -546,7 +546,7 @@ Public Class BRACommonPlayer
         Dim menus As MenuStrip = Nothing
         Dim frmIT01 As System.Windows.Forms.Form = Nothing
         For Each f As System.Windows.Forms.Form In Application.OpenForms
-            If f.Name = "IT01Form" Then
+            If f.Name = BRACommonConst.STR_ITO1FORM Then
                 frmIT01 = f
                 Exit For
             End If

@@ -565,7 +565,7 @@ Namespace Common.MyNumber
 
       ' The exact length check comes before the regex, so the unanchored pattern can only match
       ' when the whole string is 12 digits.
-      If argマイナンバー.Length <> 12 Then
+      If argマイナンバー.Length <> MyNumber.NumberOfDigits Then
         Return False
       End If
 
@@ -600,9 +600,9 @@ Namespace Common.MyNumber
 
       ' The check digit is 11 minus the remainder, or 0 when the remainder is 0 or 1. For example,
       ' a sum of 101 leaves 2, giving 9, and a sum of 100 leaves 1, giving 0.
-      Dim mod11235 As Integer = sum Mod 11
-      Dim chd As Integer = 11 - mod11235
-      If mod11235 <= 1 Then
+      Dim remainder As Integer = sum Mod 11
+      Dim chd As Integer = 11 - remainder
+      If remainder <= 1 Then
         chd = 0
       End If
 

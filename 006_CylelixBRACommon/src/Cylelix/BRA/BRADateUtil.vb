@@ -63,7 +63,7 @@ Public NotInheritable Class BRADateUtil
 
 
         ' A year value below 2019 in that row routes the call to the older date library.
-        If LoadT000().Kaik_nend < 2019 Then
+        If LoadT000().Kaik_nend < BRACommonConst.ERA_CHANGE_YEAR Then
             Return BRABox.Util.BRADateFormat.Check(format, data, BRABox.Util.BRADateFormatAttribute.DEFAULT)
         Else
             Return CheckBase(format, data)
@@ -78,7 +78,7 @@ Public NotInheritable Class BRADateUtil
     ''' <returns>チェック結果</returns>
     Public Shared Function Parse(ByRef format As String, ByRef data As String) As Date
 
-        If LoadT000().Kaik_nend < 2019 Then
+        If LoadT000().Kaik_nend < BRACommonConst.ERA_CHANGE_YEAR Then
             Return BRABox.Util.BRADateFormat.Parse(format, data, BRABox.Util.BRADateFormatAttribute.DEFAULT)
         Else
             Return ParseBase(format, data)
@@ -93,7 +93,7 @@ Public NotInheritable Class BRADateUtil
     ''' <returns>チェック結果</returns>
     Public Shared Function Format(ByRef form As String, ByRef data As Date) As String
 
-        If LoadT000().Kaik_nend < 2019 Then
+        If LoadT000().Kaik_nend < BRACommonConst.ERA_CHANGE_YEAR Then
             Return BRABox.Util.BRADateFormat.Format(form, data, BRABox.Util.BRADateFormatAttribute.DEFAULT)
         Else
             Return FormatBase(form, data)
@@ -121,7 +121,7 @@ Public NotInheritable Class BRADateUtil
     ''' <returns>年号コード</returns>
     Public Shared Function GetEra(ByVal time As Date) As Integer
 
-        If LoadT000().Kaik_nend < 2019 Then
+        If LoadT000().Kaik_nend < BRACommonConst.ERA_CHANGE_YEAR Then
             ' The first character of "ggjj" is the era code, so this path only supports
             ' single-digit codes.
             Return CInt(BRABox.Util.BRADateFormat.Format("ggjj", time, BRABox.Util.BRADateFormatAttribute.DEFAULT).Substring(0, 1))
@@ -177,7 +177,7 @@ Public NotInheritable Class BRADateUtil
     Public Shared Function ToDateTime(ByVal year As Integer, ByVal month As Integer, ByVal day As Integer, _
                                       ByVal hour As Integer, ByVal minute As Integer, ByVal second As Integer, _
                                       ByVal millisecond As Integer, ByVal era As Integer) As Date
-        If LoadT000().Kaik_nend < 2019 Then
+        If LoadT000().Kaik_nend < BRACommonConst.ERA_CHANGE_YEAR Then
             '西暦変換
             Const ggjj_FORMAT As String = "ggjj"
             Const YEAR_FORMAT As String = "yyyy"
@@ -227,7 +227,7 @@ Public NotInheritable Class BRADateUtil
     ''' </summary>
     ''' <returns></returns>
     Public Shared Function GetDateErrorMessageID() As String
-        If LoadT000().Kaik_nend < 2019 Then
+        If LoadT000().Kaik_nend < BRACommonConst.ERA_CHANGE_YEAR Then
             ' Each route has its own message ID for a date error.
             Return "ZZM008E"
         End If
