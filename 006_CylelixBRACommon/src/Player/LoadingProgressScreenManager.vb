@@ -1,5 +1,3 @@
-Imports System.Runtime.InteropServices
-
 Namespace Player
 ''' <summary>
 ''' Runs a LoadingProgressForm on a background thread as a child of the target form, and keeps the

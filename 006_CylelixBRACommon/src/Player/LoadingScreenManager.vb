@@ -1,5 +1,3 @@
-Imports System.Runtime.InteropServices
-
 Namespace Player
 ''' <summary>
 ''' Shows a LoadingForm on a background thread as a child of the target form, and disables the
