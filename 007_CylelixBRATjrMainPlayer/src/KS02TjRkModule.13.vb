@@ -196,17 +196,17 @@ Partial Public Module KS02TjRkModule
             '事業所所在地
             SetSingleElementValue(xElement, "AMB00050", , _t101ksn1ipn.Jgysh_shzi_mei, "WORD")
             '電話番号（自宅）
-            Dim cm As New KS02CommonPLayer
+            Dim commonPLayer As New KS02CommonPLayer
             ' The home number is assembled from three separate parts. The office number below is
             ' built the same way from its own three parts.
-            text = cm.EditTelNum(
+            text = commonPLayer.EditTelNum(
                 _t101ksn1ipn.Jtk_tel1_no,
                 _t101ksn1ipn.Jtk_tel2_no,
                 _t101ksn1ipn.Jtk_tel3_no)
             SetSingleElementValue(xElement, "AMB00070", , text, "TELNUMBER")
             '電話番号（事業所）
-            Dim cm1 As New KS02CommonPLayer
-            text = cm1.EditTelNum(
+            Dim commonPLayer2 As New KS02CommonPLayer
+            text = commonPLayer2.EditTelNum(
                 _t101ksn1ipn.Jgysh_tel1_no,
                 _t101ksn1ipn.Jgysh_tel2_no,
                 _t101ksn1ipn.Jgysh_tel3_no)
@@ -224,9 +224,9 @@ Partial Public Module KS02TjRkModule
                 sb.Append(CStr(_t101ksn1ipn.Kaik_kkn_str_yy.Value))
                 sb.Append("/")
                 sb.Append(CStr(_t101ksn1ipn.Kaik_kkn_str_dd.Value))
-                Dim cm2 As New KS02CommonPLayer
+                Dim commonPLayer3 As New KS02CommonPLayer
                 ' The "M/d" string is passed to EditYMD with "MMdd" as the output pattern.
-                text = cm2.EditYMD("M/d", sb.ToString(), "MMdd")
+                text = commonPLayer3.EditYMD("M/d", sb.ToString(), "MMdd")
             End If
             SetSingleElementValue(xElement, "AMF00030", , text, "DATE")
 
@@ -239,8 +239,8 @@ Partial Public Module KS02TjRkModule
                 sb.Append(CStr(_t101ksn1ipn.Kaik_kkn_end_yy.Value))
                 sb.Append("/")
                 sb.Append(CStr(_t101ksn1ipn.Kaik_kkn_end_dd.Value))
-                Dim cm2 As New KS02CommonPLayer
-                text = cm2.EditYMD("M/d", sb.ToString(), "MMdd")
+                Dim commonPLayer3 As New KS02CommonPLayer
+                text = commonPLayer3.EditYMD("M/d", sb.ToString(), "MMdd")
             End If
             SetSingleElementValue(xElement, "AMF00040", , text, "DATE")
 

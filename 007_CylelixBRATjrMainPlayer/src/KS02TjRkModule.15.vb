@@ -463,7 +463,7 @@ Partial Public Module KS02TjRkModule
 
                     ' Both are created per asset. datetmp must be new for each row, because
                     ' Append would otherwise add to the previous asset's date text.
-                    Dim kokfunc As New KS02CommonPLayer
+                    Dim commonPLayer As New KS02CommonPLayer
                     Dim datetmp As New StringBuilder
 
                     ' 元号
@@ -513,23 +513,23 @@ Partial Public Module KS02TjRkModule
                             ' which is read as "gjjMMdd".
                             datetmp.Remove(3, 1)
                             datetmp.Append("08")
-                            strDate = kokfunc.EditYMD("gjjMMdd", datetmp.ToString, "gjjMM")
+                            strDate = commonPLayer.EditYMD("gjjMMdd", datetmp.ToString, "gjjMM")
                         ElseIf datetmp.ToString = ttDD29 Then
                             datetmp.Remove(3, 1)
                             datetmp.Append("30")
-                            strDate = kokfunc.EditYMD("gjjMMdd", datetmp.ToString, "gjjMM")
+                            strDate = commonPLayer.EditYMD("gjjMMdd", datetmp.ToString, "gjjMM")
                         ElseIf datetmp.ToString = ssDD29 Then
                             datetmp.Remove(3, 1)
                             datetmp.Append("25")
-                            strDate = kokfunc.EditYMD("gjjMMdd", datetmp.ToString, "gjjMM")
+                            strDate = commonPLayer.EditYMD("gjjMMdd", datetmp.ToString, "gjjMM")
                         ElseIf datetmp.ToString = hhDD29 Then
                             datetmp.Remove(3, 1)
                             datetmp.Append("08")
-                            strDate = kokfunc.EditYMD("gjjMMdd", datetmp.ToString, "gjjMM")
+                            strDate = commonPLayer.EditYMD("gjjMMdd", datetmp.ToString, "gjjMM")
                         Else
                             ' Any other month, for example "H20/4", goes through the "gj/M"
                             ' pattern instead of a fixed day.
-                            strDate = kokfunc.EditYMD("gj/M", datetmp.ToString, "gjjMM")
+                            strDate = commonPLayer.EditYMD("gj/M", datetmp.ToString, "gjjMM")
                         End If
                     End If
 
@@ -539,8 +539,8 @@ Partial Public Module KS02TjRkModule
                     items.Add(data.Shkyk_kis_kngk)
 
                     ' 新定額減価償却期間があるチェック
-                    Dim hikakuSTR As String = kokfunc.EditYMD("gjjMM", strDate, "yyyy/MM/dd")
-                    Dim hikakuSTR2 As String = kokfunc.EditYMD("gjjMM", "H1904", "yyyy/MM/dd")
+                    Dim hikakuSTR As String = commonPLayer.EditYMD("gjjMM", strDate, "yyyy/MM/dd")
+                    Dim hikakuSTR2 As String = commonPLayer.EditYMD("gjjMM", "H1904", "yyyy/MM/dd")
                     Dim wkSHKYKK As String
                     ' Method text: flags 3 and 4 give "", and flag 5 gives "その他". Otherwise
                     ' the result depends on the month check above, Shhnkn_sists_sntk_flg and
@@ -559,7 +559,7 @@ Partial Public Module KS02TjRkModule
                             Else
                                 wkSHKYKK = "定額"
                             End If
-                        ElseIf kokfunc.SetLocalvariable(data, _t006cd, _t000khnjh) Then
+                        ElseIf commonPLayer.SetLocalvariable(data, _t006cd, _t000khnjh) Then
                             wkSHKYKK = ""
                         Else
                             If data.Shkyk_hoh_flg = 2 Then
@@ -568,7 +568,7 @@ Partial Public Module KS02TjRkModule
                                 wkSHKYKK = "旧定額"
                             End If
                         End If
-                    ElseIf kokfunc.SetLocalvariable(data, _t006cd, _t000khnjh) Then
+                    ElseIf commonPLayer.SetLocalvariable(data, _t006cd, _t000khnjh) Then
                         wkSHKYKK = ""
                     Else
                         ' When SetLocalvariable returns False, flag 2 gives "旧定率" and any
@@ -584,7 +584,7 @@ Partial Public Module KS02TjRkModule
                     Dim wkTY As String
                     ' Useful life is printed only when EditGnKssnMeisai passes with True and
                     ' Tiy_nen_su has a value; otherwise the column is "".
-                    If kokfunc.EditGnKssnMeisai(data, _t006cd, _t000khnjh, True) AndAlso data.Tiy_nen_su.HasValue Then
+                    If commonPLayer.EditGnKssnMeisai(data, _t006cd, _t000khnjh, True) AndAlso data.Tiy_nen_su.HasValue Then
                         wkTY = CStr(data.Tiy_nen_su.Value)
                     Else
                         wkTY = ""
@@ -594,7 +594,7 @@ Partial Public Module KS02TjRkModule
                     Dim wkSHKYAKRTS As String
                     ' When EditGnKssnMeisai passes, Kit_shkyak_rts_su is used ahead of
                     ' Shkyak_rts_su if both have values. With neither, the rate column is "".
-                    If kokfunc.EditGnKssnMeisai(data, _t006cd, _t000khnjh, False) Then
+                    If commonPLayer.EditGnKssnMeisai(data, _t006cd, _t000khnjh, False) Then
                         If data.Kit_shkyak_rts_su.HasValue Then
                             wkSHKYAKRTS = CStr(data.Kit_shkyak_rts_su.Value)
                         ElseIf data.Shkyak_rts_su.HasValue Then

@@ -50,8 +50,8 @@ Partial Public Module KS02TjRkModule
                 sbYmd.Append(CStr(_t101ksn1ipn.Kaik_kkn_end_yy.Value))
                 sbYmd.Append("/")
                 sbYmd.Append(CStr(_t101ksn1ipn.Kaik_kkn_end_dd.Value))
-                Dim player As New KS02CommonPLayer()
-                dateString = player.EditYMD("yyyy/M/d", sbYmd.ToString(), "gjjMMdd")
+                Dim commonPLayer As New KS02CommonPLayer()
+                dateString = commonPLayer.EditYMD("yyyy/M/d", sbYmd.ToString(), "gjjMMdd")
             End If
             ConditionalSetSingleElementValue(xElement, "AMG00010", 0, dateString, "DATE", Ksn4men_prt_flg)     '決算期間（至）
 
@@ -130,8 +130,8 @@ Partial Public Module KS02TjRkModule
                 sbMd.Append(CStr(_t101ksn1ipn.Kaik_kkn_str_yy.Value))
                 sbMd.Append("/")
                 sbMd.Append(CStr(_t101ksn1ipn.Kaik_kkn_str_dd.Value))
-                Dim player As New KS02CommonPLayer()
-                dateString = player.EditYMD("M/d", sbMd.ToString(), "MMdd")
+                Dim commonPLayer As New KS02CommonPLayer()
+                dateString = commonPLayer.EditYMD("M/d", sbMd.ToString(), "MMdd")
             End If
             ConditionalSetSingleElementValue(xElement, "AMG00050", 0, dateString, "DATE", Ksn4men_prt_flg)     '決算期間（自）
             ConditionalSetSingleElementValue(xElement, "AMG00060", 0, _t104ksn4ipn.Ksh_gnkn_kngk, "MONEY", Ksn4men_prt_flg)
@@ -159,8 +159,8 @@ Partial Public Module KS02TjRkModule
                 sbMd.Append(CStr(_t101ksn1ipn.Kaik_kkn_end_yy.Value))
                 sbMd.Append("/")
                 sbMd.Append(CStr(_t101ksn1ipn.Kaik_kkn_end_dd.Value))
-                Dim player As New KS02CommonPLayer()
-                dateString = player.EditYMD("M/d", sbMd.ToString(), "MMdd")
+                Dim commonPLayer As New KS02CommonPLayer()
+                dateString = commonPLayer.EditYMD("M/d", sbMd.ToString(), "MMdd")
             End If
             ConditionalSetSingleElementValue(xElement, "AMG00250", 0, dateString, "DATE", Ksn4men_prt_flg)     '決算期間（至）
             ConditionalSetSingleElementValue(xElement, "AMG00260", 0, _t104ksn4ipn.Kmt_gnkn_kngk, "MONEY", Ksn4men_prt_flg)
@@ -310,8 +310,8 @@ Partial Public Module KS02TjRkModule
                 sbMd.Append(CStr(_t101ksn1ipn.Kaik_kkn_str_yy.Value))
                 sbMd.Append("/")
                 sbMd.Append(CStr(_t101ksn1ipn.Kaik_kkn_str_dd.Value))
-                Dim player As New KS02CommonPLayer()
-                dateString = player.EditYMD("M/d", sbMd.ToString(), "MMdd")
+                Dim commonPLayer As New KS02CommonPLayer()
+                dateString = commonPLayer.EditYMD("M/d", sbMd.ToString(), "MMdd")
             End If
             ConditionalSetSingleElementValue(xElement, "AMG00500", 0, dateString, "DATE", Ksn4men_prt_flg)     '決算期間（自）
             ConditionalSetSingleElementValue(xElement, "AMG00510", 0, _t104ksn4ipn.Ksh_shritgt_kngk, "MONEY", Ksn4men_prt_flg)
@@ -330,8 +330,8 @@ Partial Public Module KS02TjRkModule
                 sbMd.Append(CStr(_t101ksn1ipn.Kaik_kkn_end_yy.Value))
                 sbMd.Append("/")
                 sbMd.Append(CStr(_t101ksn1ipn.Kaik_kkn_end_dd.Value))
-                Dim player As New KS02CommonPLayer()
-                dateString = player.EditYMD("M/d", sbMd.ToString(), "MMdd")
+                Dim commonPLayer As New KS02CommonPLayer()
+                dateString = commonPLayer.EditYMD("M/d", sbMd.ToString(), "MMdd")
             End If
             ConditionalSetSingleElementValue(xElement, "AMG00630", 0, dateString, "DATE", Ksn4men_prt_flg)     '決算期間（至）
             ConditionalSetSingleElementValue(xElement, "AMG00640", 0, _t104ksn4ipn.Kmt_shritgt_kngk, "MONEY", Ksn4men_prt_flg)

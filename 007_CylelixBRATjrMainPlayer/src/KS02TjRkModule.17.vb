@@ -43,11 +43,11 @@ Partial Public Module KS02TjRkModule
                 wkstrYMD.Append(CStr(_t109ksn1fdsn.Kaik_kkn_str_yy))
                 wkstrYMD.Append("/")
                 wkstrYMD.Append(CStr(_t109ksn1fdsn.Kaik_kkn_str_dd))
-                Dim cls01 As New KS02CommonPLayer
+                Dim commonPLayer As New KS02CommonPLayer
                 ' The yy value fills the M position and the dd value fills the d position of the
                 ' "M/d" input pattern. For example, 4 and 1 build "4/1", which is converted to the
                 ' "MMdd" pattern.
-                wkstrDate = cls01.EditYMD("M/d", wkstrYMD.ToString(), "MMdd")
+                wkstrDate = commonPLayer.EditYMD("M/d", wkstrYMD.ToString(), "MMdd")
             End If
 
             SetSingleElementValue(xElement, "ANF00030", 0, wkstrDate, "DATE")
@@ -63,8 +63,8 @@ Partial Public Module KS02TjRkModule
                 wkstrYMD.Append(CStr(_t109ksn1fdsn.Kaik_kkn_end_yy))
                 wkstrYMD.Append("/")
                 wkstrYMD.Append(CStr(_t109ksn1fdsn.Kaik_kkn_end_dd))
-                Dim cls01 As New KS02CommonPLayer
-                wkstrDate = cls01.EditYMD("M/d", wkstrYMD.ToString(), "MMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                wkstrDate = commonPLayer.EditYMD("M/d", wkstrYMD.ToString(), "MMdd")
 
             End If
 
@@ -343,7 +343,7 @@ Partial Public Module KS02TjRkModule
                         wkstrYMD.Append(CStr(rec.Tishk_kkn_str_yy))
                         wkstrYMD.Append("/")
                         wkstrYMD.Append(CStr(rec.Tishk_kkn_str_mm))
-                        Dim cls01 As New KS02CommonPLayer
+                        Dim commonPLayer As New KS02CommonPLayer
                         ' The match is on exact text, so only year 1 and month 12 rendered by CStr
                         ' without leading zeros take this path. A value such as "S01/12" goes to
                         ' the "gj/M" branch.
@@ -356,9 +356,9 @@ Partial Public Module KS02TjRkModule
                             wkstrYMD.Remove(2, 1)
                             wkstrYMD.Insert(1, "0")
                             wkstrYMD.Append("25")
-                            wkstrDate = cls01.EditYMD("gjjMMdd", wkstrYMD.ToString(), "gjjMM")
+                            wkstrDate = commonPLayer.EditYMD("gjjMMdd", wkstrYMD.ToString(), "gjjMM")
                         Else
-                            wkstrDate = cls01.EditYMD("gj/M", wkstrYMD.ToString(), "gjjMM")
+                            wkstrDate = commonPLayer.EditYMD("gj/M", wkstrYMD.ToString(), "gjjMM")
                         End If
                     End If
 
@@ -377,7 +377,7 @@ Partial Public Module KS02TjRkModule
                         wkstrYMD.Append(CStr(rec.Tishk_kkn_str_yy))
                         wkstrYMD.Append("/")
                         wkstrYMD.Append(CStr(rec.Tishk_kkn_str_mm))
-                        Dim cls01 As New KS02CommonPLayer
+                        Dim commonPLayer As New KS02CommonPLayer
                         ' The match is on exact text, so only year 1 and month 1 rendered without
                         ' leading zeros take this path.
                         If wkstrYMD.ToString() = kbn_wareki Then
@@ -389,9 +389,9 @@ Partial Public Module KS02TjRkModule
                             wkstrYMD.Insert(1, "0")
                             wkstrYMD.Insert(3, "0")
                             wkstrYMD.Append("08")
-                            wkstrDate = cls01.EditYMD("gjjMMdd", wkstrYMD.ToString(), "gjjMM")
+                            wkstrDate = commonPLayer.EditYMD("gjjMMdd", wkstrYMD.ToString(), "gjjMM")
                         Else
-                            wkstrDate = cls01.EditYMD("gj/M", wkstrYMD.ToString(), "gjjMM")
+                            wkstrDate = commonPLayer.EditYMD("gj/M", wkstrYMD.ToString(), "gjjMM")
                         End If
                     End If
 
@@ -409,10 +409,10 @@ Partial Public Module KS02TjRkModule
                         wkstrYMD.Append(CStr(rec.Tishk_kkn_str_yy))
                         wkstrYMD.Append("/")
                         wkstrYMD.Append(CStr(rec.Tishk_kkn_str_mm))
-                        Dim cls01 As New KS02CommonPLayer
+                        Dim commonPLayer As New KS02CommonPLayer
                         ' Code 5 has no first-month case, so every year and month goes straight
                         ' through the "gj/M" pattern.
-                        wkstrDate = cls01.EditYMD("gj/M", wkstrYMD.ToString(), "gjjMM")
+                        wkstrDate = commonPLayer.EditYMD("gj/M", wkstrYMD.ToString(), "gjjMM")
                     End If
                 Else
                     ' An era code other than 3, 4 or 5 leaves the start month empty, even when the
@@ -436,7 +436,7 @@ Partial Public Module KS02TjRkModule
                         wkendYMD.Append(CStr(rec.Tishk_kkn_end_yy))
                         wkendYMD.Append("/")
                         wkendYMD.Append(CStr(rec.Tishk_kkn_end_mm))
-                        Dim cls01 As New KS02CommonPLayer
+                        Dim commonPLayer As New KS02CommonPLayer
 
                         If wkendYMD.ToString() = kbn_seireki Then
                             ' This is the same first-month conversion as the start date: "S1/12"
@@ -444,9 +444,9 @@ Partial Public Module KS02TjRkModule
                             wkendYMD.Remove(2, 1)
                             wkendYMD.Insert(1, "0")
                             wkendYMD.Append("25")
-                            wkendDate = cls01.EditYMD("gjjMMdd", wkendYMD.ToString(), "gjjMM")
+                            wkendDate = commonPLayer.EditYMD("gjjMMdd", wkendYMD.ToString(), "gjjMM")
                         Else
-                            wkendDate = cls01.EditYMD("gj/M", wkendYMD.ToString(), "gjjMM")
+                            wkendDate = commonPLayer.EditYMD("gj/M", wkendYMD.ToString(), "gjjMM")
                         End If
 
                     End If
@@ -464,7 +464,7 @@ Partial Public Module KS02TjRkModule
                         wkendYMD.Append(CStr(rec.Tishk_kkn_end_yy))
                         wkendYMD.Append("/")
                         wkendYMD.Append(CStr(rec.Tishk_kkn_end_mm))
-                        Dim cls01 As New KS02CommonPLayer
+                        Dim commonPLayer As New KS02CommonPLayer
 
                         If wkendYMD.ToString() = kbn_wareki Then
                             ' This is the same first-month conversion as the start date: "H1/1"
@@ -473,9 +473,9 @@ Partial Public Module KS02TjRkModule
                             wkendYMD.Insert(1, "0")
                             wkendYMD.Insert(3, "0")
                             wkendYMD.Append("08")
-                            wkendDate = cls01.EditYMD("gjjMMdd", wkendYMD.ToString(), "gjjMM")
+                            wkendDate = commonPLayer.EditYMD("gjjMMdd", wkendYMD.ToString(), "gjjMM")
                         Else
-                            wkendDate = cls01.EditYMD("gj/M", wkendYMD.ToString(), "gjjMM")
+                            wkendDate = commonPLayer.EditYMD("gj/M", wkendYMD.ToString(), "gjjMM")
                         End If
                     End If
 
@@ -492,8 +492,8 @@ Partial Public Module KS02TjRkModule
                         wkendYMD.Append(CStr(rec.Tishk_kkn_end_yy))
                         wkendYMD.Append("/")
                         wkendYMD.Append(CStr(rec.Tishk_kkn_end_mm))
-                        Dim cls01 As New KS02CommonPLayer
-                        wkendDate = cls01.EditYMD("gj/M", wkendYMD.ToString(), "gjjMM")
+                        Dim commonPLayer As New KS02CommonPLayer
+                        wkendDate = commonPLayer.EditYMD("gj/M", wkendYMD.ToString(), "gjjMM")
                     End If
 
                 Else

@@ -96,7 +96,7 @@ Partial Public Module KS02TjRkModule
                     Dim t As String = "T01/07"
                     Dim u As String = "S01/12"
                     Dim h As String = "H01/01"
-                    Dim common As New KS02CommonPLayer
+                    Dim commonPLayer As New KS02CommonPLayer
                     ' A fresh builder per asset keeps one row's date text out of the next.
                     Dim strBuilder As New StringBuilder
                     Dim ssn_shtk_gng_yy As String
@@ -145,21 +145,21 @@ Partial Public Module KS02TjRkModule
                         If strBuilder.ToString() = s Then
                             strBuilder.Remove(3, 1)
                             strBuilder.Append("08")
-                            ssn_shtk_gng_yy = common.EditYMD("gjjMMdd", strBuilder.ToString(), "gjjMM")
+                            ssn_shtk_gng_yy = commonPLayer.EditYMD("gjjMMdd", strBuilder.ToString(), "gjjMM")
                         ElseIf strBuilder.ToString() = t Then
                             strBuilder.Remove(3, 1)
                             strBuilder.Append("30")
-                            ssn_shtk_gng_yy = common.EditYMD("gjjMMdd", strBuilder.ToString(), "gjjMM")
+                            ssn_shtk_gng_yy = commonPLayer.EditYMD("gjjMMdd", strBuilder.ToString(), "gjjMM")
                         ElseIf strBuilder.ToString() = u Then
                             strBuilder.Remove(3, 1)
                             strBuilder.Append("25")
-                            ssn_shtk_gng_yy = common.EditYMD("gjjMMdd", strBuilder.ToString(), "gjjMM")
+                            ssn_shtk_gng_yy = commonPLayer.EditYMD("gjjMMdd", strBuilder.ToString(), "gjjMM")
                         ElseIf strBuilder.ToString() = h Then
                             strBuilder.Remove(3, 1)
                             strBuilder.Append("08")
-                            ssn_shtk_gng_yy = common.EditYMD("gjjMMdd", strBuilder.ToString(), "gjjMM")
+                            ssn_shtk_gng_yy = commonPLayer.EditYMD("gjjMMdd", strBuilder.ToString(), "gjjMM")
                         Else
-                            ssn_shtk_gng_yy = common.EditYMD("gj/M", strBuilder.ToString(), "gjjMM")
+                            ssn_shtk_gng_yy = commonPLayer.EditYMD("gj/M", strBuilder.ToString(), "gjjMM")
                         End If
 
                     End If
@@ -173,10 +173,10 @@ Partial Public Module KS02TjRkModule
                     valueList1.Add(t114.Shkyk_kis_kngk)
 
                     '償却方法
-                    Dim Ssn_shutoku As String = common.EditYMD("gjjMM", ssn_shtk_gng_yy, "yyyy/MM/dd")
+                    Dim Ssn_shutoku As String = commonPLayer.EditYMD("gjjMM", ssn_shtk_gng_yy, "yyyy/MM/dd")
                     ' The cutoff is era H, year 19, month 04 read as "gjjMM". Acquisitions on
                     ' or after it take the 定率/定額 names, earlier ones the 旧 names.
-                    Dim Ssn_kisei As String = common.EditYMD("gjjMM", "H1904", "yyyy/MM/dd")
+                    Dim Ssn_kisei As String = commonPLayer.EditYMD("gjjMM", "H1904", "yyyy/MM/dd")
 
 
                     If t114.Shkyk_hoh_flg = 3 OrElse
@@ -196,7 +196,7 @@ Partial Public Module KS02TjRkModule
                             ' When SetLocalvariable returns True the method column stays
                             ' empty. Otherwise the 旧 names are used, chosen by Shkyk_hoh_flg 2
                             ' (rate) or any other flag (fixed amount).
-                            If common.SetLocalvariable(t114, _t006cd, _t000khnjh) Then
+                            If commonPLayer.SetLocalvariable(t114, _t006cd, _t000khnjh) Then
                                 sntk_yj = ""
                             Else
                                 If t114.Shkyk_hoh_flg = 2 Then
@@ -207,7 +207,7 @@ Partial Public Module KS02TjRkModule
                             End If
                         End If
                     Else
-                        If common.SetLocalvariable(t114, _t006cd, _t000khnjh) Then
+                        If commonPLayer.SetLocalvariable(t114, _t006cd, _t000khnjh) Then
                             sntk_yj = ""
                         Else
                             If t114.Shkyk_hoh_flg = 2 Then
@@ -221,7 +221,7 @@ Partial Public Module KS02TjRkModule
                     valueList1.Add(sntk_yj)
 
                     '耐用年数
-                    If common.EditGnKssnMeisai(t114, _t006cd, _t000khnjh, True) AndAlso
+                    If commonPLayer.EditGnKssnMeisai(t114, _t006cd, _t000khnjh, True) AndAlso
                        t114.Tiy_nen_su IsNot Nothing Then
                         tiy_nen = CStr(t114.Tiy_nen_su)
                     Else
@@ -230,7 +230,7 @@ Partial Public Module KS02TjRkModule
                     valueList1.Add(tiy_nen)
 
                     '償却率
-                    If common.EditGnKssnMeisai(t114, _t006cd, _t000khnjh, False) Then
+                    If commonPLayer.EditGnKssnMeisai(t114, _t006cd, _t000khnjh, False) Then
                         If t114.Kit_shkyak_rts_su IsNot Nothing Then
                             shkyk_rts = CStr(t114.Kit_shkyak_rts_su)
                         ElseIf t114.Shkyak_rts_su IsNot Nothing Then

@@ -47,7 +47,7 @@ Partial Public Module KS02TjRkModule
             Else
                 ' A new KS02CommonPLayer is created in each date block. Only its EditYMD is used
                 ' here.
-                Dim psr1 As New KS02CommonPLayer
+                Dim commonPLayer As New KS02CommonPLayer
                 Dim sb1 As New StringBuilder
                 ' The three parts are joined to match the input pattern "yyyy/M/d": Kaik_nend
                 ' fills the year slot, Kaik_kkn_end_yy the month slot and Kaik_kkn_end_dd the day
@@ -60,7 +60,7 @@ Partial Public Module KS02TjRkModule
                 ' The first argument is the pattern of the joined string and the third is the
                 ' output pattern. If the order of the appended parts changes, this input pattern
                 ' must change with it.
-                str = psr1.EditYMD("yyyy/M/d", sb1.ToString, "gjjMMdd")
+                str = commonPLayer.EditYMD("yyyy/M/d", sb1.ToString, "gjjMMdd")
             End If
             ' Index 0 is used for every single field in this method.
             ConditionalSetSingleElementValue(xElement, "ANG00010", 0, str, "DATE", Prt_flg)
@@ -139,7 +139,7 @@ Partial Public Module KS02TjRkModule
                 ' because it is not used.
                 str = Nothing
             Else
-                Dim psr2 As New KS02CommonPLayer
+                Dim commonPLayer As New KS02CommonPLayer
                 Dim sb2 As New StringBuilder
                 ' Kaik_kkn_str_yy fills the month slot and Kaik_kkn_str_dd the day slot of "M/d".
                 ' For example, 4 and 1 give "4/1".
@@ -148,7 +148,7 @@ Partial Public Module KS02TjRkModule
                 sb2.Append(CStr(_t109ksn1fdsn.Kaik_kkn_str_dd))
                 ' The output pattern is "MMdd" and contains no year, unlike ANG00010, which uses
                 ' "gjjMMdd".
-                str = psr2.EditYMD("M/d", sb2.ToString, "MMdd")
+                str = commonPLayer.EditYMD("M/d", sb2.ToString, "MMdd")
             End If
             ' The same start date is written again to ANG00520 for the second account.
             ConditionalSetSingleElementValue(xElement, "ANG00050", 0, str, "DATE", Prt_flg)
@@ -279,7 +279,7 @@ Partial Public Module KS02TjRkModule
                 ' month and day are used.
                 str = Nothing
             Else
-                Dim psr3 As New KS02CommonPLayer
+                Dim commonPLayer As New KS02CommonPLayer
                 Dim sb3 As New StringBuilder
                 ' The same end-period parts as ANG00010, but without the year, joined as "M/d".
                 ' For example, 3 and 31 give "3/31".
@@ -288,7 +288,7 @@ Partial Public Module KS02TjRkModule
                 sb3.Append(CStr(_t109ksn1fdsn.Kaik_kkn_end_dd))
                 ' This produces the same value as ANG00600. Both blocks must change together if
                 ' the source fields change.
-                str = psr3.EditYMD("M/d", sb3.ToString, "MMdd")
+                str = commonPLayer.EditYMD("M/d", sb3.ToString, "MMdd")
             End If
             ' The remaining-deduction period uses the end date, not the start date.
             ConditionalSetSingleElementValue(xElement, "ANG00270", 0, str, "DATE", Prt_flg)
@@ -542,7 +542,7 @@ Partial Public Module KS02TjRkModule
                 ' If either start part is missing, Nothing is written, as in ANG00050.
                 str = Nothing
             Else
-                Dim psr5 As New KS02CommonPLayer
+                Dim commonPLayer As New KS02CommonPLayer
                 Dim sb5 As New StringBuilder
                 ' These are the same source fields as ANG00050, so both accounts print the same
                 ' start month and day.
@@ -550,7 +550,7 @@ Partial Public Module KS02TjRkModule
                 sb5.Append("/")
                 sb5.Append(CStr(_t109ksn1fdsn.Kaik_kkn_str_dd))
                 ' For example, month 4 and day 1 give "4/1" in the "M/d" input pattern.
-                str = psr5.EditYMD("M/d", sb5.ToString, "MMdd")
+                str = commonPLayer.EditYMD("M/d", sb5.ToString, "MMdd")
             End If
             ' Both the first-account and second-account start fields are written from one shared
             ' record.
@@ -591,7 +591,7 @@ Partial Public Module KS02TjRkModule
                 ' involved.
                 str = Nothing
             Else
-                Dim psr7 As New KS02CommonPLayer
+                Dim commonPLayer As New KS02CommonPLayer
                 Dim sb7 As New StringBuilder
                 ' These are the same end-period fields as ANG00270, joined as "M/d". For example,
                 ' 3 and 31 give "3/31".
@@ -600,7 +600,7 @@ Partial Public Module KS02TjRkModule
                 sb7.Append(CStr(_t109ksn1fdsn.Kaik_kkn_end_dd))
                 ' The output pattern is "MMdd", as in ANG00270, so the two fields print the same
                 ' value.
-                str = psr7.EditYMD("M/d", sb7.ToString, "MMdd")
+                str = commonPLayer.EditYMD("M/d", sb7.ToString, "MMdd")
             End If
             ' This is the second account's remaining-deduction period, built from the shared end
             ' date.

@@ -27,25 +27,25 @@ Partial Public Module KS02TjRkModule
             ' The start date is built only when both parts have values. If either is missing,
             ' Nothing is passed on as the DATE value.
             If _t105ksn1ngy.Kaik_kkn_str_yy.HasValue AndAlso _t105ksn1ngy.Kaik_kkn_str_dd.HasValue Then
-                Dim clsLib As New KS02CommonPLayer
+                Dim commonPLayer As New KS02CommonPLayer
                 Dim sbLvl3Meihyou As New StringBuilder()
                 sbLvl3Meihyou.Append(CStr(_t105ksn1ngy.Kaik_kkn_str_yy.Value))
                 sbLvl3Meihyou.Append("/")
                 sbLvl3Meihyou.Append(CStr(_t105ksn1ngy.Kaik_kkn_str_dd.Value))
                 ' The parts are joined as "a/b" to match the "M/d" input pattern and asked for
                 ' back in "MMdd" form. For example, 4 and 1 give "4/1".
-                sXSTkkn_kainshanen1shiYMD = clsLib.EditYMD("M/d", sbLvl3Meihyou.ToString(), "MMdd")
+                sXSTkkn_kainshanen1shiYMD = commonPLayer.EditYMD("M/d", sbLvl3Meihyou.ToString(), "MMdd")
             End If
             SetSingleElementValue(xElement, "APF00030", 0, sXSTkkn_kainshanen1shiYMD, "DATE")
             Dim sXETkkn_kainshuryoushanen1shiYMD As String = Nothing
             ' Same rule as the start date: both parts are needed, otherwise Nothing goes out.
             If _t105ksn1ngy.Kaik_kkn_end_yy.HasValue AndAlso _t105ksn1ngy.Kaik_kkn_end_dd.HasValue Then
-                Dim clsLib As New KS02CommonPLayer
+                Dim commonPLayer As New KS02CommonPLayer
                 Dim sbLvl3Meihyou As New StringBuilder()
                 sbLvl3Meihyou.Append(CStr(_t105ksn1ngy.Kaik_kkn_end_yy.Value))
                 sbLvl3Meihyou.Append("/")
                 sbLvl3Meihyou.Append(CStr(_t105ksn1ngy.Kaik_kkn_end_dd.Value))
-                sXETkkn_kainshuryoushanen1shiYMD = clsLib.EditYMD("M/d", sbLvl3Meihyou.ToString(), "MMdd")
+                sXETkkn_kainshuryoushanen1shiYMD = commonPLayer.EditYMD("M/d", sbLvl3Meihyou.ToString(), "MMdd")
             End If
             SetSingleElementValue(xElement, "APF00040", 0, sXETkkn_kainshuryoushanen1shiYMD, "DATE")
             SetSingleElementValue(xElement, "APF00110", 0, _t105ksn1ngy.Hnbi_kngk, "MONEY")

@@ -160,7 +160,7 @@ Partial Public Module KS02TjRkModule
                     Dim tjyutokukanou_ym As String = "T01/07"
                     Dim sjyutokukanou_ym As String = "S01/12"
                     Dim hjyutokukanou_ym As String = "H01/01"
-                    Dim comCls As New KS02CommonPLayer
+                    Dim commonPLayer As New KS02CommonPLayer
                     ' Declared inside the loop so each row starts with an empty builder. The
                     ' equality checks and Remove(3, 1) depend on it holding only this row's
                     ' text.
@@ -207,24 +207,24 @@ Partial Public Module KS02TjRkModule
                             If shtk_yy_mm.ToString() = gjyutokukanou_ym Then
                                 shtk_yy_mm.Remove(3, 1)
                                 shtk_yy_mm.Append("08")
-                                shtksyymm = comCls.EditYMD("gjjMMdd", shtk_yy_mm.ToString, "gjjMM")
+                                shtksyymm = commonPLayer.EditYMD("gjjMMdd", shtk_yy_mm.ToString, "gjjMM")
                             ElseIf shtk_yy_mm.ToString() = tjyutokukanou_ym Then
                                 shtk_yy_mm.Remove(3, 1)
                                 shtk_yy_mm.Append("30")
-                                shtksyymm = comCls.EditYMD("gjjMMdd", shtk_yy_mm.ToString, "gjjMM")
+                                shtksyymm = commonPLayer.EditYMD("gjjMMdd", shtk_yy_mm.ToString, "gjjMM")
                             ElseIf shtk_yy_mm.ToString() = sjyutokukanou_ym Then
                                 shtk_yy_mm.Remove(3, 1)
                                 shtk_yy_mm.Append("25")
-                                shtksyymm = comCls.EditYMD("gjjMMdd", shtk_yy_mm.ToString, "gjjMM")
+                                shtksyymm = commonPLayer.EditYMD("gjjMMdd", shtk_yy_mm.ToString, "gjjMM")
                             ElseIf shtk_yy_mm.ToString() = hjyutokukanou_ym Then
                                 shtk_yy_mm.Remove(3, 1)
                                 shtk_yy_mm.Append("08")
-                                shtksyymm = comCls.EditYMD("gjjMMdd", shtk_yy_mm.ToString, "gjjMM")
+                                shtksyymm = commonPLayer.EditYMD("gjjMMdd", shtk_yy_mm.ToString, "gjjMM")
                             Else
                                 ' Every branch passes "gjjMM" as the output form. The result
                                 ' is read back at the 納付区分 step with "gjjMM", so both places
                                 ' must keep that form.
-                                shtksyymm = comCls.EditYMD("gj/M", shtk_yy_mm.ToString, "gjjMM")
+                                shtksyymm = commonPLayer.EditYMD("gj/M", shtk_yy_mm.ToString, "gjjMM")
                             End If
                         End If
                     End If
@@ -240,10 +240,10 @@ Partial Public Module KS02TjRkModule
                     sikinhkykssnshukfu_data.Add(t114.Shkyk_kis_kngk)
 
                     'APF02100 納付区分
-                    Dim shhns_ym As String = comCls.EditYMD("gjjMM", shtksyymm, "yyyy/M/d") '資格取得日の年月を西暦の日付に変換する。
+                    Dim shhns_ym As String = commonPLayer.EditYMD("gjjMM", shtksyymm, "yyyy/M/d") '資格取得日の年月を西暦の日付に変換する。
                     ' The cutoff goes through the same EditYMD conversion as shhns_ym, so both
                     ' values are in the same "yyyy/M/d" form before comparing.
-                    Dim tanetsuke_sikishho_histy As String = comCls.EditYMD("gjjMM", "H1904", "yyyy/M/d") '平成19年4月
+                    Dim tanetsuke_sikishho_histy As String = commonPLayer.EditYMD("gjjMM", "H1904", "yyyy/M/d") '平成19年4月
                     Dim shhnsDate As Date
                     Dim tanetsukeDate As Date
                     ' String.Compare is only the fallback when either value fails to parse as
@@ -281,7 +281,7 @@ Partial Public Module KS02TjRkModule
                                 ' yields the 旧 names. The same call and outcome appear in the
                                 ' earlier-date branch, so a change to one should be made to
                                 ' both.
-                                result = comCls.SetLocalvariable(t114, _t006cd, _t000khnjh)
+                                result = commonPLayer.SetLocalvariable(t114, _t006cd, _t000khnjh)
                                 '中でNothingが返ってきたら処理をとにかく飛ばすために次に進めるようにする。
                                 If result Then
                                     nofukbn_nm = ""
@@ -295,7 +295,7 @@ Partial Public Module KS02TjRkModule
                             End If
                         Else '平成19年4月より前の場合
                             Dim result As Boolean
-                            result = comCls.SetLocalvariable(t114, _t006cd, _t000khnjh)
+                            result = commonPLayer.SetLocalvariable(t114, _t006cd, _t000khnjh)
                             '中でNothingが返ってきたら処理をとにかく飛ばすために次に進めるようにする。
                             If result Then
                                 nofukbn_nm = ""
@@ -313,7 +313,7 @@ Partial Public Module KS02TjRkModule
                     Dim nofu_sitei_nendo As String
                     ' EditGnKssnMeisai is called twice per row with the same arguments except
                     ' the last flag: True here, and False for the next column.
-                    If comCls.EditGnKssnMeisai(t114, _t006cd, _t000khnjh, True) = True AndAlso t114.Tiy_nen_su IsNot Nothing Then '対象の年度であり、かつ年度がNULLでなければ
+                    If commonPLayer.EditGnKssnMeisai(t114, _t006cd, _t000khnjh, True) = True AndAlso t114.Tiy_nen_su IsNot Nothing Then '対象の年度であり、かつ年度がNULLでなければ
                         nofu_sitei_nendo = CStr(t114.Tiy_nen_su)
                     Else
                         nofu_sitei_nendo = ""
@@ -322,7 +322,7 @@ Partial Public Module KS02TjRkModule
 
                     'APF02130 継続後期高齢者医療対象者
                     Dim kzk_kokireisha As String
-                    If comCls.EditGnKssnMeisai(t114, _t006cd, _t000khnjh, False) = True Then '月台帳が免除以外か調べる
+                    If commonPLayer.EditGnKssnMeisai(t114, _t006cd, _t000khnjh, False) = True Then '月台帳が免除以外か調べる
                         ' Kit_shkyak_rts_su takes precedence over Shkyak_rts_su. If both are
                         ' Nothing, the column is blank.
                         If (t114.Kit_shkyak_rts_su IsNot Nothing) Then

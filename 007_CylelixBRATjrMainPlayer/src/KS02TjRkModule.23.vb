@@ -62,8 +62,8 @@ Partial Public Module KS02TjRkModule
                 sbYmd.Append(CStr(_t105ksn1ngy.Kaik_kkn_end_yy.Value))
                 sbYmd.Append("/")
                 sbYmd.Append(CStr(_t105ksn1ngy.Kaik_kkn_end_dd.Value))
-                Dim CP0020YMD As New KS02CommonPLayer
-                dateStr = CP0020YMD.EditYMD("yyyy/M/d", sbYmd.ToString(), "gjjMMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                dateStr = commonPLayer.EditYMD("yyyy/M/d", sbYmd.ToString(), "gjjMMdd")
             End If
             ConditionalSetSingleElementValue(xElement, "APG00010", 0, dateStr, "DATE", OutprtFlg_Bool)
 
@@ -134,8 +134,8 @@ Partial Public Module KS02TjRkModule
                 sbMd.Append(CStr(_t105ksn1ngy.Kaik_kkn_str_yy.Value))
                 sbMd.Append("/")
                 sbMd.Append(CStr(_t105ksn1ngy.Kaik_kkn_str_dd.Value))
-                Dim CP0020YMD As New KS02CommonPLayer
-                dateStr = CP0020YMD.EditYMD("M/d", sbMd.ToString(), "MMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                dateStr = commonPLayer.EditYMD("M/d", sbMd.ToString(), "MMdd")
             End If
             ConditionalSetSingleElementValue(xElement, "APG00050", 0, dateStr, "DATE", OutprtFlg_Bool)
 
@@ -169,8 +169,8 @@ Partial Public Module KS02TjRkModule
                 sbMd.Append(CStr(_t105ksn1ngy.Kaik_kkn_end_yy.Value))
                 sbMd.Append("/")
                 sbMd.Append(CStr(_t105ksn1ngy.Kaik_kkn_end_dd.Value))
-                Dim CP0020YMD As New KS02CommonPLayer
-                dateStr = CP0020YMD.EditYMD("M/d", sbMd.ToString(), "MMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                dateStr = commonPLayer.EditYMD("M/d", sbMd.ToString(), "MMdd")
             End If
             ConditionalSetSingleElementValue(xElement, "APG00270", 0, dateStr, "DATE", OutprtFlg_Bool)
 
@@ -341,8 +341,8 @@ Partial Public Module KS02TjRkModule
                 sbMd.Append(CStr(_t105ksn1ngy.Kaik_kkn_str_yy.Value))
                 sbMd.Append("/")
                 sbMd.Append(CStr(_t105ksn1ngy.Kaik_kkn_str_dd.Value))
-                Dim CP0020YMD As New KS02CommonPLayer
-                dateStr = CP0020YMD.EditYMD("M/d", sbMd.ToString(), "MMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                dateStr = commonPLayer.EditYMD("M/d", sbMd.ToString(), "MMdd")
             End If
             ConditionalSetSingleElementValue(xElement, "APG00540", 0, dateStr, "DATE", OutprtFlg_Bool)
 
@@ -365,8 +365,8 @@ Partial Public Module KS02TjRkModule
                 sbMd.Append(CStr(_t105ksn1ngy.Kaik_kkn_end_yy.Value))
                 sbMd.Append("/")
                 sbMd.Append(CStr(_t105ksn1ngy.Kaik_kkn_end_dd.Value))
-                Dim CP0020YMD As New KS02CommonPLayer
-                dateStr = CP0020YMD.EditYMD("M/d", sbMd.ToString(), "MMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                dateStr = commonPLayer.EditYMD("M/d", sbMd.ToString(), "MMdd")
             End If
             ConditionalSetSingleElementValue(xElement, "APG00660", 0, dateStr, "DATE", OutprtFlg_Bool)
 

@@ -103,11 +103,11 @@ Partial Public Module KS02TjRkModule
             If Not _t305ipnsnk.Chkn_snkk_ji_date.HasValue Then
                 wareki_ymd = Nothing
             Else
-                Dim CommonModule As New KS02CommonPLayer()
+                Dim commonPLayer As New KS02CommonPLayer()
                 ' EditYMD is told the input is yyyyMMdd, so CStr of the stored value must give
                 ' eight digits in that order. The result is the era form gjjMMdd. A missing
                 ' date writes Nothing, but the element is still set.
-                wareki_ymd = CommonModule.EditYMD("yyyyMMdd", CStr(_t305ipnsnk.Chkn_snkk_ji_date.Value), "gjjMMdd")
+                wareki_ymd = commonPLayer.EditYMD("yyyyMMdd", CStr(_t305ipnsnk.Chkn_snkk_ji_date.Value), "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "AAI00170", 0, wareki_ymd, "DATE")
 
@@ -116,10 +116,10 @@ Partial Public Module KS02TjRkModule
             If Not _t305ipnsnk.Chkn_snkk_itr_date.HasValue Then
                 wareki_itr_ymd = Nothing
             Else
-                Dim CommonModule As New KS02CommonPLayer()
+                Dim commonPLayer As New KS02CommonPLayer()
                 ' This uses the same conversion as the start date. The two dates are converted
                 ' independently, and nothing here checks that the start is not after the end.
-                wareki_itr_ymd = CommonModule.EditYMD("yyyyMMdd", CStr(_t305ipnsnk.Chkn_snkk_itr_date.Value), "gjjMMdd")
+                wareki_itr_ymd = commonPLayer.EditYMD("yyyyMMdd", CStr(_t305ipnsnk.Chkn_snkk_itr_date.Value), "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "AAI00180", 0, wareki_itr_ymd, "DATE")
 
@@ -395,11 +395,11 @@ Partial Public Module KS02TjRkModule
             If Not _t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_str_date.HasValue Then
                 wareki_strkkn_ymd = Nothing
             Else
-                Dim CommonModule As New KS02CommonPLayer()
+                Dim commonPLayer As New KS02CommonPLayer()
                 ' The period dates here come from Chkn_snkk_str_date and Chkn_snkk_end_date.
                 ' SetEleSHA010_1 reads Chkn_snkk_ji_date and Chkn_snkk_itr_date from a
                 ' different record.
-                wareki_strkkn_ymd = CommonModule.EditYMD("yyyyMMdd", CStr(_t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_str_date.Value), "gjjMMdd")
+                wareki_strkkn_ymd = commonPLayer.EditYMD("yyyyMMdd", CStr(_t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_str_date.Value), "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "AAN00140", 0, wareki_strkkn_ymd, "DATE")
 
@@ -408,8 +408,8 @@ Partial Public Module KS02TjRkModule
             If Not _t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_end_date.HasValue Then
                 wareki_enkkn_ymd = Nothing
             Else
-                Dim CommonModule As New KS02CommonPLayer()
-                wareki_enkkn_ymd = CommonModule.EditYMD("yyyyMMdd", CStr(_t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_end_date.Value), "gjjMMdd")
+                Dim commonPLayer As New KS02CommonPLayer()
+                wareki_enkkn_ymd = commonPLayer.EditYMD("yyyyMMdd", CStr(_t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_end_date.Value), "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "AAN00150", 0, wareki_enkkn_ymd, "DATE")
 
@@ -561,10 +561,10 @@ Partial Public Module KS02TjRkModule
             If Not _t302knisnk.Chkn_snkk_str_date.HasValue Then
                 wareki_ymd = Nothing
             Else
-                Dim CommonModule As New KS02CommonPLayer()
+                Dim commonPLayer As New KS02CommonPLayer()
                 ' Era conversion as in SetEleSHA010_1. The stored value must render as eight
                 ' digits, year first.
-                wareki_ymd = CommonModule.EditYMD("yyyyMMdd", CStr(_t302knisnk.Chkn_snkk_str_date.Value), "gjjMMdd")
+                wareki_ymd = commonPLayer.EditYMD("yyyyMMdd", CStr(_t302knisnk.Chkn_snkk_str_date.Value), "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "ABH00170", 0, wareki_ymd, "DATE")
 
@@ -573,8 +573,8 @@ Partial Public Module KS02TjRkModule
             If Not _t302knisnk.Chkn_snkk_end_date.HasValue Then
                 wareki_itr_ymd = Nothing
             Else
-                Dim CommonModule As New KS02CommonPLayer()
-                wareki_itr_ymd = CommonModule.EditYMD("yyyyMMdd", CStr(_t302knisnk.Chkn_snkk_end_date.Value), "gjjMMdd")
+                Dim commonPLayer As New KS02CommonPLayer()
+                wareki_itr_ymd = commonPLayer.EditYMD("yyyyMMdd", CStr(_t302knisnk.Chkn_snkk_end_date.Value), "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "ABH00180", 0, wareki_itr_ymd, "DATE")
 

@@ -75,11 +75,11 @@ Partial Public Module KS02TjRkModule
                 forScript_shoriShitaiJigyo_from = Nothing
             Else
                 '和暦出力フォーマットに編集する
-                Dim ediYMD As New KS02CommonPLayer
+                Dim commonPLayer As New KS02CommonPLayer
                 ' The stored value is turned into text with CStr and read with the pattern
                 ' yyyyMMdd, so it must render as eight digits in that order. The result is in the
                 ' era pattern gjjMMdd.
-                forScript_shoriShitaiJigyo_from = ediYMD.EditYMD("yyyyMMdd", CStr(_t347_shohizei_kani_shinkokusho_dai2hyo.Chkn_snkk_str_date.Value), "gjjMMdd")
+                forScript_shoriShitaiJigyo_from = commonPLayer.EditYMD("yyyyMMdd", CStr(_t347_shohizei_kani_shinkokusho_dai2hyo.Chkn_snkk_str_date.Value), "gjjMMdd")
             End If
 
             Dim phyNam_from As String = "ABM00140"
@@ -94,10 +94,10 @@ Partial Public Module KS02TjRkModule
                 forScript_shoriShitaiJigyo_to = Nothing
             Else
                 '和暦出力フォーマットに編集する
-                Dim ediYMD As New KS02CommonPLayer
+                Dim commonPLayer As New KS02CommonPLayer
                 ' Converted independently of the start date, so one end can be filled while the
                 ' other is Nothing.
-                forScript_shoriShitaiJigyo_to = ediYMD.EditYMD("yyyyMMdd", CStr(_t347_shohizei_kani_shinkokusho_dai2hyo.Chkn_snkk_end_date.Value), "gjjMMdd")
+                forScript_shoriShitaiJigyo_to = commonPLayer.EditYMD("yyyyMMdd", CStr(_t347_shohizei_kani_shinkokusho_dai2hyo.Chkn_snkk_end_date.Value), "gjjMMdd")
             End If
 
             Dim phyNam_to As String = "ABM00150"

@@ -95,12 +95,12 @@ Partial Public Module KS02TjRkModule
 
             '４，課税売上対応控除対象仕入税額
             '計対象
-            Dim baseBiz As New KS02CommonPLayer
+            Dim commonPLayer As New KS02CommonPLayer
             ' KeisanZeigaku is given the same key-0 amounts that are written to CTB00200 and
             ' CTC00050. If either source field changes, the flag in CTC00010 must still come from
             ' the values written beside it. Its result is written with the "FLAG" format, not
             ' "MONEY".
-            Dim lgc033Flag = baseBiz.KeisanZeigaku(_t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Sengyo_kojo_taisho_shiire_zei_gaku)
+            Dim lgc033Flag = commonPLayer.KeisanZeigaku(_t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Sengyo_kojo_taisho_shiire_zei_gaku)
             SetSingleElementValue(xElement, "CTC00010", 0, lgc033Flag, "FLAG")
             ' CTC00020 reads key 99 and CTC00050 reads key 0, following the labels above. Both
             ' read the same field name, so a swapped key raises no error.

@@ -65,13 +65,13 @@ Partial Public Module KS02TjRkModule
             Call SetSingleElementValue(xElement, "CTE00050", 0, _t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Gensokukeisan_kojo_taisho_shiire_zei_gaku, "MONEY")
 
             ' 特例計算(1項事業の場合)を適用 75％ターゲットフラグ
-            Dim logic As New KS02CommonPLayer
+            Dim commonPLayer As New KS02CommonPLayer
             ' This is declared as Object because the result is passed to SetSingleElementValue
             ' unchanged with the "FLAG" format. Nothing here converts or checks it.
             Dim SHB085_75pc_flg_ As Object
             ' The flag is computed only from the key-0 entry, from its Kiso_shohi_zei_gaku and
             ' Tokureikeisan_1jigyo_75pc. Values under keys 99, 18 and 10 never affect it.
-            SHB085_75pc_flg_ = logic.KeisanZeigaku(_t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Tokureikeisan_1jigyo_75pc)
+            SHB085_75pc_flg_ = commonPLayer.KeisanZeigaku(_t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Tokureikeisan_1jigyo_75pc)
             ' The flag goes to CTE00080, a single element between the first money group
             ' (CTE00020 to CTE00050) and the 1-category group (CTE00090 to CTE00120).
             Call SetSingleElementValue(xElement, "CTE00080", 0, SHB085_75pc_flg_, "FLAG")

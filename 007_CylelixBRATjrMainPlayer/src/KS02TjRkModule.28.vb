@@ -26,8 +26,8 @@ Partial Module KS02TjRkModule
             SetSingleElementValue(xElement, "BCE00040", 0, _t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(8).Gensokukeisan_kojo_taisho_shiire_zei_gaku, "MONEY")
             SetSingleElementValue(xElement, "BCE00050", 0, _t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(0).Gensokukeisan_kojo_taisho_shiire_zei_gaku, "MONEY")
             ' The flag depends only on the key-0 row. The 3, 5 and 8 rows have no effect on it.
-            Dim koushienCommonPlayer As New KS02CommonPLayer
-            Dim setteiFlag = koushienCommonPlayer.KeisanZeigaku(_t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(0).Tokureikeisan_1jigyo_75pc)
+            Dim commonPLayer As New KS02CommonPLayer
+            Dim setteiFlag = commonPLayer.KeisanZeigaku(_t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(0).Tokureikeisan_1jigyo_75pc)
             ' This is the only value in this method written with the FLAG tag; everything else
             ' goes out as MONEY. Keep the tag if this line is moved.
             SetSingleElementValue(xElement, "BCE00080", 0, setteiFlag, "FLAG")
@@ -158,10 +158,10 @@ Partial Module KS02TjRkModule
             ' value is the first input to the flag below.
             SetSingleElementValue(xElement, "DVB00160", 0, _t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, "MONEY")
 
-            Dim koushienCommonPlayer As New KS02CommonPLayer
+            Dim commonPLayer As New KS02CommonPLayer
             ' The flag is derived from two key-0 values: Kiso_shohi_zei_gaku and
             ' Sengyo_kojo_taisho_shiire_zei_gaku. Changing either one can change DVC00010.
-            Dim setteiFlag = koushienCommonPlayer.KeisanZeigaku(_t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Sengyo_kojo_taisho_shiire_zei_gaku)
+            Dim setteiFlag = commonPLayer.KeisanZeigaku(_t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Sengyo_kojo_taisho_shiire_zei_gaku)
             SetSingleElementValue(xElement, "DVC00010", 0, setteiFlag, "FLAG")
             ' Sengyo_kojo_taisho_shiire_zei_gaku is written only for key 0, the same value that
             ' went into the flag.

@@ -48,7 +48,7 @@ Partial Public Module KS02TjRkModule
             '
 
             'その他事業の特例計算有無のチェック
-            Dim kk As New KS02CommonPLayer
+            Dim commonPLayer As New KS02CommonPLayer
 
             ' DVE00070 is the only value in this method that is computed here rather than copied
             ' from a stored field. It comes from KeisanZeigaku using only the key-0 entry's base
@@ -56,7 +56,7 @@ Partial Public Module KS02TjRkModule
             ' result is held as Object and passed unchanged to the FLAG format, so its runtime
             ' type is whatever KeisanZeigaku returns. A null or missing key-0 entry fails here
             ' before any special-calculation field is written.
-            Dim findokuhanbai_tokurei_keisan_umu As Object = kk.KeisanZeigaku(_t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Tokureikeisan_1jigyo_75pc)
+            Dim findokuhanbai_tokurei_keisan_umu As Object = commonPLayer.KeisanZeigaku(_t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Tokureikeisan_1jigyo_75pc)
 
             ' Written before the DVE00080 to DVE00710 amounts. Those amounts are copied for every
             ' pair regardless of what this flag holds, so any rule tying them to the flag lies

@@ -27,7 +27,7 @@ Partial Public Module KS02TjRkModule
     ''' <param name="xElement"></param>
     Private Sub SetEleKeyInfoValue(ByRef xElement As XElement)
         Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-        Dim klass = New KS02CommonPLayer
+        Dim commonPLayer = New KS02CommonPLayer
         Try
             _logger.WriteInfoLog(methodName, "METHOD_START", Nothing, Nothing)
             ' Two flags and the ids are joined with "_". For example, _braUserno "123456" and

@@ -23,7 +23,7 @@ Partial Public Module KS02TjRkModule
             Dim F As New KS02FLayer
             _t203sytkj1 = New T203_sytkj1
             _t203sytkj1 = F.SearchT203sytkj1()
-            Dim Common As New KS02CommonPLayer
+            Dim commonPLayer As New KS02CommonPLayer
             Dim sb As New StringBuilder
             Dim nameList As List(Of String)
             Dim typeList As List(Of String)

@@ -21,7 +21,7 @@ Imports Cylelix.BRA.TjrMain.Player.KS02CommonPLayer
         ''' <param name="xElement"></param>
         Private Sub SetEleSHB065_1(ByRef xElement As XElement)
             'KS02基本シート
-            Dim cp As KS02CommonPLayer
+            Dim commonPLayer As KS02CommonPLayer
             '処理名
             Dim methodbase As MethodBase = MethodInfo.GetCurrentMethod()
             '処理名(開始ログ出力用)
@@ -64,7 +64,7 @@ Imports Cylelix.BRA.TjrMain.Player.KS02CommonPLayer
                 '控除対象仕入税額の計算の基礎となる消費税額		BCB00200		81
                 SetSingleElementValue(xElement, "BCB00200", 0, _t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(TaxRate.合計_).Kiso_shohi_zei_gaku, "MONEY")
                 '返還等対価に係る税額		BCC00010		㉔		False
-                cp = New KS02CommonPLayer
+                commonPLayer = New KS02CommonPLayer
                 ' This is the only element written with "FLAG" instead of "MONEY". Its value is
                 ' worked out here and is not read straight from a stored field. Both arguments
                 ' come from the 合計_ row, so the per-rate rows never affect it. The second
@@ -72,8 +72,8 @@ Imports Cylelix.BRA.TjrMain.Player.KS02CommonPLayer
                 ' to BCC00050 just below. If the source of BCC00050 changes, this argument has to
                 ' change with it, or the flag and the amount it goes with will drift apart. A new
                 ' KS02CommonPLayer is created on every call, so no state from an earlier filing
-                ' carries over through cp.
-                SetSingleElementValue(xElement, "BCC00010", 0, cp.KeisanZeigaku(_t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(TaxRate.合計_).Kiso_shohi_zei_gaku, _t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(TaxRate.合計_).Sengyo_kojo_taisho_shiire_zei_gaku), "FLAG")
+                ' carries over through commonPLayer.
+                SetSingleElementValue(xElement, "BCC00010", 0, commonPLayer.KeisanZeigaku(_t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(TaxRate.合計_).Kiso_shohi_zei_gaku, _t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(TaxRate.合計_).Sengyo_kojo_taisho_shiire_zei_gaku), "FLAG")
                 '控除対象仕入税額		BCC00050		84
                 SetSingleElementValue(xElement, "BCC00050", 0, _t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(TaxRate.合計_).Sengyo_kojo_taisho_shiire_zei_gaku, "MONEY")
 

@@ -17,7 +17,7 @@ Partial Public Module KS02TjRkModule
         Dim kigoValue2 As String
         Dim flgValue As Byte
         Dim xElementSub As XElement
-        Dim code As KS02CommonPLayer = New KS02CommonPLayer()
+        Dim commonPLayer As KS02CommonPLayer = New KS02CommonPLayer()
         ' zip_sb is filled once per call, for the postal code only, so it never needs
         ' clearing.
         Dim zip_sb As StringBuilder = New StringBuilder()
@@ -149,7 +149,7 @@ Partial Public Module KS02TjRkModule
             If _t200snkb1 IsNot Nothing AndAlso _t200snkb1.Stinsh_zkgr_kbn.HasValue AndAlso
                ((0 <= _t200snkb1.Stinsh_zkgr_kbn AndAlso _t200snkb1.Stinsh_zkgr_kbn <= 7) OrElse
                 (9 <= _t200snkb1.Stinsh_zkgr_kbn AndAlso _t200snkb1.Stinsh_zkgr_kbn <= 10)) Then
-                value1 = code.GetOutCode("403", _t200snkb1.Stinsh_zkgr_kbn.ToString, _t006cd)
+                value1 = commonPLayer.GetOutCode("403", _t200snkb1.Stinsh_zkgr_kbn.ToString, _t006cd)
             Else
                 value1 = ""
             End If
@@ -176,7 +176,7 @@ Partial Public Module KS02TjRkModule
                     value1 = _t200snkb1.Birth_date.Value
                     ' The birth date is read with the T200 pattern "yyyy/M/d" and rewritten as
                     ' "gjjMMdd".
-                    value1 = code.EditYMD("yyyy/M/d", value1, "gjjMMdd")
+                    value1 = commonPLayer.EditYMD("yyyy/M/d", value1, "gjjMMdd")
                 End If
             End If
             SetSingleElementValue(xElement, "BIRTHDAY", 0, value1, "DATE")
@@ -198,13 +198,13 @@ Partial Public Module KS02TjRkModule
             If value1 Is Nothing AndAlso _t101ksn1ipn IsNot Nothing Then
                 ' T101, T109 and T105 store the phone number in three parts, which EditTelNum
                 ' joins. The next source is tried only if the joined result is Nothing.
-                value1 = code.EditTelNum(_t101ksn1ipn.Jtk_tel1_no, _t101ksn1ipn.Jtk_tel2_no, _t101ksn1ipn.Jtk_tel3_no)
+                value1 = commonPLayer.EditTelNum(_t101ksn1ipn.Jtk_tel1_no, _t101ksn1ipn.Jtk_tel2_no, _t101ksn1ipn.Jtk_tel3_no)
             End If
             If value1 Is Nothing AndAlso _t109ksn1fdsn IsNot Nothing Then
-                value1 = code.EditTelNum(_t109ksn1fdsn.Tel1_no, _t109ksn1fdsn.Tel2_no, _t109ksn1fdsn.Tel3_no)
+                value1 = commonPLayer.EditTelNum(_t109ksn1fdsn.Tel1_no, _t109ksn1fdsn.Tel2_no, _t109ksn1fdsn.Tel3_no)
             End If
             If value1 Is Nothing AndAlso _t105ksn1ngy IsNot Nothing Then
-                value1 = code.EditTelNum(_t105ksn1ngy.Jtk_tel1_no, _t105ksn1ngy.Jtk_tel2_no, _t105ksn1ngy.Jtk_tel3_no)
+                value1 = commonPLayer.EditTelNum(_t105ksn1ngy.Jtk_tel1_no, _t105ksn1ngy.Jtk_tel2_no, _t105ksn1ngy.Jtk_tel3_no)
             End If
             SetSingleElementValue(xElement, "NOZEISHA_TEL", 0, value1, "TELNUMBER")
 
@@ -313,13 +313,13 @@ Partial Public Module KS02TjRkModule
             ' 代理人電話番号
             value1 = Nothing
             If _t101ksn1ipn IsNot Nothing Then
-                value1 = code.EditTelNum(_t101ksn1ipn.Zrsh_tel1_no, _t101ksn1ipn.Zrsh_tel2_no, _t101ksn1ipn.Zrsh_tel3_no)
+                value1 = commonPLayer.EditTelNum(_t101ksn1ipn.Zrsh_tel1_no, _t101ksn1ipn.Zrsh_tel2_no, _t101ksn1ipn.Zrsh_tel3_no)
             End If
             If value1 Is Nothing AndAlso _t109ksn1fdsn IsNot Nothing Then
-                value1 = code.EditTelNum(_t109ksn1fdsn.Zrsh_tel1_no, _t109ksn1fdsn.Zrsh_tel2_no, _t109ksn1fdsn.Zrsh_tel3_no)
+                value1 = commonPLayer.EditTelNum(_t109ksn1fdsn.Zrsh_tel1_no, _t109ksn1fdsn.Zrsh_tel2_no, _t109ksn1fdsn.Zrsh_tel3_no)
             End If
             If value1 Is Nothing AndAlso _t105ksn1ngy IsNot Nothing Then
-                value1 = code.EditTelNum(_t105ksn1ngy.Zrsh_tel1_no, _t105ksn1ngy.Zrsh_tel2_no, _t105ksn1ngy.Zrsh_tel3_no)
+                value1 = commonPLayer.EditTelNum(_t105ksn1ngy.Zrsh_tel1_no, _t105ksn1ngy.Zrsh_tel2_no, _t105ksn1ngy.Zrsh_tel3_no)
             End If
             SetSingleElementValue(xElement, "DAIRI_TEL", 0, value1, "TELNUMBER")
 
@@ -690,20 +690,20 @@ Ele_Yubinkyokubango:
                 If _t200snkb1.Teshts_date IsNot Nothing Then
                     value1 = _t200snkb1.Teshts_date.Value
                     If Not value1 = Nothing Then
-                        value1 = code.EditYMD("yyyy/M/d", value1, "gjjMMdd")
+                        value1 = commonPLayer.EditYMD("yyyy/M/d", value1, "gjjMMdd")
                     End If
                 End If
             End If
             If value1 Is Nothing AndAlso _t305ipnsnk IsNot Nothing AndAlso _t305ipnsnk.Shnse_date IsNot Nothing Then
                 value1 = _t305ipnsnk.Shnse_date.Value
                 If Not value1 = Nothing Then
-                    value1 = code.EditYMD("yyyyMMdd", value1, "gjjMMdd")
+                    value1 = commonPLayer.EditYMD("yyyyMMdd", value1, "gjjMMdd")
                 End If
             End If
             If value1 Is Nothing AndAlso _t302knisnk IsNot Nothing AndAlso _t302knisnk.Shnse_date IsNot Nothing Then
                 value1 = _t302knisnk.Shnse_date.Value
                 If Not value1 = Nothing Then
-                    value1 = code.EditYMD("yyyyMMdd", value1, "gjjMMdd")
+                    value1 = commonPLayer.EditYMD("yyyyMMdd", value1, "gjjMMdd")
                 End If
             End If
             SetSingleElementValue(xElement, "TEISYUTSU_DAY", 0, value1, "DATE")

@@ -24,7 +24,7 @@ Partial Public Module KS02TjRkModule
             '一時変数
             Dim strNumber As String = Nothing
 
-            Dim clsCmn As New KS02CommonPLayer
+            Dim commonPLayer As New KS02CommonPLayer
             Dim sb As New System.Text.StringBuilder
             Dim listOut As List(Of String)
             Dim strData As List(Of String)
@@ -78,7 +78,7 @@ Partial Public Module KS02TjRkModule
                 If record.Shtk_cd IsNot Nothing _
                     AndAlso 0 <= record.Shtk_cd _
                     AndAlso record.Shtk_cd <= 13 Then
-                    strValue = clsCmn.GetOutCode("411", record.Shtk_cd, _t006cd)
+                    strValue = commonPLayer.GetOutCode("411", record.Shtk_cd, _t006cd)
                 Else
                     strValue = ""
                 End If
@@ -136,7 +136,7 @@ Partial Public Module KS02TjRkModule
                 list2.Add(_t202synkngksytkngk.Tnk_sshk_jdn_kngk) 'KOD00310:金額(所得金額)
                 ' The adjustment column is typed WORD because it receives the EditKingaku text
                 ' rather than the raw amount.
-                list2.Add(clsCmn.EditKingaku(_t202synkngksytkngk.Tnk_sshk_kdn_kngk)) 'KOD00320:金額(調整金額、控除)
+                list2.Add(commonPLayer.EditKingaku(_t202synkngksytkngk.Tnk_sshk_kdn_kngk)) 'KOD00320:金額(調整金額、控除)
                 listList.Add(list2)
             End If
 
@@ -148,7 +148,7 @@ Partial Public Module KS02TjRkModule
                 list2.Add(_t202synkngksytkngk.Chk_shny_kngk) 'KOD00260:金額(収入金額)
                 list2.Add(_t202synkngksytkngk.Chk_hitskh_kngk) 'KOD00290:金額(必要経費)
                 list2.Add(_t202synkngksytkngk.Chk_sshk_jdn_kngk) 'KOD00310:金額(所得金額)
-                list2.Add(clsCmn.EditKingaku(_t202synkngksytkngk.Chk_sshk_kdn_kngk)) 'KOD00320:金額(調整金額、控除)
+                list2.Add(commonPLayer.EditKingaku(_t202synkngksytkngk.Chk_sshk_kdn_kngk)) 'KOD00320:金額(調整金額、控除)
                 listList.Add(list2)
             End If
 
@@ -207,7 +207,7 @@ Partial Public Module KS02TjRkModule
                 If record.Birth_date IsNot Nothing Then
                     ' The input pattern "yyyy/M/d" describes how Birth_date is read, and "gjjMMdd"
                     ' is the output pattern. A missing date leaves the value Nothing.
-                    strValue = clsCmn.EditYMD("yyyy/M/d", record.Birth_date, "gjjMMdd")
+                    strValue = commonPLayer.EditYMD("yyyy/M/d", record.Birth_date, "gjjMMdd")
                 End If
 
                 list2.Add(strValue)                     'KOE00070:生年月日
@@ -235,7 +235,7 @@ Partial Public Module KS02TjRkModule
             strValue = Nothing
             '>>生年月日(源泉対象控除対象配偶者)
             If _t201snkb2.Sngi_hsse_date IsNot Nothing Then
-                strValue = clsCmn.EditYMD("yyyy/M/d", _t201snkb2.Sngi_hsse_date, "gjjMMdd")
+                strValue = commonPLayer.EditYMD("yyyy/M/d", _t201snkb2.Sngi_hsse_date, "gjjMMdd")
             End If
 
             SetSingleElementValue(xElement, "ABH00030", 0, strValue, "DATE")
@@ -280,7 +280,7 @@ Partial Public Module KS02TjRkModule
             ' Each of the six rows maps its stored name through code table "421". Codes "0", "2"
             ' and "1" are replaced by fixed labels, and any other result keeps the stored name as
             ' it is. All six rows are always added, even when their fields are empty.
-            strValue = clsCmn.GetInCode("421", _t201snkb2.Shkihkn1_shri_mei, _t006cd)
+            strValue = commonPLayer.GetInCode("421", _t201snkb2.Shkihkn1_shri_mei, _t006cd)
             If "0".Equals(strValue) Then
                 list2.Add("小規模企業共済掛金")
             ElseIf "2".Equals(strValue) Then
@@ -298,7 +298,7 @@ Partial Public Module KS02TjRkModule
             '内訳(翌年に繰り越される特定寄附金控除証明の適用額合計)を設定
             list2 = New List(Of Object)()
 
-            strValue = clsCmn.GetInCode("421", _t201snkb2.Shkihkn2_shri_mei, _t006cd)
+            strValue = commonPLayer.GetInCode("421", _t201snkb2.Shkihkn2_shri_mei, _t006cd)
             If "0".Equals(strValue) Then
                 list2.Add("小規模企業共済掛金")
             ElseIf "2".Equals(strValue) Then
@@ -316,7 +316,7 @@ Partial Public Module KS02TjRkModule
             '内訳(翌年に繰り越される特定寄附金控除証明の適用額合計)を設定
             list2 = New List(Of Object)()
 
-            strValue = clsCmn.GetInCode("421", _t201snkb2.Shkihkn3_shri_mei, _t006cd)
+            strValue = commonPLayer.GetInCode("421", _t201snkb2.Shkihkn3_shri_mei, _t006cd)
             If "0".Equals(strValue) Then
                 list2.Add("小規模企業共済掛金")
             ElseIf "2".Equals(strValue) Then
@@ -334,7 +334,7 @@ Partial Public Module KS02TjRkModule
             '内訳(翌年以降に控除することができる繰越額)＿追加
             list2 = New List(Of Object)()
 
-            strValue = clsCmn.GetInCode("421", _t201snkb2.Kysi1_kkkn_mei, _t006cd)
+            strValue = commonPLayer.GetInCode("421", _t201snkb2.Kysi1_kkkn_mei, _t006cd)
             If "0".Equals(strValue) Then
                 list2.Add("小規模企業共済掛金")
             ElseIf "2".Equals(strValue) Then
@@ -352,7 +352,7 @@ Partial Public Module KS02TjRkModule
             '内訳(翌年以降に控除することができる繰越額)＿追加
             list2 = New List(Of Object)()
 
-            strValue = clsCmn.GetInCode("421", _t201snkb2.Kysi2_kkkn_mei, _t006cd)
+            strValue = commonPLayer.GetInCode("421", _t201snkb2.Kysi2_kkkn_mei, _t006cd)
             If "0".Equals(strValue) Then
                 list2.Add("小規模企業共済掛金")
             ElseIf "2".Equals(strValue) Then
@@ -370,7 +370,7 @@ Partial Public Module KS02TjRkModule
             '内訳(翌年以降に控除することができる繰越額)＿追加
             list2 = New List(Of Object)()
 
-            strValue = clsCmn.GetInCode("421", _t201snkb2.Kysi3_kkkn_mei, _t006cd)
+            strValue = commonPLayer.GetInCode("421", _t201snkb2.Kysi3_kkkn_mei, _t006cd)
             If "0".Equals(strValue) Then
                 list2.Add("小規模企業共済掛金")
             ElseIf "2".Equals(strValue) Then
@@ -397,30 +397,30 @@ Partial Public Module KS02TjRkModule
             If _t203sytkj1.Semei_gnsn_flg = True Then
                 strValue = "源泉徴収分"
             Else
-                strValue = clsCmn.EditKingaku(_t201snkb2.Gk_shn_ippnhkn_kngk)
+                strValue = commonPLayer.EditKingaku(_t201snkb2.Gk_shn_ippnhkn_kngk)
             End If
 
             SetSingleElementValue(xElement, "ABH00215", 0, strValue, "WORD")
             '<<
 
-            SetSingleElementValue(xElement, "ABH00217", 0, clsCmn.EditKingaku(_t201snkb2.Shn_ippnhkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00217", 0, commonPLayer.EditKingaku(_t201snkb2.Shn_ippnhkn_nnchigi_kngk), "WORD")
 
             '>>金額(一般の生命保険料の金額)
-            SetSingleElementValue(xElement, "ABH00220", 0, clsCmn.EditKingaku(_t201snkb2.Gk_ippnhkn_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00220", 0, commonPLayer.EditKingaku(_t201snkb2.Gk_ippnhkn_kngk), "WORD")
             '<<
 
-            SetSingleElementValue(xElement, "ABH00222", 0, clsCmn.EditKingaku(_t201snkb2.Ippnhkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00222", 0, commonPLayer.EditKingaku(_t201snkb2.Ippnhkn_nnchigi_kngk), "WORD")
 
             '>>金額（介護医療保険料等の金額）
-            SetSingleElementValue(xElement, "ABH00225", 0, clsCmn.EditKingaku(_t201snkb2.Gk_shn_kjnnnkn_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00225", 0, commonPLayer.EditKingaku(_t201snkb2.Gk_shn_kjnnnkn_kngk), "WORD")
             '>>金額（介護医療保険料等の金額）
-            SetSingleElementValue(xElement, "ABH00227", 0, clsCmn.EditKingaku(_t201snkb2.Shn_kjnnnkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00227", 0, commonPLayer.EditKingaku(_t201snkb2.Shn_kjnnnkn_nnchigi_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00230", 0, clsCmn.EditKingaku(_t201snkb2.Gk_kjnnnkn_kngk), "WORD")
-            SetSingleElementValue(xElement, "ABH00232", 0, clsCmn.EditKingaku(_t201snkb2.Kjnnnkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00230", 0, commonPLayer.EditKingaku(_t201snkb2.Gk_kjnnnkn_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00232", 0, commonPLayer.EditKingaku(_t201snkb2.Kjnnnkn_nnchigi_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00235", 0, clsCmn.EditKingaku(_t201snkb2.Gk_kighkn_kngk), "WORD")
-            SetSingleElementValue(xElement, "ABH00237", 0, clsCmn.EditKingaku(_t201snkb2.Kighkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00235", 0, commonPLayer.EditKingaku(_t201snkb2.Gk_kighkn_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00237", 0, commonPLayer.EditKingaku(_t201snkb2.Kighkn_nnchigi_kngk), "WORD")
 
             '>>金額(旧長期損害保険料の金額)
             strValue = Nothing
@@ -428,17 +428,17 @@ Partial Public Module KS02TjRkModule
             If _t203sytkj1.Jisn_gnsn_flg = True Then
                 strValue = "源泉徴収分"
             Else
-                strValue = clsCmn.EditKingaku(_t201snkb2.Gk_jshnhkn_kngk)
+                strValue = commonPLayer.EditKingaku(_t201snkb2.Gk_jshnhkn_kngk)
             End If
 
             SetSingleElementValue(xElement, "ABH00250", 0, strValue, "WORD")
             '<<
 
-            SetSingleElementValue(xElement, "ABH00255", 0, clsCmn.EditKingaku(_t201snkb2.Jshnhkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00255", 0, commonPLayer.EditKingaku(_t201snkb2.Jshnhkn_nnchigi_kngk), "WORD")
 
             '>>金額(長期損害保険料の金額)
-            SetSingleElementValue(xElement, "ABH00260", 0, clsCmn.EditKingaku(_t201snkb2.Gk_qchkhkn_kngk), "WORD")
-            SetSingleElementValue(xElement, "ABH00265", 0, clsCmn.EditKingaku(_t201snkb2.Qchkhkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00260", 0, commonPLayer.EditKingaku(_t201snkb2.Gk_qchkhkn_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00265", 0, commonPLayer.EditKingaku(_t201snkb2.Qchkhkn_nnchigi_kngk), "WORD")
             '<<
 
             '>>損害保険会社等の名称
@@ -552,7 +552,7 @@ Partial Public Module KS02TjRkModule
             strValue = Nothing
             '>>生年月日(寡婦(寡夫)控除の所得者の前年の所得金額をいう。)
             If _t201snkb2.Higush_birth_date IsNot Nothing Then
-                strValue = clsCmn.EditYMD("yyyy/M/d", _t201snkb2.Higush_birth_date, "gjjMMdd")
+                strValue = commonPLayer.EditYMD("yyyy/M/d", _t201snkb2.Higush_birth_date, "gjjMMdd")
             End If
 
             SetSingleElementValue(xElement, "ABY00040", 0, strValue, "DATE")
@@ -763,7 +763,7 @@ Partial Public Module KS02TjRkModule
 
                     strValue = Nothing
                     If yy.Birth_date IsNot Nothing Then
-                        strValue = clsCmn.EditYMD("yyyy/M/d", yy.Birth_date, "gjjMMdd")
+                        strValue = commonPLayer.EditYMD("yyyy/M/d", yy.Birth_date, "gjjMMdd")
                     End If
                     list2.Add(strValue)     '内訳(寡婦(寡夫)控除対象となる子)の生年月日
 
@@ -986,7 +986,7 @@ Partial Public Module KS02TjRkModule
             strValue = Nothing
             '>>内訳:退職所得の場合の障害者控除の適用判定:障害者控除の対象となる者（寡婦（寡夫）の場合その所得者の子）の生年月日
             If _t201snkb2.Tishkshtk_ar_shnzk_birth_date IsNot Nothing Then
-                strValue = clsCmn.EditYMD("yyyy/M/d", _t201snkb2.Tishkshtk_ar_shnzk_birth_date, "gjjMMdd")
+                strValue = commonPLayer.EditYMD("yyyy/M/d", _t201snkb2.Tishkshtk_ar_shnzk_birth_date, "gjjMMdd")
             End If
 
             SetSingleElementValue(xElement, "ABI00440", 0, strValue, "DATE")
@@ -1075,7 +1075,7 @@ Partial Public Module KS02TjRkModule
                 strValue = Nothing
             Else
                 ' Only month and day are sent for this date, unlike the era-based dates elsewhere.
-                strValue = clsCmn.EditYMD("yyyy/M/d", _t201snkb2.Str_end_date, "MMdd")
+                strValue = commonPLayer.EditYMD("yyyy/M/d", _t201snkb2.Str_end_date, "MMdd")
             End If
 
             SetSingleElementValue(xElement, "ABI00210", 0, strValue, "DATE")

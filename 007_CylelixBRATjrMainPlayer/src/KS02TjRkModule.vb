@@ -385,12 +385,12 @@ Partial Public Module KS02TjRkModule
                 RefreshKS05Status(3)
 
                 '連携ファイルをオープン
-                Dim TjrEncrpteData As Byte() = EditRenkeiFile()
-                Dim TjrKS0101Dao As KS02CommonPLayer = New KS02CommonPLayer()
-                Dim sdfd As SaveFileDialog = New SaveFileDialog()
+                Dim renkeiData As Byte() = EditRenkeiFile()
+                Dim commonPLayer As KS02CommonPLayer = New KS02CommonPLayer()
+                Dim saveDialog As SaveFileDialog = New SaveFileDialog()
                 ' _t000khnjh must have been loaded by GetKsSkData. If it is Nothing, the
                 ' NullReferenceException ends in the general exception handler.
-                Dim outCode As String = TjrKS0101Dao.GetOutCode("001", _t000khnjh.Gysh_kbn.ToString, _t006cd)
+                Dim outCode As String = commonPLayer.GetOutCode("001", _t000khnjh.Gysh_kbn.ToString, _t006cd)
 
                 ' 文字列連結にはStringBuilderを使用
                 Dim fileNameBuilder As StringBuilder = New StringBuilder()
@@ -412,33 +412,33 @@ Partial Public Module KS02TjRkModule
                 fileNameBuilder.Append(outCode)
                 fileNameBuilder.Append("_")
 
-                fileNameBuilder.Append(TjrKS0101Dao.EditYMD("yyyyMMdd", _t000khnjh.Kaik_nend.ToString + "1231", "gjj"))
+                fileNameBuilder.Append(commonPLayer.EditYMD("yyyyMMdd", _t000khnjh.Kaik_nend.ToString + "1231", "gjj"))
                 fileNameBuilder.Append(".tjd")
                 'ファイル保存先の初期設定
                 Dim savedFileName As String = fileNameBuilder.ToString()
-                sdfd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+                saveDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
 
                 '種類の設定(連携ファイル）
-                sdfd.Filter = "電子申告データファイル(*.tjd)|*.tjd"
+                saveDialog.Filter = "電子申告データファイル(*.tjd)|*.tjd"
 
-                sdfd.FileName = savedFileName
+                saveDialog.FileName = savedFileName
 
                 'ダイアログボックスを閉じる前に現在のディレクトリを復元するように設定する
-                sdfd.RestoreDirectory = True
+                saveDialog.RestoreDirectory = True
 
                 '存在しないパスが指定されたとき警告を表示する
-                sdfd.CheckPathExists = True
+                saveDialog.CheckPathExists = True
 
                 'デフォルトでは、一番上の種類が選ばれるようにする
-                sdfd.FilterIndex = 1
+                saveDialog.FilterIndex = 1
 
                 '拡張子を自動で付加する
-                sdfd.AddExtension = True
+                saveDialog.AddExtension = True
 
-                If (sdfd.ShowDialog(_ks05Form) = DialogResult.OK) Then
+                If (saveDialog.ShowDialog(_ks05Form) = DialogResult.OK) Then
                     '暗号化した連携ファイルを作成する
                     Dim cryptkind As TjCryptLib.TJCRYPT_TYPE = If(String.IsNullOrEmpty(_Password), TjCryptLib.TJCRYPT_TYPE.DEFAULT, TjCryptLib.TJCRYPT_TYPE.PASSWORD)
-                    Dim err As TjCryptLib.TJCRYPT_ERROR = TjCryptLib.TjCryptEncryptMemToFile(TjrEncrpteData, CUInt(TjrEncrpteData.Length), sdfd.FileName, cryptkind, _Password)
+                    Dim err As TjCryptLib.TJCRYPT_ERROR = TjCryptLib.TjCryptEncryptMemToFile(renkeiData, CUInt(renkeiData.Length), saveDialog.FileName, cryptkind, _Password)
 
                     ' Cancelling the save dialog skips this block. No file is written and Main
                     ' simply ends.

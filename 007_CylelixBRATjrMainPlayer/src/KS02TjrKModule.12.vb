@@ -332,7 +332,7 @@ Partial Public Module KS02TjRkModule
 
         ' The helper is created outside the Try, and only the date and amount formatting in the
         ' second loop uses it.
-        Dim Kclass2Layer As New KS02CommonPLayer()
+        Dim commonPLayer As New KS02CommonPLayer()
 
         Try
 
@@ -557,7 +557,7 @@ Partial Public Module KS02TjRkModule
                 If r.Kbsk_jot_date Is Nothing Then
                     value.Add(代入文字列)
                 Else
-                    value.Add(Kclass2Layer.EditYMD("yyyy/M/d", CStr(r.Kbsk_jot_date.Value), "gjjMMdd"))
+                    value.Add(commonPLayer.EditYMD("yyyy/M/d", CStr(r.Kbsk_jot_date.Value), "gjjMMdd"))
                 End If
 
                 value.Add(r.Kbsk_jot_mei)
@@ -567,7 +567,7 @@ Partial Public Module KS02TjRkModule
                 If r.Kbsk_jot_su Is Nothing Then
                     value.Add(代入文字列)
                 Else
-                    value.Add(Kclass2Layer.EditKingaku(r.Kbsk_jot_su))
+                    value.Add(commonPLayer.EditKingaku(r.Kbsk_jot_su))
                 End If
                 value.Add(r.Kbsk_jot_sak_mei)
                 value.Add(r.Kbsk_jot_shny_kngk)
@@ -578,13 +578,13 @@ Partial Public Module KS02TjRkModule
                 If r.Kbsk_shtk_jdn_date Is Nothing Then
                     value.Add(代入文字列)
                 Else
-                    value.Add(Kclass2Layer.EditYMD("yyyy/M/d", CStr(r.Kbsk_shtk_jdn_date.Value), "gjjMMdd"))
+                    value.Add(commonPLayer.EditYMD("yyyy/M/d", CStr(r.Kbsk_shtk_jdn_date.Value), "gjjMMdd"))
                 End If
 
                 If r.Kbsk_shtk_kdn_date Is Nothing Then
                     value.Add(代入文字列)
                 Else
-                    value.Add(Kclass2Layer.EditYMD("yyyy/M/d", CStr(r.Kbsk_shtk_kdn_date.Value), "gjjMMdd"))
+                    value.Add(commonPLayer.EditYMD("yyyy/M/d", CStr(r.Kbsk_shtk_kdn_date.Value), "gjjMMdd"))
                 End If
 
 

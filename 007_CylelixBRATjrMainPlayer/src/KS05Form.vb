@@ -2,7 +2,7 @@ Public Class KS05Form
     Friend Shared _statusText As String             '状態
     Friend Shared _frequency As Integer = 0         '画面状態表示用
 
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles TmrStatus.Tick
+    Private Sub TmrStatus_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles TmrStatus.Tick
         Dim sb As New System.Text.StringBuilder()
         sb.Append(_statusText)
         sb.Append("."c, _frequency)

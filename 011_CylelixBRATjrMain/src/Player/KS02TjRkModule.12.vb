@@ -19,7 +19,7 @@ Partial Public Module KS02TjRkModule
     Private Sub SetEleKOC080_2(ByRef xElement As XElement)
 
         Dim methodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-        Dim kCPlayer As New KS02CommonPLayer
+        Dim commonPLayer As New KS02CommonPLayer
         Try
 
             'メソッドの開始ログ
@@ -262,7 +262,7 @@ Partial Public Module KS02TjRkModule
                 If _t215sub.Kbsk_jot_date IsNot Nothing Then
                     ' Input is parsed as yyyy/M/d and rewritten in the era pattern gjjMMdd. A
                     ' missing date stays Nothing rather than being converted.
-                    kbskJoutDate = kCPlayer.EditYMD("yyyy/M/d", CStr(_t215sub.Kbsk_jot_date), "gjjMMdd")
+                    kbskJoutDate = commonPLayer.EditYMD("yyyy/M/d", CStr(_t215sub.Kbsk_jot_date), "gjjMMdd")
                 End If
                 list_2.Add(kbskJoutDate)
 
@@ -275,7 +275,7 @@ Partial Public Module KS02TjRkModule
                     ' This column is typed WORD, so the amount is formatted here instead of
                     ' through a MONEY check type. The other amount columns pass raw values with
                     ' MONEY.
-                    jotSu = kCPlayer.EditKingaku(_t215sub.Kbsk_jot_su)
+                    jotSu = commonPLayer.EditKingaku(_t215sub.Kbsk_jot_su)
                 End If
                 list_2.Add(jotSu)
 
@@ -294,14 +294,14 @@ Partial Public Module KS02TjRkModule
                 ' 元本償還予定日
                 Dim shtkJdnDate As String = Nothing
                 If _t215sub.Kbsk_shtk_jdn_date IsNot Nothing Then
-                    shtkJdnDate = kCPlayer.EditYMD("yyyy/M/d", CStr(_t215sub.Kbsk_shtk_jdn_date), "gjjMMdd")
+                    shtkJdnDate = commonPLayer.EditYMD("yyyy/M/d", CStr(_t215sub.Kbsk_shtk_jdn_date), "gjjMMdd")
                 End If
                 list_2.Add(shtkJdnDate)
 
                 ' 満期返済期限
                 Dim shtkKdnDate As String = Nothing
                 If _t215sub.Kbsk_shtk_kdn_date IsNot Nothing Then
-                    shtkKdnDate = kCPlayer.EditYMD("yyyy/M/d", CStr(_t215sub.Kbsk_shtk_kdn_date), "gjjMMdd")
+                    shtkKdnDate = commonPLayer.EditYMD("yyyy/M/d", CStr(_t215sub.Kbsk_shtk_kdn_date), "gjjMMdd")
                 End If
                 list_2.Add(shtkKdnDate)
 

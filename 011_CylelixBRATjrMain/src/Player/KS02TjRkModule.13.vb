@@ -51,15 +51,15 @@ Partial Module KS02TjRkModule
             SetSingleElementValue(xElement, "AMB00050", 0, _t101ksn1ipn.Jgysh_shzi_mei, "WORD")
 
             '債務者関係電話番号(1)
-            Dim cKs02CommonBLgc As New KS02CommonPLayer
+            Dim commonPLayer As New KS02CommonPLayer
             ' The phone number is stored as three separate parts, which are combined before the
             ' value is set with the TELNUMBER type.
-            Dim cTelNumBuf As String = cKs02CommonBLgc.EditTelNum(_t101ksn1ipn.Jtk_tel1_no, _t101ksn1ipn.Jtk_tel2_no, _t101ksn1ipn.Jtk_tel3_no)
+            Dim cTelNumBuf As String = commonPLayer.EditTelNum(_t101ksn1ipn.Jtk_tel1_no, _t101ksn1ipn.Jtk_tel2_no, _t101ksn1ipn.Jtk_tel3_no)
             SetSingleElementValue(xElement, "AMB00070", 0, cTelNumBuf, "TELNUMBER")
 
             '債務者電話番号
-            cKs02CommonBLgc = New KS02CommonPLayer
-            cTelNumBuf = cKs02CommonBLgc.EditTelNum(_t101ksn1ipn.Jgysh_tel1_no, _t101ksn1ipn.Jgysh_tel2_no, _t101ksn1ipn.Jgysh_tel3_no)
+            commonPLayer = New KS02CommonPLayer
+            cTelNumBuf = commonPLayer.EditTelNum(_t101ksn1ipn.Jgysh_tel1_no, _t101ksn1ipn.Jgysh_tel2_no, _t101ksn1ipn.Jgysh_tel3_no)
             SetSingleElementValue(xElement, "AMB00080", 0, cTelNumBuf, "TELNUMBER")
 
             '債務者区分
@@ -74,10 +74,10 @@ Partial Module KS02TjRkModule
                 cStartDateBuf.Append(CStr(_t101ksn1ipn.Kaik_kkn_str_yy))
                 cStartDateBuf.Append("/")
                 cStartDateBuf.Append(CStr(_t101ksn1ipn.Kaik_kkn_str_dd))
-                cKs02CommonBLgc = New KS02CommonPLayer
+                commonPLayer = New KS02CommonPLayer
                 ' The two parts are joined as "x/y" to match the "M/d" input pattern, so parts "3"
                 ' and "5" give "3/5". The result is requested in "MMdd" form.
-                cStartDate = cKs02CommonBLgc.EditYMD("M/d", cStartDateBuf.ToString, "MMdd")
+                cStartDate = commonPLayer.EditYMD("M/d", cStartDateBuf.ToString, "MMdd")
             Else
                 cStartDate = Nothing
             End If
@@ -92,8 +92,8 @@ Partial Module KS02TjRkModule
                 cEndtDateBuf.Append(CStr(_t101ksn1ipn.Kaik_kkn_end_yy))
                 cEndtDateBuf.Append("/")
                 cEndtDateBuf.Append(CStr(_t101ksn1ipn.Kaik_kkn_end_dd))
-                cKs02CommonBLgc = New KS02CommonPLayer
-                cEndtDate = cKs02CommonBLgc.EditYMD("M/d", cEndtDateBuf.ToString, "MMdd")
+                commonPLayer = New KS02CommonPLayer
+                cEndtDate = commonPLayer.EditYMD("M/d", cEndtDateBuf.ToString, "MMdd")
             Else
                 cEndtDate = Nothing
             End If

@@ -33,7 +33,7 @@ Partial Module KS02TjRkModule
             Dim syr_tki_mei As String
 
             '共通関数クラスの設定
-            Dim comPlayer As KS02CommonPLayer
+            Dim commonPLayer As KS02CommonPLayer
 
             Dim S_STK1_YMD As String 'MMDD編集後摘要の一年前年月日
             Dim S_STK2_YMD As String 'MMDD編集後摘要の摘要開始日
@@ -342,7 +342,7 @@ Partial Module KS02TjRkModule
                     sTM = "S01/12"
                     sHM = "H01/01"
 
-                    comPlayer = New KS02CommonPLayer
+                    commonPLayer = New KS02CommonPLayer
 
                     S_STK = New StringBuilder()
                     ''①
@@ -384,30 +384,30 @@ Partial Module KS02TjRkModule
                                     If Not (S_STK.ToString() = sTM) Then
                                         If Not (S_STK.ToString() = sHM) Then
                                             ''▲摘要▲通常パターン
-                                            S_STK1_YMD = comPlayer.EditYMD("gj/M", S_STK.ToString(), "gjjMM")
+                                            S_STK1_YMD = commonPLayer.EditYMD("gj/M", S_STK.ToString(), "gjjMM")
                                         Else
                                             ''▲摘要▲平成△年△月中
                                             S_STK.Remove(3, 1)
                                             S_STK.Append("08")
-                                            S_STK1_YMD = comPlayer.EditYMD("gjjMMdd", S_STK.ToString(), "gjjMM")
+                                            S_STK1_YMD = commonPLayer.EditYMD("gjjMMdd", S_STK.ToString(), "gjjMM")
                                         End If
                                     Else
                                         ''▲摘要▲昭和△年△月中
                                         S_STK.Remove(3, 1)
                                         S_STK.Append("25")
-                                        S_STK1_YMD = comPlayer.EditYMD("gjjMMdd", S_STK.ToString(), "gjjMM")
+                                        S_STK1_YMD = commonPLayer.EditYMD("gjjMMdd", S_STK.ToString(), "gjjMM")
                                     End If
                                 Else
                                     ''▲摘要▲大正△年△月中
                                     S_STK.Remove(3, 1)
                                     S_STK.Append("30")
-                                    S_STK1_YMD = comPlayer.EditYMD("gjjMMdd", S_STK.ToString(), "gjjMM")
+                                    S_STK1_YMD = commonPLayer.EditYMD("gjjMMdd", S_STK.ToString(), "gjjMM")
                                 End If
                             Else
                                 ''▲摘要▲明治△年△月中
                                 S_STK.Remove(3, 1)
                                 S_STK.Append("08")
-                                S_STK1_YMD = comPlayer.EditYMD("gjjMMdd", S_STK.ToString(), "gjjMM")
+                                S_STK1_YMD = commonPLayer.EditYMD("gjjMMdd", S_STK.ToString(), "gjjMM")
                             End If
                         End If
                     End If
@@ -420,9 +420,9 @@ Partial Module KS02TjRkModule
                     ' The acquisition month is converted to a Western date string. T_SUM is built
                     ' with the same formats, so the two strings can be read as dates and compared
                     ' against each other below.
-                    S_STK2_YMD = comPlayer.EditYMD("gjjMM", S_STK1_YMD, "yyyy/M/d")
+                    S_STK2_YMD = commonPLayer.EditYMD("gjjMM", S_STK1_YMD, "yyyy/M/d")
 
-                    T_SUM = comPlayer.EditYMD("gjjMM", "H1904", "yyyy/M/d")
+                    T_SUM = commonPLayer.EditYMD("gjjMM", "H1904", "yyyy/M/d")
 
                     ' Flags 3 and 4 get no method label and flag 5 gets a fixed label. Only the
                     ' other flags reach the date test.
@@ -448,7 +448,7 @@ Partial Module KS02TjRkModule
                             Else
                                 ' When SetLocalvariable returns True, the label is left blank
                                 ' instead of an old-method label.
-                                If (comPlayer.SetLocalvariable(t114gnkssn, _t006cd, _t000khnjh) = True) Then
+                                If (commonPLayer.SetLocalvariable(t114gnkssn, _t006cd, _t000khnjh) = True) Then
                                     sBuf = ""
                                 Else
                                     If (t114gnkssn.Shkyk_hoh_flg = 2) Then
@@ -460,7 +460,7 @@ Partial Module KS02TjRkModule
                             End If
                         Else
 
-                            If (comPlayer.SetLocalvariable(t114gnkssn, _t006cd, _t000khnjh) = True) Then
+                            If (commonPLayer.SetLocalvariable(t114gnkssn, _t006cd, _t000khnjh) = True) Then
                                 sBuf = ""
                             Else
                                 If (t114gnkssn.Shkyk_hoh_flg = 2) Then
@@ -474,7 +474,7 @@ Partial Module KS02TjRkModule
                     uragSetArray.Add(sBuf)
 
                     '耐用年数
-                    If comPlayer.EditGnKssnMeisai(t114gnkssn, _t006cd, _t000khnjh, True) = True Then
+                    If commonPLayer.EditGnKssnMeisai(t114gnkssn, _t006cd, _t000khnjh, True) = True Then
                         If t114gnkssn.Tiy_nen_su.HasValue = True Then
                             sBuf = t114gnkssn.Tiy_nen_su
                         Else
@@ -487,7 +487,7 @@ Partial Module KS02TjRkModule
 
                     ' The rate column prefers Kit_shkyak_rts_su over Shkyak_rts_su. It is blank
                     ' when this call returns False or both values are missing.
-                    If comPlayer.EditGnKssnMeisai(t114gnkssn, _t006cd, _t000khnjh, False) Then
+                    If commonPLayer.EditGnKssnMeisai(t114gnkssn, _t006cd, _t000khnjh, False) Then
                         If t114gnkssn.Kit_shkyak_rts_su.HasValue Then
                             sBuf = t114gnkssn.Kit_shkyak_rts_su
                         Else

@@ -28,8 +28,8 @@ Namespace Player
           sb.Append(CType(_t101ksn1ipn.Kaik_kkn_end_yy, String))
           sb.Append("/")
           sb.Append(CType(_t101ksn1ipn.Kaik_kkn_end_dd, String))
-          Dim wk_psntcom As New KS02CommonPLayer
-          ConditionalSetSingleElementValue(xElement, "AMG00010", 0, wk_psntcom.EditYMD("yyyy/M/d", sb.ToString, "gjjMMdd"), "DATE", print_flg)
+          Dim commonPLayer As New KS02CommonPLayer
+          ConditionalSetSingleElementValue(xElement, "AMG00010", 0, commonPLayer.EditYMD("yyyy/M/d", sb.ToString, "gjjMMdd"), "DATE", print_flg)
         Else
           ConditionalSetSingleElementValue(xElement, "AMG00010", 0, Nothing, "DATE", print_flg)
         End If
@@ -78,8 +78,8 @@ Namespace Player
           sb.Append(CType(_t101ksn1ipn.Kaik_kkn_str_yy, String))
           sb.Append("/")
           sb.Append(CType(_t101ksn1ipn.Kaik_kkn_str_dd, String))
-          Dim wk_psntcom As New KS02CommonPLayer
-          ConditionalSetSingleElementValue(xElement, "AMG00050", 0, wk_psntcom.EditYMD("M/d", sb.ToString, "MMdd"), "DATE", print_flg)
+          Dim commonPLayer As New KS02CommonPLayer
+          ConditionalSetSingleElementValue(xElement, "AMG00050", 0, commonPLayer.EditYMD("M/d", sb.ToString, "MMdd"), "DATE", print_flg)
         Else
           ConditionalSetSingleElementValue(xElement, "AMG00050", 0, Nothing, "DATE", print_flg)
         End If
@@ -111,8 +111,8 @@ Namespace Player
           sb.Append(CType(_t101ksn1ipn.Kaik_kkn_end_yy, String))
           sb.Append("/")
           sb.Append(CType(_t101ksn1ipn.Kaik_kkn_end_dd, String))
-          Dim wk_psntcom As New KS02CommonPLayer
-          ConditionalSetSingleElementValue(xElement, "AMG00250", 0, wk_psntcom.EditYMD("M/d", sb.ToString, "MMdd"), "DATE", print_flg)
+          Dim commonPLayer As New KS02CommonPLayer
+          ConditionalSetSingleElementValue(xElement, "AMG00250", 0, commonPLayer.EditYMD("M/d", sb.ToString, "MMdd"), "DATE", print_flg)
         Else
           ConditionalSetSingleElementValue(xElement, "AMG00250", 0, Nothing, "DATE", print_flg)
         End If
@@ -192,8 +192,8 @@ Namespace Player
           sb.Append(CType(_t101ksn1ipn.Kaik_kkn_str_yy, String))
           sb.Append("/")
           sb.Append(CType(_t101ksn1ipn.Kaik_kkn_str_dd, String))
-          Dim wk_psntcom As New KS02CommonPLayer
-          ConditionalSetSingleElementValue(xElement, "AMG00500", 0, wk_psntcom.EditYMD("M/d", sb.ToString, "MMdd"), "DATE", print_flg)
+          Dim commonPLayer As New KS02CommonPLayer
+          ConditionalSetSingleElementValue(xElement, "AMG00500", 0, commonPLayer.EditYMD("M/d", sb.ToString, "MMdd"), "DATE", print_flg)
 
         Else
           ConditionalSetSingleElementValue(xElement, "AMG00500", 0, Nothing, "DATE", print_flg)
@@ -218,8 +218,8 @@ Namespace Player
           sb.Append(CType(_t101ksn1ipn.Kaik_kkn_end_yy, String))
           sb.Append("/")
           sb.Append(CType(_t101ksn1ipn.Kaik_kkn_end_dd, String))
-          Dim wk_psntcom As New KS02CommonPLayer
-          ConditionalSetSingleElementValue(xElement, "AMG00630", 0, wk_psntcom.EditYMD("M/d", sb.ToString, "MMdd"), "DATE", print_flg)
+          Dim commonPLayer As New KS02CommonPLayer
+          ConditionalSetSingleElementValue(xElement, "AMG00630", 0, commonPLayer.EditYMD("M/d", sb.ToString, "MMdd"), "DATE", print_flg)
         Else
           ConditionalSetSingleElementValue(xElement, "AMG00630", 0, Nothing, "DATE", print_flg)
         End If

@@ -38,8 +38,8 @@ Partial Public Module KS02TjRkModule
                 ymd.Append("/")
                 ymd.Append(CStr(_t109ksn1fdsn.Kaik_kkn_str_dd))
 
-                Dim reki As New KS02CommonPLayer
-                str = reki.EditYMD("M/d", ymd.ToString, "MMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                str = commonPLayer.EditYMD("M/d", ymd.ToString, "MMdd")
             End If
             SetSingleElementValue(xElement, "ANF00030", 0, str, "DATE")
 
@@ -53,8 +53,8 @@ Partial Public Module KS02TjRkModule
                 ymd.Append("/")
                 ymd.Append(CStr(_t109ksn1fdsn.Kaik_kkn_end_dd))
 
-                Dim reki As New KS02CommonPLayer
-                str = reki.EditYMD("M/d", ymd.ToString, "MMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                str = commonPLayer.EditYMD("M/d", ymd.ToString, "MMdd")
             End If
             SetSingleElementValue(xElement, "ANF00040", 0, str, "DATE")
 
@@ -253,7 +253,7 @@ Partial Public Module KS02TjRkModule
                             ymd.Append("/")
                             ymd.Append(CStr(ix.Tishk_kkn_str_mm))
 
-                            Dim reki As New KS02CommonPLayer
+                            Dim commonPLayer As New KS02CommonPLayer
                             ' Only the exact text "S1/12" takes this path: "S1/12" → remove "/" →
                             ' "S112" → "S0112" → "S011225", which is read with the full-date
                             ' pattern "gjjMMdd". The output pattern is still "gjjMM", so the
@@ -263,9 +263,9 @@ Partial Public Module KS02TjRkModule
                                 ymd.Insert(1, "0")
                                 ymd.Append("25")
 
-                                str1 = reki.EditYMD("gjjMMdd", ymd.ToString, "gjjMM")
+                                str1 = commonPLayer.EditYMD("gjjMMdd", ymd.ToString, "gjjMM")
                             Else
-                                str1 = reki.EditYMD("gj/M", ymd.ToString, "gjjMM")
+                                str1 = commonPLayer.EditYMD("gj/M", ymd.ToString, "gjjMM")
                             End If
                         End If
 
@@ -281,7 +281,7 @@ Partial Public Module KS02TjRkModule
                             ymd.Append("/")
                             ymd.Append(CStr(ix.Tishk_kkn_str_mm))
 
-                            Dim reki As New KS02CommonPLayer
+                            Dim commonPLayer As New KS02CommonPLayer
                             ' Only the exact text "H1/1" takes this path: "H1/1" → "H11" → "H011"
                             ' → "H0101" → "H010108", read with "gjjMMdd" and output as "gjjMM". A
                             ' padded value such as "H01/01" does not match and goes through
@@ -292,9 +292,9 @@ Partial Public Module KS02TjRkModule
                                 ymd.Insert(3, "0")
                                 ymd.Append("08")
 
-                                str1 = reki.EditYMD("gjjMMdd", ymd.ToString, "gjjMM")
+                                str1 = commonPLayer.EditYMD("gjjMMdd", ymd.ToString, "gjjMM")
                             Else
-                                str1 = reki.EditYMD("gj/M", ymd.ToString, "gjjMM")
+                                str1 = commonPLayer.EditYMD("gj/M", ymd.ToString, "gjjMM")
                             End If
                         End If
 
@@ -310,10 +310,10 @@ Partial Public Module KS02TjRkModule
                             ymd.Append("/")
                             ymd.Append(CStr(ix.Tishk_kkn_str_mm))
 
-                            Dim reki As New KS02CommonPLayer
+                            Dim commonPLayer As New KS02CommonPLayer
                             ' Code 5 has no special month, so every year/month goes through
                             ' "gj/M".
-                            str1 = reki.EditYMD("gj/M", ymd.ToString, "gjjMM")
+                            str1 = commonPLayer.EditYMD("gj/M", ymd.ToString, "gjjMM")
                         End If
 
                     Case Else
@@ -338,7 +338,7 @@ Partial Public Module KS02TjRkModule
                             ymd.Append("/")
                             ymd.Append(CStr(ix.Tishk_kkn_end_mm))
 
-                            Dim reki As New KS02CommonPLayer
+                            Dim commonPLayer As New KS02CommonPLayer
                             ' Same special case as the start period; both branches must be changed
                             ' together.
                             If ymd.ToString = "S1/12" Then
@@ -346,9 +346,9 @@ Partial Public Module KS02TjRkModule
                                 ymd.Insert(1, "0")
                                 ymd.Append("25")
 
-                                str6 = reki.EditYMD("gjjMMdd", ymd.ToString, "gjjMM")
+                                str6 = commonPLayer.EditYMD("gjjMMdd", ymd.ToString, "gjjMM")
                             Else
-                                str6 = reki.EditYMD("gj/M", ymd.ToString, "gjjMM")
+                                str6 = commonPLayer.EditYMD("gj/M", ymd.ToString, "gjjMM")
                             End If
                         End If
 
@@ -364,7 +364,7 @@ Partial Public Module KS02TjRkModule
                             ymd.Append("/")
                             ymd.Append(CStr(ix.Tishk_kkn_end_mm))
 
-                            Dim reki As New KS02CommonPLayer
+                            Dim commonPLayer As New KS02CommonPLayer
                             ' Same special case as the start period; both branches must be changed
                             ' together.
                             If ymd.ToString = "H1/1" Then
@@ -373,9 +373,9 @@ Partial Public Module KS02TjRkModule
                                 ymd.Insert(3, "0")
                                 ymd.Append("08")
 
-                                str6 = reki.EditYMD("gjjMMdd", ymd.ToString, "gjjMM")
+                                str6 = commonPLayer.EditYMD("gjjMMdd", ymd.ToString, "gjjMM")
                             Else
-                                str6 = reki.EditYMD("gj/M", ymd.ToString, "gjjMM")
+                                str6 = commonPLayer.EditYMD("gj/M", ymd.ToString, "gjjMM")
                             End If
                         End If
 
@@ -391,8 +391,8 @@ Partial Public Module KS02TjRkModule
                             ymd.Append("/")
                             ymd.Append(CStr(ix.Tishk_kkn_end_mm))
 
-                            Dim reki As New KS02CommonPLayer
-                            str6 = reki.EditYMD("gj/M", ymd.ToString, "gjjMM")
+                            Dim commonPLayer As New KS02CommonPLayer
+                            str6 = commonPLayer.EditYMD("gj/M", ymd.ToString, "gjjMM")
                         End If
 
                     Case Else

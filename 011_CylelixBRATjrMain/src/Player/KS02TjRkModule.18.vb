@@ -112,7 +112,7 @@ Namespace Player
                         Dim gaigai7 As String = "T01/07"
                         Dim gaigai8 As String = "S01/12"
                         Dim gaigai9 As String = "H01/01"
-                        Dim KS02CommC As New KS02CommonPLayer()
+                        Dim commonPLayer As New KS02CommonPLayer()
 
                         Dim wkDate As New System.Text.StringBuilder()
                         If ksk.Gngo_cd = 1 Then
@@ -157,21 +157,21 @@ Namespace Player
                                         ' year, so this removal depends on that fixed layout.
                                         wkDate.Remove(3, 1)
                                         wkDate.Append("08")
-                                        wkDate2 = KS02CommC.EditYMD("gjjMMdd", wkDate.ToString(), "gjjMM")
+                                        wkDate2 = commonPLayer.EditYMD("gjjMMdd", wkDate.ToString(), "gjjMM")
                                     ElseIf wkDate.ToString() = gaigai7 Then
                                         wkDate.Remove(3, 1)
                                         wkDate.Append("30")
-                                        wkDate2 = KS02CommC.EditYMD("gjjMMdd", wkDate.ToString(), "gjjMM")
+                                        wkDate2 = commonPLayer.EditYMD("gjjMMdd", wkDate.ToString(), "gjjMM")
                                     ElseIf wkDate.ToString() = gaigai8 Then
                                         wkDate.Remove(3, 1)
                                         wkDate.Append("25")
-                                        wkDate2 = KS02CommC.EditYMD("gjjMMdd", wkDate.ToString(), "gjjMM")
+                                        wkDate2 = commonPLayer.EditYMD("gjjMMdd", wkDate.ToString(), "gjjMM")
                                     ElseIf wkDate.ToString() = gaigai9 Then
                                         wkDate.Remove(3, 1)
                                         wkDate.Append("08")
-                                        wkDate2 = KS02CommC.EditYMD("gjjMMdd", wkDate.ToString(), "gjjMM")
+                                        wkDate2 = commonPLayer.EditYMD("gjjMMdd", wkDate.ToString(), "gjjMM")
                                     Else
-                                        wkDate2 = KS02CommC.EditYMD("gj/M", wkDate.ToString(), "gjjMM")
+                                        wkDate2 = commonPLayer.EditYMD("gj/M", wkDate.ToString(), "gjjMM")
                                     End If
                                 End If
                             Else
@@ -189,8 +189,8 @@ Namespace Player
 
                         ' Both dates are in fixed-width yyyy/MM/dd, so comparing them as strings
                         ' orders them by date. H1904 is Heisei 19, month 04, which is April 2007.
-                        wkKvariable = KS02CommC.EditYMD("gjjMM", wkDate2, "yyyy/MM/dd")
-                        wkBvariable = KS02CommC.EditYMD("gjjMM", "H1904", "yyyy/MM/dd")
+                        wkKvariable = commonPLayer.EditYMD("gjjMM", wkDate2, "yyyy/MM/dd")
+                        wkBvariable = commonPLayer.EditYMD("gjjMM", "H1904", "yyyy/MM/dd")
 
                         ' Flags 3 and 4 leave the method blank, and flag 5 gives "その他", whatever
                         ' the date. For other flags, 2 selects the declining-balance label (定率)
@@ -212,7 +212,7 @@ Namespace Player
                             Else
                                 ' When this returns True, the label stays blank instead of taking
                                 ' an old-method label.
-                                If KS02CommC.SetLocalvariable(ksk, _t006cd, _t000khnjh) = True Then
+                                If commonPLayer.SetLocalvariable(ksk, _t006cd, _t000khnjh) = True Then
                                     wkTekiyou = ""
                                 Else
                                     If ksk.Shkyk_hoh_flg = 2 Then
@@ -223,7 +223,7 @@ Namespace Player
                                 End If
                             End If
                         Else
-                            If KS02CommC.SetLocalvariable(ksk, _t006cd, _t000khnjh) = True Then
+                            If commonPLayer.SetLocalvariable(ksk, _t006cd, _t000khnjh) = True Then
                                 wkTekiyou = ""
                             Else
                                 If ksk.Shkyk_hoh_flg = 2 Then
@@ -239,7 +239,7 @@ Namespace Player
                         Dim wk_gnks_nensu As String
                         ' The useful life is written only when EditGnKssnMeisai with True returns
                         ' True and Tiy_nen_su is set. Otherwise the column is empty.
-                        If KS02CommC.EditGnKssnMeisai(ksk, _t006cd, _t000khnjh, True) = True Then
+                        If commonPLayer.EditGnKssnMeisai(ksk, _t006cd, _t000khnjh, True) = True Then
                             If ksk.Tiy_nen_su Is Nothing = False Then
                                 wk_gnks_nensu = ksk.Tiy_nen_su
                             Else
@@ -251,7 +251,7 @@ Namespace Player
                         aryXMLSingleValue.Add(wk_gnks_nensu)
 
                         Dim wk_shkyk_rts_su As String
-                        If KS02CommC.EditGnKssnMeisai(ksk, _t006cd, _t000khnjh, False) = True Then
+                        If commonPLayer.EditGnKssnMeisai(ksk, _t006cd, _t000khnjh, False) = True Then
                             ' Kit_shkyak_rts_su takes precedence over Shkyak_rts_su when both are
                             ' set. Either one is used only when EditGnKssnMeisai with False
                             ' returns True.

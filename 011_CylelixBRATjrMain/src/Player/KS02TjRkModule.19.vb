@@ -14,7 +14,7 @@ Partial Public Module KS02TjRkModule
         Try
             _logger.WriteInfoLog(MethodName, "METHOD_START", Nothing, Nothing)
 
-            Dim cli As KS02CommonPLayer
+            Dim commonPLayer As KS02CommonPLayer
             ' The print flag is read once, and every ConditionalSet call below uses it. The last
             ' name field is the exception: it goes through SetSingleElementValue and is written
             ' whatever this flag says.
@@ -30,7 +30,7 @@ Partial Public Module KS02TjRkModule
                 ' 2023, 3 and 31 become "2023/3/31", which matches the "yyyy/M/d" pattern passed
                 ' first. This is the only date here that takes its year from Kaik_nend and asks
                 ' for the "gjjMMdd" output.
-                cli = New KS02CommonPLayer()
+                commonPLayer = New KS02CommonPLayer()
                 Dim tmp As New StringBuilder
                 ' The order nend, end_yy, end_dd must match the pattern "yyyy/M/d". With that
                 ' pattern the second part is read as the month and the third as the day.
@@ -39,7 +39,7 @@ Partial Public Module KS02TjRkModule
                 tmp.Append(CStr(_t109ksn1fdsn.Kaik_kkn_end_yy))
                 tmp.Append("/")
                 tmp.Append(CStr(_t109ksn1fdsn.Kaik_kkn_end_dd))
-                WORK_STR = cli.EditYMD("yyyy/M/d", tmp.ToString, "gjjMMdd")
+                WORK_STR = commonPLayer.EditYMD("yyyy/M/d", tmp.ToString, "gjjMMdd")
             Else
                 ' If any part is missing, Nothing is passed on rather than a partial string such
                 ' as "2023/3/".
@@ -86,12 +86,12 @@ Partial Public Module KS02TjRkModule
                 ' The start date has no year. For example, 4 and 1 become "4/1" for the "M/d"
                 ' pattern, with "MMdd" as the output pattern. The same value is built again for
                 ' ANG00520, so keep both blocks in step.
-                cli = New KS02CommonPLayer()
+                commonPLayer = New KS02CommonPLayer()
                 Dim tmp As New StringBuilder
                 tmp.Append(CStr(_t109ksn1fdsn.Kaik_kkn_str_yy))
                 tmp.Append("/")
                 tmp.Append(CStr(_t109ksn1fdsn.Kaik_kkn_str_dd))
-                WORK_STR = cli.EditYMD("M/d", tmp.ToString, "MMdd")
+                WORK_STR = commonPLayer.EditYMD("M/d", tmp.ToString, "MMdd")
             Else
                 WORK_STR = Nothing
             End If
@@ -138,12 +138,12 @@ Partial Public Module KS02TjRkModule
             If (_t109ksn1fdsn.Kaik_kkn_end_yy IsNot Nothing AndAlso _t109ksn1fdsn.Kaik_kkn_end_dd IsNot Nothing) = True Then
                 ' The end date is built the same way for ANG00270, and again for ANG00600. A
                 ' change to the pattern here must be repeated there.
-                cli = New KS02CommonPLayer()
+                commonPLayer = New KS02CommonPLayer()
                 Dim tmp As New StringBuilder
                 tmp.Append(CStr(_t109ksn1fdsn.Kaik_kkn_end_yy))
                 tmp.Append("/")
                 tmp.Append(CStr(_t109ksn1fdsn.Kaik_kkn_end_dd))
-                WORK_STR = cli.EditYMD("M/d", tmp.ToString, "MMdd")
+                WORK_STR = commonPLayer.EditYMD("M/d", tmp.ToString, "MMdd")
             Else
                 WORK_STR = Nothing
             End If
@@ -253,12 +253,12 @@ Partial Public Module KS02TjRkModule
             '糎赽(嚷) 隣  旰婬謳[龐艇栳:蒲栳鬯觀 - 絢欝|惚夯XO嫺閾]ixjkifs
             If (_t109ksn1fdsn.Kaik_kkn_str_yy IsNot Nothing AndAlso _t109ksn1fdsn.Kaik_kkn_str_dd IsNot Nothing) = True Then
                 ' This builds the same start date as for ANG00050 and must stay in step with it.
-                cli = New KS02CommonPLayer()
+                commonPLayer = New KS02CommonPLayer()
                 Dim tmp As New StringBuilder
                 tmp.Append(CStr(_t109ksn1fdsn.Kaik_kkn_str_yy))
                 tmp.Append("/")
                 tmp.Append(CStr(_t109ksn1fdsn.Kaik_kkn_str_dd))
-                WORK_STR = cli.EditYMD("M/d", tmp.ToString, "MMdd")
+                WORK_STR = commonPLayer.EditYMD("M/d", tmp.ToString, "MMdd")
             Else
                 WORK_STR = Nothing
             End If
@@ -276,12 +276,12 @@ Partial Public Module KS02TjRkModule
             '糎赽(嚷) 椂 旰婬謳[龐艇栳:蒲栳鬯觀 - 絢欝|惚夯XO嫺閾]ixjkifs
             If (_t109ksn1fdsn.Kaik_kkn_end_yy IsNot Nothing AndAlso _t109ksn1fdsn.Kaik_kkn_end_dd IsNot Nothing) = True Then
                 ' This builds the same end date as for ANG00270 and must stay in step with it.
-                cli = New KS02CommonPLayer()
+                commonPLayer = New KS02CommonPLayer()
                 Dim tmp As New StringBuilder
                 tmp.Append(CStr(_t109ksn1fdsn.Kaik_kkn_end_yy))
                 tmp.Append("/")
                 tmp.Append(CStr(_t109ksn1fdsn.Kaik_kkn_end_dd))
-                WORK_STR = cli.EditYMD("M/d", tmp.ToString, "MMdd")
+                WORK_STR = commonPLayer.EditYMD("M/d", tmp.ToString, "MMdd")
             Else
                 WORK_STR = Nothing
             End If

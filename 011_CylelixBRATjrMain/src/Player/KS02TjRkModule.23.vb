@@ -79,8 +79,8 @@ Partial Public Module KS02TjRkModule
             If IsNothing(_t305ipnsnk.Chkn_snkk_ji_date) Then
                 jigyo_nendo_str_date = Nothing
             Else
-                Dim dateEdit As New KS02CommonPLayer
-                jigyo_nendo_str_date = dateEdit.EditYMD("yyyyMMdd", _t305ipnsnk.Chkn_snkk_ji_date, "gjjMMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                jigyo_nendo_str_date = commonPLayer.EditYMD("yyyyMMdd", _t305ipnsnk.Chkn_snkk_ji_date, "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "AAI00170", 0, jigyo_nendo_str_date, "DATE")
 
@@ -89,8 +89,8 @@ Partial Public Module KS02TjRkModule
             If IsNothing(_t305ipnsnk.Chkn_snkk_itr_date) Then
                 jigyo_nendo_end_date = Nothing
             Else
-                Dim dateEdit As New KS02CommonPLayer
-                jigyo_nendo_end_date = dateEdit.EditYMD("yyyyMMdd", _t305ipnsnk.Chkn_snkk_itr_date, "gjjMMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                jigyo_nendo_end_date = commonPLayer.EditYMD("yyyyMMdd", _t305ipnsnk.Chkn_snkk_itr_date, "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "AAI00180", 0, jigyo_nendo_end_date, "DATE")
 
@@ -300,8 +300,8 @@ Partial Public Module KS02TjRkModule
             If IsNothing(_t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_str_date) Then
                 kikan_str_date = Nothing
             Else
-                Dim dateEdit As New KS02CommonPLayer
-                kikan_str_date = dateEdit.EditYMD("yyyyMMdd", _t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_str_date, "gjjMMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                kikan_str_date = commonPLayer.EditYMD("yyyyMMdd", _t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_str_date, "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "AAN00140", 0, kikan_str_date, "DATE")
 
@@ -310,8 +310,8 @@ Partial Public Module KS02TjRkModule
             If IsNothing(_t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_end_date) Then
                 kikan_end_date = Nothing
             Else
-                Dim dateEdit As New KS02CommonPLayer
-                kikan_end_date = dateEdit.EditYMD("yyyyMMdd", _t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_end_date, "gjjMMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                kikan_end_date = commonPLayer.EditYMD("yyyyMMdd", _t352_shohizei_ippan_shinkokusho_dai2hyo.Chkn_snkk_end_date, "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "AAN00150", 0, kikan_end_date, "DATE")
 
@@ -424,8 +424,8 @@ Partial Public Module KS02TjRkModule
             If IsNothing(_t302knisnk.Chkn_snkk_str_date) Then
                 kikan_str_date = Nothing
             Else
-                Dim dateEdit As New KS02CommonPLayer
-                kikan_str_date = dateEdit.EditYMD("yyyyMMdd", _t302knisnk.Chkn_snkk_str_date, "gjjMMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                kikan_str_date = commonPLayer.EditYMD("yyyyMMdd", _t302knisnk.Chkn_snkk_str_date, "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "ABH00170", 0, kikan_str_date, "DATE")
 
@@ -434,8 +434,8 @@ Partial Public Module KS02TjRkModule
             If IsNothing(_t302knisnk.Chkn_snkk_end_date) Then
                 kikan_end_date = Nothing
             Else
-                Dim dateEdit As New KS02CommonPLayer
-                kikan_end_date = dateEdit.EditYMD("yyyyMMdd", _t302knisnk.Chkn_snkk_end_date, "gjjMMdd")
+                Dim commonPLayer As New KS02CommonPLayer
+                kikan_end_date = commonPLayer.EditYMD("yyyyMMdd", _t302knisnk.Chkn_snkk_end_date, "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "ABH00180", 0, kikan_end_date, "DATE")
 

@@ -26,7 +26,7 @@ Partial Public Module KS02TjRkModule
         '----------------------------------------------------------------------
         ' 事前準備
         '----------------------------------------------------------------------
-        Dim commonLayer As KS02CommonPLayer
+        Dim commonPLayer As KS02CommonPLayer
 
         ' Catch only rethrows. Finally writes METHOD_END whether or not a write fails, so every
         ' METHOD_START in the log has a matching end.
@@ -87,10 +87,10 @@ Partial Public Module KS02TjRkModule
             If _t347_shohizei_kani_shinkokusho_dai2hyo.Chkn_snkk_str_date Is Nothing Then
                 chkn_snkk_str_date = Nothing
             Else
-                commonLayer = New KS02CommonPLayer()
+                commonPLayer = New KS02CommonPLayer()
                 ' The stored value is converted with CStr, read as yyyyMMdd and rewritten in the
                 ' gjjMMdd form sent as DATE.
-                chkn_snkk_str_date = commonLayer.EditYMD("yyyyMMdd", CStr(_t347_shohizei_kani_shinkokusho_dai2hyo.Chkn_snkk_str_date), "gjjMMdd")
+                chkn_snkk_str_date = commonPLayer.EditYMD("yyyyMMdd", CStr(_t347_shohizei_kani_shinkokusho_dai2hyo.Chkn_snkk_str_date), "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "ABM00140", 0, chkn_snkk_str_date, "DATE")
 
@@ -98,8 +98,8 @@ Partial Public Module KS02TjRkModule
             If _t347_shohizei_kani_shinkokusho_dai2hyo.Chkn_snkk_end_date Is Nothing Then
                 chkn_snkk_end_date = Nothing
             Else
-                commonLayer = New KS02CommonPLayer()
-                chkn_snkk_end_date = commonLayer.EditYMD("yyyyMMdd", CStr(_t347_shohizei_kani_shinkokusho_dai2hyo.Chkn_snkk_end_date), "gjjMMdd")
+                commonPLayer = New KS02CommonPLayer()
+                chkn_snkk_end_date = commonPLayer.EditYMD("yyyyMMdd", CStr(_t347_shohizei_kani_shinkokusho_dai2hyo.Chkn_snkk_end_date), "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "ABM00150", 0, chkn_snkk_end_date, "DATE")
 

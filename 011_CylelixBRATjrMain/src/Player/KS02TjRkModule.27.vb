@@ -92,7 +92,7 @@ Partial Public Module KS02TjRkModule
 
             ' A new instance is created on each call and used only for the single KeisanZeigaku
             ' call below.
-            Dim bzlayer As KS02CommonPLayer
+            Dim commonPLayer As KS02CommonPLayer
             ' Declared as Object, so whatever KeisanZeigaku returns is passed on as it is. Under
             ' Option Strict Off no conversion is checked at compile time.
             Dim authoFLG As Object
@@ -122,11 +122,11 @@ Partial Public Module KS02TjRkModule
             ''CTB00200:課税仕入れ等の税額等に係る控除対象仕入税額
             SetSingleElementValue(xElement, "CTB00200", 0, _t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, "MONEY")
             ''CTC00010:許容控除対象仕入税額適用区分
-            bzlayer = New KS02CommonPLayer
+            commonPLayer = New KS02CommonPLayer
             ' Both arguments come from the key 0 entry. Its Kiso_shohi_zei_gaku is the same value
             ' written to CTB00200 just above, and its Sengyo_kojo_taisho_shiire_zei_gaku is
             ' written to CTC00050 below.
-            authoFLG = bzlayer.KeisanZeigaku(_t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _
+            authoFLG = commonPLayer.KeisanZeigaku(_t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _
                                                                         _t351_shohizei_kani_fuhyo5_1_zeiritsubetsuDic(0).Sengyo_kojo_taisho_shiire_zei_gaku)
             ' This item uses the "FLAG" format, unlike the amounts around it, which use "MONEY".
             SetSingleElementValue(xElement, "CTC00010", 0, authoFLG, "FLAG")

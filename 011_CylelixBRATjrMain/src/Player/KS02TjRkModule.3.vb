@@ -15,7 +15,7 @@ Namespace Player
             ' Method name is taken at run time so the START and END log lines always match this
             ' method.
             Dim METHOD_NAME As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Dim comm As KS02CommonPLayer = New KS02CommonPLayer()
+            Dim commonPLayer As KS02CommonPLayer = New KS02CommonPLayer()
 
             Try
                 _logger.WriteInfoLog(METHOD_NAME, "METHOD_START", Nothing, Nothing)

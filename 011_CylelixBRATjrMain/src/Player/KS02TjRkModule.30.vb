@@ -35,11 +35,11 @@ Partial Public Module KS02TjRkModule
             SetSingleElementValue(xElement, "BCE00050", 0, _t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(0).Gensokukeisan_kojo_taisho_shiire_zei_gaku, "MONEY")
             ' A new KS02CommonPLayer is created on every call, and nothing from it is kept after
             ' this method returns.
-            Dim shohiKeisanPLayer = New KS02CommonPLayer
+            Dim commonPLayer = New KS02CommonPLayer
             ' The flag depends only on the key 0 entry's Kiso_shohi_zei_gaku and
             ' Tokureikeisan_1jigyo_75pc. Changing only the amounts for keys 3, 5 and 8 leaves
             ' BCE00080 as it was.
-            Dim zeigaku = shohiKeisanPLayer.KeisanZeigaku(_t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(0).Tokureikeisan_1jigyo_75pc)
+            Dim zeigaku = commonPLayer.KeisanZeigaku(_t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t335_shohizei_kani_fuhyo5_2_zeiritsubetsuDic(0).Tokureikeisan_1jigyo_75pc)
             ' This element uses the "FLAG" format and takes the computed value rather than a
             ' stored field.
             SetSingleElementValue(xElement, "BCE00080", 0, zeigaku, "FLAG")
@@ -178,10 +178,10 @@ Partial Public Module KS02TjRkModule
             Call SetSingleElementValue(xElement, "DVB00160", 0, _t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, "MONEY")
             ' A separate KS02CommonPLayer is created here as well. No instance is shared between
             ' the two methods.
-            Dim shohiKeisanPLayer = New KS02CommonPLayer
+            Dim commonPLayer = New KS02CommonPLayer
             ' As in SetEleSHB065_2, the flag comes only from the key 0 entry, here from
             ' Kiso_shohi_zei_gaku and Sengyo_kojo_taisho_shiire_zei_gaku.
-            Dim zeigaku = shohiKeisanPLayer.KeisanZeigaku(_t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Sengyo_kojo_taisho_shiire_zei_gaku)
+            Dim zeigaku = commonPLayer.KeisanZeigaku(_t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Kiso_shohi_zei_gaku, _t373_shohizei_kani_fuhyo5_3_zeiritsubetsuDic(0).Sengyo_kojo_taisho_shiire_zei_gaku)
             SetSingleElementValue(xElement, "DVC00010", 0, zeigaku, "FLAG")
             ' The same Sengyo_kojo_taisho_shiire_zei_gaku value that fed the flag is written here
             ' as an amount.

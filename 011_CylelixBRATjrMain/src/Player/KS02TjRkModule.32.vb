@@ -111,10 +111,10 @@ Namespace Player
                 ' true and the date also stays Nothing.
                 If _t307ipnsrms.Kzs_d1_ssn_jyt_date <> 99999999 AndAlso _
                     _t307ipnsrms.Kzs_d1_ssn_jyt_date IsNot Nothing Then
-                    Dim clsDateFormat As New KS02CommonPLayer
+                    Dim commonPLayer As New KS02CommonPLayer
                     ' EditYMD reads the stored number as a yyyyMMdd string and returns it in the
                     ' gjjMMdd pattern, which the DATE format expects.
-                    ys_d1_ssn_jyt_ymd = clsDateFormat.EditYMD("yyyyMMdd", CStr(_t307ipnsrms.Kzs_d1_ssn_jyt_date), "gjjMMdd")
+                    ys_d1_ssn_jyt_ymd = commonPLayer.EditYMD("yyyyMMdd", CStr(_t307ipnsrms.Kzs_d1_ssn_jyt_date), "gjjMMdd")
                 End If
                 list_element.Add("CJC00050")
                 list_repeat_count.Add(0)
@@ -164,8 +164,8 @@ Namespace Player
                 Dim ys_d2_ssn_jyt_ymd As String = Nothing
                 If _t307ipnsrms.Kzs_d2_ssn_jyt_date <> 99999999 AndAlso _
                     _t307ipnsrms.Kzs_d2_ssn_jyt_date IsNot Nothing Then
-                    Dim clsDateFormat As New KS02CommonPLayer
-                    ys_d2_ssn_jyt_ymd = clsDateFormat.EditYMD("yyyyMMdd", CStr(_t307ipnsrms.Kzs_d2_ssn_jyt_date), "gjjMMdd")
+                    Dim commonPLayer As New KS02CommonPLayer
+                    ys_d2_ssn_jyt_ymd = commonPLayer.EditYMD("yyyyMMdd", CStr(_t307ipnsrms.Kzs_d2_ssn_jyt_date), "gjjMMdd")
                 End If
                 list_value.Add(ys_d2_ssn_jyt_ymd)
 
@@ -190,8 +190,8 @@ Namespace Player
                 Dim ys_d3_ssn_jyt_ymd As String = Nothing
                 If _t307ipnsrms.Kzs_d3_ssn_jyt_date <> 99999999 AndAlso _
                     _t307ipnsrms.Kzs_d3_ssn_jyt_date IsNot Nothing Then
-                    Dim clsDateFormat As New KS02CommonPLayer
-                    ys_d3_ssn_jyt_ymd = clsDateFormat.EditYMD("yyyyMMdd", CStr(_t307ipnsrms.Kzs_d3_ssn_jyt_date), "gjjMMdd")
+                    Dim commonPLayer As New KS02CommonPLayer
+                    ys_d3_ssn_jyt_ymd = commonPLayer.EditYMD("yyyyMMdd", CStr(_t307ipnsrms.Kzs_d3_ssn_jyt_date), "gjjMMdd")
                 End If
                 list_value.Add(ys_d3_ssn_jyt_ymd)
 
@@ -216,8 +216,8 @@ Namespace Player
                 Dim ys_d4_ssn_jyt_ymd As String = Nothing
                 If _t307ipnsrms.Kzs_d4_ssn_jyt_date <> 99999999 AndAlso _
                     _t307ipnsrms.Kzs_d4_ssn_jyt_date IsNot Nothing Then
-                    Dim clsDateFormat As New KS02CommonPLayer
-                    ys_d4_ssn_jyt_ymd = clsDateFormat.EditYMD("yyyyMMdd", CStr(_t307ipnsrms.Kzs_d4_ssn_jyt_date), "gjjMMdd")
+                    Dim commonPLayer As New KS02CommonPLayer
+                    ys_d4_ssn_jyt_ymd = commonPLayer.EditYMD("yyyyMMdd", CStr(_t307ipnsrms.Kzs_d4_ssn_jyt_date), "gjjMMdd")
                 End If
                 list_value.Add(ys_d4_ssn_jyt_ymd)
 
@@ -242,8 +242,8 @@ Namespace Player
                 Dim ys_d5_ssn_jyt_ymd As String = Nothing
                 If _t307ipnsrms.Kzs_d5_ssn_jyt_date <> 99999999 AndAlso _
                     _t307ipnsrms.Kzs_d5_ssn_jyt_date IsNot Nothing Then
-                    Dim clsDateFormat As New KS02CommonPLayer
-                    ys_d5_ssn_jyt_ymd = clsDateFormat.EditYMD("yyyyMMdd", CStr(_t307ipnsrms.Kzs_d5_ssn_jyt_date), "gjjMMdd")
+                    Dim commonPLayer As New KS02CommonPLayer
+                    ys_d5_ssn_jyt_ymd = commonPLayer.EditYMD("yyyyMMdd", CStr(_t307ipnsrms.Kzs_d5_ssn_jyt_date), "gjjMMdd")
                 End If
                 list_value.Add(ys_d5_ssn_jyt_ymd)
 
@@ -261,10 +261,10 @@ Namespace Player
                 lists_value.Add(list_value)
 
                 '③譲渡所得等取得した資産名称
-                Dim xxx1 As XElement = xElement.Element("CJC00030")
+                Dim cjc00030Element As XElement = xElement.Element("CJC00030")
                 ' All five transfer rows are written under CJC00030. A row whose values are all
                 ' Nothing is still passed as a row.
-                SetElementValueList(xxx1, list_element, list_repeat_count, list_format, lists_value)
+                SetElementValueList(cjc00030Element, list_element, list_repeat_count, list_format, lists_value)
 
                 'リストAA
                 'CJC00110（配当等）

@@ -19,7 +19,7 @@ Partial Public Module KS02TjRkModule
         Try
             _logger.WriteInfoLog(methodName, "METHOD_START", Nothing, Nothing)
 
-            Dim helper As KS02CommonPLayer
+            Dim commonPLayer As KS02CommonPLayer
 
             '扱い区分
             Dim handlePart As String = Nothing
@@ -158,14 +158,14 @@ Partial Public Module KS02TjRkModule
 
             '支給申請(翌)処理年月日
             If _t307ipnsrms.Tngz_d1_ssn_shtk_date <> 99999999 AndAlso _t307ipnsrms.Tngz_d1_ssn_shtk_date IsNot Nothing Then
-                helper = New KS02CommonPLayer
+                commonPLayer = New KS02CommonPLayer
                 ktKunrenInfoListAll.Add("CJD00570")
                 ' 000001
                 ktKunrenDataTypeList.Add(0)
                 'L = 4 × 1
                 ktKunrenInfoTypeListAll.Add("DATE")
                 '元号年月日 
-                ktKunrenInfoList.Add(helper.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tngz_d1_ssn_shtk_date, Integer)), "gjjMMdd"))
+                ktKunrenInfoList.Add(commonPLayer.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tngz_d1_ssn_shtk_date, Integer)), "gjjMMdd"))
             Else
                 ' Reached when the date is 99999999 or null. A null date makes the comparison
                 ' Nothing, which If treats as False. The column is still registered so the header
@@ -231,10 +231,10 @@ Partial Public Module KS02TjRkModule
 
             '2の申請処理年月日
             If _t307ipnsrms.Tngz_d2_ssn_shtk_date <> 99999999 AndAlso _t307ipnsrms.Tngz_d2_ssn_shtk_date IsNot Nothing Then
-                helper = New KS02CommonPLayer
+                commonPLayer = New KS02CommonPLayer
                 'L = 4 × 1
                 '元号年月日 
-                ktKunrenInfoList.Add(helper.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tngz_d2_ssn_shtk_date, Integer)), "gjjMMdd"))
+                ktKunrenInfoList.Add(commonPLayer.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tngz_d2_ssn_shtk_date, Integer)), "gjjMMdd"))
             Else
                 ktKunrenInfoList.Add(Nothing)
             End If
@@ -271,10 +271,10 @@ Partial Public Module KS02TjRkModule
 
             '3の申請処理年月日
             If _t307ipnsrms.Tngz_d3_ssn_shtk_date <> 99999999 AndAlso _t307ipnsrms.Tngz_d3_ssn_shtk_date IsNot Nothing Then
-                helper = New KS02CommonPLayer
+                commonPLayer = New KS02CommonPLayer
                 'L = 4 × 1
                 '元号年月日 
-                ktKunrenInfoList.Add(helper.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tngz_d3_ssn_shtk_date, Integer)), "gjjMMdd"))
+                ktKunrenInfoList.Add(commonPLayer.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tngz_d3_ssn_shtk_date, Integer)), "gjjMMdd"))
             Else
                 ktKunrenInfoList.Add(Nothing)
             End If
@@ -311,10 +311,10 @@ Partial Public Module KS02TjRkModule
 
             '4の申請処理年月日
             If _t307ipnsrms.Tngz_d4_ssn_shtk_date <> 99999999 AndAlso _t307ipnsrms.Tngz_d4_ssn_shtk_date IsNot Nothing Then
-                helper = New KS02CommonPLayer
+                commonPLayer = New KS02CommonPLayer
                 'L = 4 × 1
                 '元号年月日 
-                ktKunrenInfoList.Add(helper.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tngz_d4_ssn_shtk_date, Integer)), "gjjMMdd"))
+                ktKunrenInfoList.Add(commonPLayer.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tngz_d4_ssn_shtk_date, Integer)), "gjjMMdd"))
             Else
                 ktKunrenInfoList.Add(Nothing)
             End If
@@ -351,10 +351,10 @@ Partial Public Module KS02TjRkModule
 
             '5の申請処理年月日
             If _t307ipnsrms.Tngz_d5_ssn_shtk_date <> 99999999 AndAlso _t307ipnsrms.Tngz_d5_ssn_shtk_date IsNot Nothing Then
-                helper = New KS02CommonPLayer
+                commonPLayer = New KS02CommonPLayer
                 'L = 4 × 1
                 '元号年月日 
-                ktKunrenInfoList.Add(helper.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tngz_d5_ssn_shtk_date, Integer)), "gjjMMdd"))
+                ktKunrenInfoList.Add(commonPLayer.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tngz_d5_ssn_shtk_date, Integer)), "gjjMMdd"))
             Else
                 ktKunrenInfoList.Add(Nothing)
             End If
@@ -430,9 +430,9 @@ Partial Public Module KS02TjRkModule
 
             '1(自己)の診療報酬請求年月
             If _t307ipnsrms.D1_ssn_shtk_date.HasValue Then
-                helper = New KS02CommonPLayer
+                commonPLayer = New KS02CommonPLayer
                 '1(自己)の診療報酬請求年月
-                jiko_JissuInfo_no1 = helper.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.D1_ssn_shtk_date, Integer)), "gjjMMdd")
+                jiko_JissuInfo_no1 = commonPLayer.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.D1_ssn_shtk_date, Integer)), "gjjMMdd")
             Else
                 ' A null date leaves this cell null, but the column is still registered.
                 jiko_JissuInfo_no1 = Nothing
@@ -488,8 +488,8 @@ Partial Public Module KS02TjRkModule
 
             '2(自己)の診療報酬請求年月
             If _t307ipnsrms.D2_ssn_shtk_date.HasValue Then
-                helper = New KS02CommonPLayer
-                jiko_JissuInfo_no2 = helper.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.D2_ssn_shtk_date, Integer)), "gjjMMdd")
+                commonPLayer = New KS02CommonPLayer
+                jiko_JissuInfo_no2 = commonPLayer.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.D2_ssn_shtk_date, Integer)), "gjjMMdd")
             Else
                 jiko_JissuInfo_no2 = Nothing
             End If
@@ -520,8 +520,8 @@ Partial Public Module KS02TjRkModule
 
             '3(自己)の診療報酬請求年月
             If _t307ipnsrms.D3_ssn_shtk_date.HasValue Then
-                helper = New KS02CommonPLayer
-                jiko_JissuInfo_no3 = helper.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.D3_ssn_shtk_date, Integer)), "gjjMMdd")
+                commonPLayer = New KS02CommonPLayer
+                jiko_JissuInfo_no3 = commonPLayer.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.D3_ssn_shtk_date, Integer)), "gjjMMdd")
             Else
                 jiko_JissuInfo_no3 = Nothing
             End If
@@ -548,8 +548,8 @@ Partial Public Module KS02TjRkModule
 
             '4(自己)の診療報酬請求年月
             If _t307ipnsrms.D4_ssn_shtk_date.HasValue Then
-                helper = New KS02CommonPLayer
-                jiko_JissuInfo_no4 = helper.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.D4_ssn_shtk_date, Integer)), "gjjMMdd")
+                commonPLayer = New KS02CommonPLayer
+                jiko_JissuInfo_no4 = commonPLayer.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.D4_ssn_shtk_date, Integer)), "gjjMMdd")
             Else
                 jiko_JissuInfo_no4 = Nothing
             End If
@@ -574,8 +574,8 @@ Partial Public Module KS02TjRkModule
 
             '5(自己)の診療報酬請求年月
             If _t307ipnsrms.D5_ssn_shtk_date.HasValue Then
-                helper = New KS02CommonPLayer
-                jiko_JissuInfo_no5 = helper.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.D5_ssn_shtk_date, Integer)), "gjjMMdd")
+                commonPLayer = New KS02CommonPLayer
+                jiko_JissuInfo_no5 = commonPLayer.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.D5_ssn_shtk_date, Integer)), "gjjMMdd")
             Else
                 jiko_JissuInfo_no5 = Nothing
             End If
@@ -603,11 +603,11 @@ Partial Public Module KS02TjRkModule
             '裏面関連
             '000010                   支給申請書の送付を受けた年月日
             If _t307ipnsrms.Tksh_jjo_date.HasValue Then
-                helper = New KS02CommonPLayer
+                commonPLayer = New KS02CommonPLayer
                 ' Tksh_jjo_date must hold a year only. "1231" is appended so the helper gets a
                 ' full yyyyMMdd date, for example 2023 becomes "20231231". Only the era year is
                 ' output, read as of the last day of that year.
-                boshi = helper.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tksh_jjo_date, Integer)) & "1231", "gjj")
+                boshi = commonPLayer.EditYMD("yyyyMMdd", CStr(CType(_t307ipnsrms.Tksh_jjo_date, Integer)) & "1231", "gjj")
             Else
                 boshi = Nothing
             End If

@@ -42,10 +42,10 @@ Partial Public Module KS02TjRkModule
                         Else
                             Dim bytes() As Byte
                             check_IllCharacters(nodeValue)
-                            Dim hoge As New BRAString(CStr(nodeValue))
+                            Dim braStr As New BRAString(CStr(nodeValue))
                             'カナ文字を全角にする
-                            hoge.ConvertKatakanaHankakuToZenkaku()
-                            bytes = sjisEnc1.GetBytes(hoge.ToString)
+                            braStr.ConvertKatakanaHankakuToZenkaku()
+                            bytes = sjisEnc1.GetBytes(braStr.ToString)
                             xElement.Value = sjisEnc1.GetString(bytes)
                         End If
                     Case "WORD_MONEY"  '金額
@@ -54,10 +54,10 @@ Partial Public Module KS02TjRkModule
                             xElement.Remove()
                         Else
                             ' クラスからの呼び出し
-                            Dim commonP As KS02CommonPLayer
-                            commonP = New KS02CommonPLayer
+                            Dim commonPLayer As KS02CommonPLayer
+                            commonPLayer = New KS02CommonPLayer
 
-                            xElement.Value = commonP.EditKingaku(nodeValue)
+                            xElement.Value = commonPLayer.EditKingaku(nodeValue)
                         End If
                     Case "TELNUMBER"  '電話番号  DB(,)⇒XML(-)
                         '空文字列の場合 And 最低数が0の場合は要素を作らない
@@ -370,11 +370,11 @@ Partial Public Module KS02TjRkModule
         v_targetText = target
         check_IllCharacters(v_targetText)
 
-        Dim hoge As New BRAString(CStr(v_targetText))
+        Dim braStr As New BRAString(CStr(v_targetText))
         'カナ文字を全角にする
-        hoge.ConvertKatakanaHankakuToZenkaku()
+        braStr.ConvertKatakanaHankakuToZenkaku()
 
-        bytes = sjisEnc1.GetBytes(hoge.ToString)
+        bytes = sjisEnc1.GetBytes(braStr.ToString)
         Return sjisEnc1.GetString(bytes)
     End Function
 

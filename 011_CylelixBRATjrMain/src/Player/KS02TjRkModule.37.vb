@@ -29,7 +29,7 @@ Partial Public Module KS02TjRkModule
             Dim xElementName As String = Nothing
             Dim yElementName As String = Nothing
 
-            Dim cmn As New KS02CommonPLayer()
+            Dim commonPLayer As New KS02CommonPLayer()
             Dim c_val As New StringBuilder()
             Dim flg1 As Boolean
             Dim flg2 As Boolean

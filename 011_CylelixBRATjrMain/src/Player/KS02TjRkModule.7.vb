@@ -26,7 +26,7 @@ Partial Module KS02TjRkModule
             Dim newCode As String = Nothing
             Dim wkString As String = Nothing
             Dim wkMNumber As String = Nothing
-            Dim cdCtrl As New KS02CommonPLayer
+            Dim commonPLayer As New KS02CommonPLayer
             Dim sb As New StringBuilder
             Dim item As String = Nothing
 
@@ -71,7 +71,7 @@ Partial Module KS02TjRkModule
                     ' Only Shtk_cd values from 0 to 13 go through code table "411". Nothing or any
                     ' value outside that range gives an empty string, not Nothing.
                     If (0 <= t211Shusei.Shtk_cd AndAlso t211Shusei.Shtk_cd <= 13) Then
-                        item = cdCtrl.GetOutCode("411", CStr(t211Shusei.Shtk_cd), _t006cd)
+                        item = commonPLayer.GetOutCode("411", CStr(t211Shusei.Shtk_cd), _t006cd)
                     Else
                         item = ""
                     End If
@@ -138,7 +138,7 @@ Partial Module KS02TjRkModule
                 lineData.Add(_t202synkngksytkngk.Tnk_sshk_jdn_kngk)
                 ' The fifth column (ABX00320) is a WORD field, so this amount is formatted with
                 ' EditKingaku first. The one-time row puts an empty string there.
-                lineData.Add(cdCtrl.EditKingaku(_t202synkngksytkngk.Tnk_sshk_kdn_kngk))
+                lineData.Add(commonPLayer.EditKingaku(_t202synkngksytkngk.Tnk_sshk_kdn_kngk))
                 lineDatas.Add(lineData)
             End If
 
@@ -149,7 +149,7 @@ Partial Module KS02TjRkModule
                 lineData.Add(_t202synkngksytkngk.Chk_shny_kngk)
                 lineData.Add(_t202synkngksytkngk.Chk_hitskh_kngk)
                 lineData.Add(_t202synkngksytkngk.Chk_sshk_jdn_kngk)
-                lineData.Add(cdCtrl.EditKingaku(_t202synkngksytkngk.Chk_sshk_kdn_kngk))
+                lineData.Add(commonPLayer.EditKingaku(_t202synkngksytkngk.Chk_sshk_kdn_kngk))
                 lineDatas.Add(lineData)
             End If
 
@@ -211,7 +211,7 @@ Partial Module KS02TjRkModule
                 If t212Shusei.Birth_date IsNot Nothing Then
                     ' The stored date is read with the "yyyy/M/d" pattern and written with
                     ' "gjjMMdd".
-                    item = cdCtrl.EditYMD("yyyy/M/d", t212Shusei.Birth_date, "gjjMMdd")
+                    item = commonPLayer.EditYMD("yyyy/M/d", t212Shusei.Birth_date, "gjjMMdd")
                 End If
                 lineData.Add(item)
                 lineData.Add(t212Shusei.Stinsh_zkgr_kbn)
@@ -231,7 +231,7 @@ Partial Module KS02TjRkModule
 
             item = Nothing
             If _t201snkb2.Sngi_hsse_date IsNot Nothing Then
-                item = cdCtrl.EditYMD("yyyy/M/d", _t201snkb2.Sngi_hsse_date, "gjjMMdd")
+                item = commonPLayer.EditYMD("yyyy/M/d", _t201snkb2.Sngi_hsse_date, "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "ABH00030", 0, item, "DATE")
 
@@ -267,7 +267,7 @@ Partial Module KS02TjRkModule
             lineData = New List(Of Object)
             ' Code table "421" maps the payment name to an internal code. Codes "0", "1" and "2"
             ' get fixed labels, and any other result writes the name as it was stored.
-            inCode = cdCtrl.GetInCode("421", _t201snkb2.Shkihkn1_shri_mei, _t006cd)
+            inCode = commonPLayer.GetInCode("421", _t201snkb2.Shkihkn1_shri_mei, _t006cd)
             If "0".Equals(inCode) Then
 
                 lineData.Add("小規模企業共済掛金")
@@ -288,7 +288,7 @@ Partial Module KS02TjRkModule
             lineDatas.Add(lineData)
 
             lineData = New List(Of Object)
-            inCode = cdCtrl.GetInCode("421", _t201snkb2.Shkihkn2_shri_mei, _t006cd)
+            inCode = commonPLayer.GetInCode("421", _t201snkb2.Shkihkn2_shri_mei, _t006cd)
             If "0".Equals(inCode) Then
 
                 lineData.Add("小規模企業共済掛金")
@@ -308,7 +308,7 @@ Partial Module KS02TjRkModule
             lineDatas.Add(lineData)
 
             lineData = New List(Of Object)
-            inCode = cdCtrl.GetInCode("421", _t201snkb2.Shkihkn3_shri_mei, _t006cd)
+            inCode = commonPLayer.GetInCode("421", _t201snkb2.Shkihkn3_shri_mei, _t006cd)
             If "0".Equals(inCode) Then
 
                 lineData.Add("小規模企業共済掛金")
@@ -328,7 +328,7 @@ Partial Module KS02TjRkModule
             lineDatas.Add(lineData)
 
             lineData = New List(Of Object)
-            inCode = cdCtrl.GetInCode("421", _t201snkb2.Kysi1_kkkn_mei, _t006cd)
+            inCode = commonPLayer.GetInCode("421", _t201snkb2.Kysi1_kkkn_mei, _t006cd)
             If "0".Equals(inCode) Then
 
                 lineData.Add("小規模企業共済掛金")
@@ -348,7 +348,7 @@ Partial Module KS02TjRkModule
             lineDatas.Add(lineData)
 
             lineData = New List(Of Object)
-            inCode = cdCtrl.GetInCode("421", _t201snkb2.Kysi2_kkkn_mei, _t006cd)
+            inCode = commonPLayer.GetInCode("421", _t201snkb2.Kysi2_kkkn_mei, _t006cd)
             If "0".Equals(inCode) Then
 
                 lineData.Add("小規模企業共済掛金")
@@ -368,7 +368,7 @@ Partial Module KS02TjRkModule
             lineDatas.Add(lineData)
 
             lineData = New List(Of Object)
-            inCode = cdCtrl.GetInCode("421", _t201snkb2.Kysi3_kkkn_mei, _t006cd)
+            inCode = commonPLayer.GetInCode("421", _t201snkb2.Kysi3_kkkn_mei, _t006cd)
             If "0".Equals(inCode) Then
 
                 lineData.Add("小規模企業共済掛金")
@@ -397,46 +397,46 @@ Partial Module KS02TjRkModule
             If _t203sytkj1.Semei_gnsn_flg = True Then
                 item = "源泉徴収分"
             Else
-                item = cdCtrl.EditKingaku(_t201snkb2.Gk_shn_ippnhkn_kngk)
+                item = commonPLayer.EditKingaku(_t201snkb2.Gk_shn_ippnhkn_kngk)
 
             End If
 
             SetSingleElementValue(xElement, "ABH00215", 0, item, "WORD")
 
-            SetSingleElementValue(xElement, "ABH00217", 0, cdCtrl.EditKingaku(_t201snkb2.Shn_ippnhkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00217", 0, commonPLayer.EditKingaku(_t201snkb2.Shn_ippnhkn_nnchigi_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00220", 0, cdCtrl.EditKingaku(_t201snkb2.Gk_ippnhkn_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00220", 0, commonPLayer.EditKingaku(_t201snkb2.Gk_ippnhkn_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00222", 0, cdCtrl.EditKingaku(_t201snkb2.Ippnhkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00222", 0, commonPLayer.EditKingaku(_t201snkb2.Ippnhkn_nnchigi_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00225", 0, cdCtrl.EditKingaku(_t201snkb2.Gk_shn_kjnnnkn_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00225", 0, commonPLayer.EditKingaku(_t201snkb2.Gk_shn_kjnnnkn_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00227", 0, cdCtrl.EditKingaku(_t201snkb2.Shn_kjnnnkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00227", 0, commonPLayer.EditKingaku(_t201snkb2.Shn_kjnnnkn_nnchigi_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00230", 0, cdCtrl.EditKingaku(_t201snkb2.Gk_kjnnnkn_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00230", 0, commonPLayer.EditKingaku(_t201snkb2.Gk_kjnnnkn_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00232", 0, cdCtrl.EditKingaku(_t201snkb2.Kjnnnkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00232", 0, commonPLayer.EditKingaku(_t201snkb2.Kjnnnkn_nnchigi_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00235", 0, cdCtrl.EditKingaku(_t201snkb2.Gk_kighkn_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00235", 0, commonPLayer.EditKingaku(_t201snkb2.Gk_kighkn_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00237", 0, cdCtrl.EditKingaku(_t201snkb2.Kighkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00237", 0, commonPLayer.EditKingaku(_t201snkb2.Kighkn_nnchigi_kngk), "WORD")
 
             item = Nothing
             ' Same rule as ABH00215: the flag replaces the amount with the fixed text.
             If _t203sytkj1.Jisn_gnsn_flg = True Then
                 item = "源泉徴収分"
             Else
-                item = cdCtrl.EditKingaku(_t201snkb2.Gk_jshnhkn_kngk)
+                item = commonPLayer.EditKingaku(_t201snkb2.Gk_jshnhkn_kngk)
 
             End If
 
             SetSingleElementValue(xElement, "ABH00250", 0, item, "WORD")
 
-            SetSingleElementValue(xElement, "ABH00255", 0, cdCtrl.EditKingaku(_t201snkb2.Jshnhkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00255", 0, commonPLayer.EditKingaku(_t201snkb2.Jshnhkn_nnchigi_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00260", 0, cdCtrl.EditKingaku(_t201snkb2.Gk_qchkhkn_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00260", 0, commonPLayer.EditKingaku(_t201snkb2.Gk_qchkhkn_kngk), "WORD")
 
-            SetSingleElementValue(xElement, "ABH00265", 0, cdCtrl.EditKingaku(_t201snkb2.Qchkhkn_nnchigi_kngk), "WORD")
+            SetSingleElementValue(xElement, "ABH00265", 0, commonPLayer.EditKingaku(_t201snkb2.Qchkhkn_nnchigi_kngk), "WORD")
 
             SetSingleElementValue(xElement, "ABH00280", 0, _t201snkb2.Kfsk_shozi_meish_mei, "WORD")
 
@@ -529,7 +529,7 @@ Partial Module KS02TjRkModule
             wkString = Nothing
             item = Nothing
             If _t201snkb2.Higush_birth_date IsNot Nothing Then
-                item = cdCtrl.EditYMD("yyyy/M/d", _t201snkb2.Higush_birth_date, "gjjMMdd")
+                item = commonPLayer.EditYMD("yyyy/M/d", _t201snkb2.Higush_birth_date, "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "ABY00040", 0, item, "DATE")
 
@@ -744,7 +744,7 @@ Partial Module KS02TjRkModule
                     '生年月日
                     item = Nothing
                     If T213SytKj2FysmsForEach.Birth_date IsNot Nothing Then
-                        item = cdCtrl.EditYMD("yyyy/M/d", T213SytKj2FysmsForEach.Birth_date, "gjjMMdd")
+                        item = commonPLayer.EditYMD("yyyy/M/d", T213SytKj2FysmsForEach.Birth_date, "gjjMMdd")
                     End If
                     lineData.Add(item)
 
@@ -931,7 +931,7 @@ Partial Module KS02TjRkModule
             '要素：生年月日
             item = Nothing
             If _t201snkb2.Tishkshtk_ar_shnzk_birth_date IsNot Nothing Then
-                item = cdCtrl.EditYMD("yyyy/M/d", _t201snkb2.Tishkshtk_ar_shnzk_birth_date, "gjjMMdd")
+                item = commonPLayer.EditYMD("yyyy/M/d", _t201snkb2.Tishkshtk_ar_shnzk_birth_date, "gjjMMdd")
             End If
             SetSingleElementValue(xElement, "ABI00440", 0, item, "DATE")
 
@@ -1007,7 +1007,7 @@ Partial Module KS02TjRkModule
             item = Nothing
             If _t201snkb2.Str_end_date IsNot Nothing Then
                 ' Unlike the other dates, this one is written with only month and day ("MMdd").
-                item = cdCtrl.EditYMD("yyyy/M/d", _t201snkb2.Str_end_date, "MMdd")
+                item = commonPLayer.EditYMD("yyyy/M/d", _t201snkb2.Str_end_date, "MMdd")
             End If
 
             SetSingleElementValue(xElement, "ABI00210", 0, item, "DATE")

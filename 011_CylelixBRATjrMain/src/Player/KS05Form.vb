@@ -4,7 +4,7 @@ Public Class KS05Form
 
     Friend Shared _frequency As Integer = 0
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles TmrStatus.Tick
+    Private Sub TmrStatus_Tick(sender As System.Object, e As System.EventArgs) Handles TmrStatus.Tick
         Dim msg = New Text.StringBuilder
         msg.Append(_statusText)
         msg.Append("."c, _frequency)
