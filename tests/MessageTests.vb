@@ -161,9 +161,12 @@ Public Class MessageTests
             "2,,E,IDがない,1,1,T",
             "3,A001I,E,重複,1,1,T",
             "4,A002E,E,項目が足りない,1,1",
-            "5,A003W,W,{1}と{0},3,2,T")
+            "5,A003W,W,{1}と{0},3,2,T",
+            "6,A004I,I,""",
+            "",
+            "3行目"",1,1,T")
 
-        Assert.Equal("A001I|I|引用符 ""A"" と, カンマ|1,1,T" & vbLf & "A003W|W|BとA|3,2,T" & vbLf & "errors 3 comments 1",
+        Assert.Equal("A001I|I|引用符 ""A"" と, カンマ|1,1,T" & vbLf & "A003W|W|BとA|3,2,T" & vbLf & "A004I|I|" & vbLf & vbLf & "3行目|1,1,T" & vbLf & "errors 3 comments 1",
                      RunInDomain(CsvSettings(csv), AddressOf Dump))
     End Sub
 

@@ -154,6 +154,17 @@ Namespace BRABox.Util.Csv
                             End If
                         End If
                         i += 1
+                        ' A quote still open at the end of a line, as when a field opens as its
+                        ' last character or a quoted line is empty, goes on to the next line.
+                        Do While i = length AndAlso Me.inQuote
+                            line = Me.bufferedReader.ReadLine()
+                            If line Is Nothing Then
+                                Throw New BRAInitializerException(604)
+                            End If
+                            Me.sb.Append(LF)
+                            length = line.Length
+                            i = 0
+                        Loop
                     Loop
                 End If
 
