@@ -183,6 +183,15 @@ Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub T106_AgricultureEmployeeNamesOnAllFourRows()
+        Dim layer As New T106ksn2ngyDLayer("TEST", _tx)
+        layer.InsertT106ksn2ngy(New T106ksn2ngyDLayer_InsertT106ksn2ngyIn With {.T106_ksn2ngy = New T106_ksn2ngy With {.Kssnsh_skbt_kbn = "1 ", .Ytnn_shme3_mei = "農業　三郎", .Ytnn_shme4_mei = "農業　四郎"}})
+        layer.UpdateT106ksn2ngy(New T106ksn2ngyDLayer_UpdateT106ksn2ngyIn With {.T106_ksn2ngy = New T106_ksn2ngy With {.Kssnsh_skbt_kbn = "1 ", .Ytnn_shme4_mei = "農業　花子"}})
+        Dim row = layer.SelectT106ksn2ngy01List().T106_ksn2ngylist.Single()
+        Assert.Equal({Nothing, "農業　花子"}, {row.Ytnn_shme3_mei, row.Ytnn_shme4_mei})
+    End Sub
+
+    <Fact>
     Public Sub T114_Depreciation()
         Dim layer As New T114gnkssnDlayer("TEST", _tx)
         layer.InsertT114gnkssn(New T114gnkssnDLayer_InsertT114gnkssnIn With {.T114_gnkssn = New T114_gnkssn With {.Trk_no = 1, .Kmk_cd = "120", .Shtk_kngk = 1200000D, .Shkyak_rts_su = 0.125D}})

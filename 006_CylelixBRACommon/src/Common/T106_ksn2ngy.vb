@@ -371,7 +371,7 @@ Public Class T106_ksn2ngy
     
     Private _Ytnn_gnsn3_kngk As System.Nullable(Of Decimal)
     
-    Private _Ytnn_shme4_mei As System.Nullable(Of Byte)
+    Private _Ytnn_shme4_mei As String
     
     Private _Ytnn_ni4_su As System.Nullable(Of Integer)
     
@@ -2703,7 +2703,7 @@ Public Class T106_ksn2ngy
     End Property
     
     ''' <summary>
-    ''' The Ytnn_shme1_mei to 3 name columns are NVarChar(18), longer than the ten-character
+    ''' The Ytnn_shme1_mei to 4 name columns are NVarChar(18), longer than the ten-character
     ''' Snjkyr_shme columns.
     ''' </summary>
     <Global.System.Data.Linq.Mapping.ColumnAttribute(Name:="ytnn_shme1_mei", Storage:="_Ytnn_shme1_mei", DbType:="NVarChar(18)")>  _
@@ -2919,13 +2919,13 @@ Public Class T106_ksn2ngy
         End Set
     End Property
     
-    <Global.System.Data.Linq.Mapping.ColumnAttribute(Name:="ytnn_shme4_mei", Storage:="_Ytnn_shme4_mei", DbType:="TinyInt")>  _
-    Public Property Ytnn_shme4_mei() As System.Nullable(Of Byte)
+    <Global.System.Data.Linq.Mapping.ColumnAttribute(Name:="ytnn_shme4_mei", Storage:="_Ytnn_shme4_mei", DbType:="NVarChar(18)")>  _
+    Public Property Ytnn_shme4_mei() As String
         Get
             Return Me._Ytnn_shme4_mei
         End Get
         Set
-            If (Me._Ytnn_shme4_mei.Equals(value) = false) Then
+            If ((String.Equals(Me._Ytnn_shme4_mei, value) = false)) Then
                 Me.SendPropertyChanging
                 Me._Ytnn_shme4_mei = value
                 Me.SendPropertyChanged("Ytnn_shme4_mei")

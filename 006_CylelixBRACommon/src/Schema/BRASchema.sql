@@ -1093,7 +1093,7 @@ CREATE TABLE [T106_ksn2ngy] (
     [ytnn_chngn3_kngk] Money,
     [ytnn_gnbts3_kngk] Money,
     [ytnn_gnsn3_kngk] Money,
-    [ytnn_shme4_mei] TinyInt,
+    [ytnn_shme4_mei] NVarChar(18),
     [ytnn_ni4_su] Int,
     [ytnn_chngn4_kngk] Money,
     [ytnn_gnbts4_kngk] Money,
