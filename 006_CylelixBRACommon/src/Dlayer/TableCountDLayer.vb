@@ -69,7 +69,7 @@ Namespace Dlayer
 
                 ' COUNT(*) returns exactly one row even when nothing matches, so the result is 0
                 ' rather than no row.
-                Dim sql As String = " SELECT COUNT(*) AS TBL_CNT FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_TYPE = 'TABLE' "
+                Dim sql As String = " SELECT COUNT(*) AS TBL_CNT FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_TYPE = 'BASE TABLE' "
 
                 dbCommand = New System.Data.SqlClient.SqlCommand(sql, dbconnection)
                 dbReader = dbCommand.ExecuteReader()
