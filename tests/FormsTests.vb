@@ -318,7 +318,9 @@ Public Class FormsTests
         Dim manager As New LoadingProgressScreenManager(form)
         For i = 1 To 2
             manager.ShowLoadingScreen("変換中", Nothing, "件数", ContentAlignment.MiddleRight)
+            manager.sendLoadingProgressBar(40)
             Dim overlay = WaitForOpenForm("LoadingProgressForm")
+            Assert.Equal(40, Find(Of ProgressBar)(overlay, "ProgressBar1").Value)
             Assert.False(form.Enabled)
             Assert.Equal("変換中", Find(Of Label)(overlay, "Label1").Text)
             Assert.Equal(ContentAlignment.MiddleRight, Find(Of Label)(overlay, "TxContents").TextAlign)

@@ -98,6 +98,13 @@ Public Class LoadingProgressScreenManager
 
         _thread.Start()
 
+        ' Waits, keeping this thread's messages moving, until the worker has made the form's
+        ' handle, so the send methods can Invoke on it at once.
+        Dim loadingProgressForm As LoadingProgressForm = _loadingProgressForm
+        While Not _threadStop AndAlso Not loadingProgressForm.IsHandleCreated
+            Application.DoEvents()
+        End While
+
         _targetForm.Enabled = False
 
     End Sub
