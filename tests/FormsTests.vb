@@ -322,7 +322,13 @@ Public Class FormsTests
             Dim overlay = WaitForOpenForm("LoadingProgressForm")
             Assert.Equal(40, Find(Of ProgressBar)(overlay, "ProgressBar1").Value)
             Assert.False(form.Enabled)
-            Assert.Equal("変換中", Find(Of Label)(overlay, "Label1").Text)
+            ' Under Mono the form is visible before its Load sets the message; wait for Load.
+            Dim label1 = Find(Of Label)(overlay, "Label1")
+            Dim watch = Diagnostics.Stopwatch.StartNew()
+            While label1.Text <> "変換中" AndAlso watch.ElapsedMilliseconds < 5000
+                Pump()
+            End While
+            Assert.Equal("変換中", label1.Text)
             Assert.Equal(ContentAlignment.MiddleRight, Find(Of Label)(overlay, "TxContents").TextAlign)
             Assert.Equal(ContentAlignment.MiddleCenter, Find(Of Label)(overlay, "Label1").TextAlign)
             manager.sendTxTotal(3)
@@ -342,8 +348,12 @@ Public Class FormsTests
         Dim watch = Diagnostics.Stopwatch.StartNew()
         Do
             Pump()
-            Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Name = name AndAlso o.Visible)
-            If f IsNot Nothing Then Return f
+            Try
+                Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Name = name AndAlso o.Visible)
+                If f IsNot Nothing Then Return f
+            Catch ex As InvalidOperationException
+                ' The worker thread added its form while the list was read; read it again.
+            End Try
             Threading.Thread.Sleep(10)
         Loop While watch.ElapsedMilliseconds < 5000
         Throw New TimeoutException(name)

@@ -242,13 +242,24 @@ Friend Module TjrRun
                               ' The box gives up the caret first: Mono's X11 caret left on a closed dialog is drawn
                               ' by the status window's next repaint on its own thread and crashes.
                               ok.Focus()
-                              ok.PerformClick()
+                              Try
+                                  ok.PerformClick()
+                              Catch ex As InvalidOperationException
+                                  ' Closing, Mono re-enables and repaints the status window from this thread while
+                                  ' the window's own thread may paint it too; the clash throws once the box is closed.
+                              End Try
                           End Sub)
             Return shown
         End If
         Dim message As String = CStr(dialog.GetType().GetField("msgbox_text", flags).GetValue(dialog))
         Dim yesNo As Boolean = CType(dialog.GetType().GetField("msgbox_buttons", flags).GetValue(dialog), MessageBoxButtons) = MessageBoxButtons.YesNo
-        dialog.Invoke(Sub() dialog.DialogResult = If(yesNo, DialogResult.Yes, DialogResult.OK))
+        dialog.Invoke(Sub()
+                          Try
+                              dialog.DialogResult = If(yesNo, DialogResult.Yes, DialogResult.OK)
+                          Catch ex As InvalidOperationException
+                              ' The same clash as on the file dialog's close above.
+                          End Try
+                      End Sub)
         Return If(MessageIds.FirstOrDefault(Function(m) BRAMessage.GetInstance().GetMessageInfo(m).GetMessage() = message), message)
     End Function
 

@@ -148,7 +148,14 @@ Public Class ProgramTests
                         SyncLock seen
                             seen.Add(If(id, message) & "@" & stage)
                         End SyncLock
-                        dialog.Invoke(Sub() dialog.Close())
+                        dialog.Invoke(Sub()
+                                          Try
+                                              dialog.Close()
+                                          Catch ex As InvalidOperationException
+                                              ' Closing, Mono repaints the status window from this thread while the
+                                              ' window's own thread may paint it too; the clash throws once it is closed.
+                                          End Try
+                                      End Sub)
                     Next
                 End While
             End Sub)
